@@ -1,0 +1,59 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents picVector As System.Windows.Forms.PictureBox
+    Friend WithEvents picClose As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents lExit As System.Windows.Forms.Label
+    Friend WithEvents lReports As System.Windows.Forms.Label
+    Friend WithEvents lOptions As System.Windows.Forms.Label
+    Friend WithEvents lHelp As System.Windows.Forms.Label
+    Friend WithEvents lSetPreferences As System.Windows.Forms.Label
+    Friend WithEvents lShowAdvMode As System.Windows.Forms.Label
+    Friend WithEvents lSetupWizard As System.Windows.Forms.Label
+    Friend WithEvents grdShot As C1.Win.C1FlexGrid.C1FlexGrid
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents panMenuOptions As CustomPanelControl.CustomPanel
+    Friend WithEvents picBall As System.Windows.Forms.PictureBox
+    Friend WithEvents picMin As System.Windows.Forms.PictureBox
+    Friend WithEvents txtBallSpeed As System.Windows.Forms.TextBox
+    Friend WithEvents txtLaunchAngle As System.Windows.Forms.TextBox
+    Friend WithEvents txtSideAngle As System.Windows.Forms.TextBox
+    Friend WithEvents txtSideSpin As System.Windows.Forms.TextBox
+    Friend WithEvents txtBackSpin As System.Windows.Forms.TextBox
+    Friend WithEvents chkDisplayAvg As System.Windows.Forms.CheckBox
+    Friend WithEvents lScore As System.Windows.Forms.Label
+    Friend WithEvents lCarry As System.Windows.Forms.Label
+    Friend WithEvents lCarryAvg As System.Windows.Forms.Label
+    Friend WithEvents lOffline As System.Windows.Forms.Label
+    Friend WithEvents lOfflineAvg As System.Windows.Forms.Label
+    Friend WithEvents lTotalDistAvg As System.Windows.Forms.Label
+    Friend WithEvents lTotalDist As System.Windows.Forms.Label
+    Friend WithEvents DialBallSpeed As vBFM_Dial.Dial
+    Friend WithEvents DialClubSpeed As vBFM_Dial.Dial
+    Friend WithEvents DialLaunchAngle As vBFM_Dial.Dial
+    Friend WithEvents DialSideAngle As vBFM_Dial.Dial
+    Friend WithEvents DialSideSpin As vBFM_Dial.Dial
+    Friend WithEvents DialBackSpin As vBFM_Dial.Dial
+    Friend WithEvents DialDescAngle As vBFM_Dial.Dial
+    Friend WithEvents lstat As System.Windows.Forms.Label
+    Friend WithEvents lStatus As System.Windows.Forms.Label
+    Friend WithEvents lCustName As System.Windows.Forms.Label
+    Friend WithEvents lActivity As System.Windows.Forms.Label
+    Friend WithEvents lPlusStudent As System.Windows.Forms.Label
+    Friend WithEvents lPlusItem As System.Windows.Forms.Label
+    Friend WithEvents lPlusActivity As System.Windows.Forms.Label
+    Friend WithEvents panColor As CustomPanelControl.CustomPanel
+    Friend WithEvents radNone As System.Windows.Forms.RadioButton
+    Friend WithEvents butOkColor As WindowsControlLibrary1.RoundButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents radOrange As System.Windows.Forms.RadioButton
+    Friend WithEvents radPurple As System.Windows.Forms.RadioButton
+    Friend WithEvents radLightGreen As System.Windows.Forms.RadioButton
+    Friend WithEvents radRed As System.Windows.Forms.RadioButton
+    Friend WithEvents radBlue As System.Windows.Forms.RadioButton
+    Friend WithEvents butColorOk As WindowsControlLibrary1.RoundButton
+
+End Class

@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents butAnalyze As WindowsControlLibrary1.RoundButton
+    Friend WithEvents lCarryAnal As System.Windows.Forms.Label
+    Friend WithEvents lOfflineAnal As System.Windows.Forms.Label
+    Friend WithEvents lTotalAnal As System.Windows.Forms.Label
+    Friend WithEvents panAnalysis As System.Windows.Forms.Panel
+    Friend WithEvents panProfile As System.Windows.Forms.Panel
+    Friend WithEvents panClubImpact As System.Windows.Forms.Panel
+    Friend WithEvents picAnalysis As System.Windows.Forms.PictureBox
+    Friend WithEvents picClubImpact As System.Windows.Forms.PictureBox
+    Friend WithEvents Impact1 As cImpact.Impact
+    Friend WithEvents SideView As cSideView.cSideView1
+    Friend WithEvents Analysis As cAnalysis.cAnalysis
+    Friend WithEvents ldistMeasurent As System.Windows.Forms.Label
+    Friend WithEvents lSpeedMeasurent As System.Windows.Forms.Label
+    Friend WithEvents llItem As ZBobb.AlphaBlendTextBox
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DeleteShot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panCalibration As CustomPanelControl.CustomPanel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents lDescAngle As System.Windows.Forms.Label
+    Friend WithEvents lScoreAnal As System.Windows.Forms.Label
+    Friend WithEvents butCalibrate As WindowsControlLibrary1.RoundButton
+    Friend WithEvents butCancelCalibrate As WindowsControlLibrary1.RoundButton
+    Friend WithEvents panVprocess As System.Windows.Forms.Panel
+    Friend WithEvents lCalibrationComplete As System.Windows.Forms.Label
+    Friend WithEvents ShotMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents DelShot As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lShotCnt As System.Windows.Forms.Label
+    Friend WithEvents lShotMaxCnt As System.Windows.Forms.Label
+    Friend WithEvents lNav As System.Windows.Forms.Label
+    Friend WithEvents lShotHistExpand As System.Windows.Forms.Label
+    Friend WithEvents lReset As System.Windows.Forms.Label
+    Friend WithEvents lClearPlots As System.Windows.Forms.Label
+    Friend WithEvents panGrdShot As System.Windows.Forms.Panel
+    Friend WithEvents radFuchsia As System.Windows.Forms.RadioButton
+    Friend WithEvents radPink As System.Windows.Forms.RadioButton
+    Friend WithEvents radGold As System.Windows.Forms.RadioButton
+    Friend WithEvents radTeal As System.Windows.Forms.RadioButton
+    Friend WithEvents radBrown As System.Windows.Forms.RadioButton
+    Friend WithEvents radYellow As System.Windows.Forms.RadioButton
+    Friend WithEvents radDarkGreen As System.Windows.Forms.RadioButton
+    Friend WithEvents radGrey As System.Windows.Forms.RadioButton
+    Friend WithEvents lExportExcel As System.Windows.Forms.Label
+    Friend WithEvents lUpdateCompany As System.Windows.Forms.Label
+    Friend WithEvents lExportTxt As System.Windows.Forms.Label
+    Friend WithEvents panHelp As CustomPanelControl.CustomPanel
+    Friend WithEvents lFirmware As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents lUserGuide As System.Windows.Forms.Label
+    Friend WithEvents lFirm As System.Windows.Forms.Label
+    Friend WithEvents panFirmWarningMsg As CustomPanelControl.CustomPanel
+End Class

@@ -1,0 +1,91 @@
+Imports System.Drawing.Imaging
+Imports System.Drawing.Drawing2D
+Imports System.Data.OleDb
+Imports vBFM_Dial.ZeroDial
+
+Public Class frmReports
+
+    Private fmain As vFit.Form1
+
+    ''' <summary>
+    ''' Call this before the form closes: FormClosing uses fmain, which only this method sets.
+    ''' </summary>
+    Public Sub SetRef(ByRef fm As vFit.Form1)
+        fmain = fm
+        CReports1.SetRef(fmain)
+        Try 
+            Dim cm As OleDbCommand
+            Dim cn As OleDbConnection
+            Dim r As OleDbDataReader
+            cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fmain.CurrDatabase & "; Persist Security Info=False; Password=<DB_PASSWORD>;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=<DB_PASSWORD>")
+
+            cm = New OleDbCommand("SELECT * FROM Company", cn)
+
+            With cm
+                .Connection.Open()
+                r = .ExecuteReader(CommandBehavior.Default)
+                ' Every Company row is read, so with several rows the last one wins; with none,
+                ' the company fields keep their previous values.
+                Do While r.Read
+                    CReports1.Company__Name = r("CompanyName")
+                    CReports1.Company_Address = r("Address")
+                    CReports1.Company_City = r("City")
+                    CReports1.Company_State = r("State")
+                    CReports1.Company_Zip = r("Zip")
+                    CReports1.Company_Phone = r("Phone")
+                    CReports1.Company_Fax = r("Fax")
+                    CReports1.Company_Email = r("Email")
+                    CReports1.Company_Contact = r("Contact")
+                    ' The logo is loaded only when LogoPath is not null, not blank, and Dir finds
+                    ' the file; otherwise CompanyLogo is left unchanged.
+                    If (Not r.IsDBNull(r.GetOrdinal("LogoPath"))) Then
+                        If Len(Trim(r("LogoPath"))) > 0 Then
+                            If Len(Dir(r("LogoPath"))) > 0 Then
+                                CReports1.CompanyLogo = Image.FromFile(r("LogoPath"))
+                            End If
+                        End If
+                    End If
+                Loop
+                r.Close()
+                cn.Close()
+            End With
+
+            CReports1.CustomerName = fmain.uName
+            CReports1.Session_Activity = fmain.lActivity.Text
+            CReports1.Session_Item = fmain.llItem.Text
+
+            CReports1.showJapanese = IIf(fmain.CurrLanguage = "Japanese", True, False)
+
+            CReports1.gridShot = fmain.grdShot
+            CReports1.grdAnal = fmain.Analysis.grdAnal
+
+            CReports1.SideAngleLastShot = fmain.txtSideAngle.Text
+            CReports1.SideSpinLastShot = fmain.txtSideSpin.Text
+            CReports1.SpeedNbrLastShot = fmain.txtBallSpeed.Text
+            CReports1.SpeedUnit = fmain.lSpeedMeasurent.Text
+
+            ' Distance is always set to yards here, whatever unit the main form shows.
+            CReports1.SetDistanceMeasurement = cReports.cReports.Distance_Unit_Measurement.Yards
+
+            CReports1.SpinLastShot = fmain.txtBackSpin.Text
+            CReports1.OfflineLastShot = fmain.lOffline.Text
+            CReports1.LaunchLastShot = fmain.DialLaunchAngle.DialValue
+            CReports1.TotalLastShot = fmain.lTotalDist.Text
+            CReports1.CarryLastShot = fmain.lCarry.Text
+        Catch ex As Exception
+            MsgBox("Error: SetRef Reports: " & vbNewLine & vbNewLine & ex.Message)
+        End Try
+    End Sub
+
+    Private Sub butOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' This runs on every close, not only from butOk, so the main window is always re-enabled.
+    ''' </summary>
+    Private Sub frmReports_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        fmain.Enabled = True
+    End Sub
+
+End Class
