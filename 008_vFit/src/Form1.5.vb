@@ -1,7 +1,7 @@
 Option Explicit On
 
 Imports System.Runtime.InteropServices
-Imports System.Data.OleDb
+Imports Jet.OleDb
 
 Imports vBFM_Dial
 Imports System.IO
