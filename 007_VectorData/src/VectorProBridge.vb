@@ -217,7 +217,7 @@ Friend Class VectorProBridge
    ' Show vpMsg window to display review VP messages
    Dim f As frmMsg ' messages from VectorPro process
    ' ini file access
-   Dim ini As New cFileIni
+   Dim ini As New cFileIni.cFileIni
 
    Public Sub VectorProAction(ByVal Command As Cmd, Optional ByVal Param1 As Integer = 0, Optional ByVal Param2 As Integer = 0, Optional ByVal LoadPathFile As String = "")
       VectorProMem.cmd = Command

@@ -216,7 +216,7 @@ Public Class vData
 
     Private MinBallSpeedFPS As Double = 0 ' Min ball speed limit
     Private MinLaunchAngle As Double = 0 ' Min launch angle
-    Private INIReader As New cFileIni
+    Private INIReader As New cFileIni.cFileIni
 
     Private CommonFilesFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonProgramFiles)
     Private vectorINI As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\Bratetec\vpProcess\vpProcess.ini"
