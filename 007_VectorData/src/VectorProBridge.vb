@@ -202,6 +202,7 @@ Friend Class VectorProBridge
    Private ShotNumLast As Integer = 0
    Private UpdateNumLast As Integer = 0
    Private ImageNumLast As Integer = 0
+   Private OpsLast As Integer = 0
 
    ''' <summary>
    ''' New replaces this with the id registered for "vpMsg".
@@ -259,6 +260,7 @@ Friend Class VectorProBridge
       ShotNumLast = VectorProMem.ShotNum
       UpdateNumLast = VectorProMem.UpdateNum
       ImageNumLast = VectorProMem.ImageNum
+      OpsLast = VectorProMem.ops
       '
       ' start monitoring it
       '
@@ -306,6 +308,17 @@ Friend Class VectorProBridge
          f.Show()
       End If
 
+   End Sub
+
+
+   ' The poll: re-reads the shared memory and passes on the engine's status when it changed
+   ' or a shot (ShotNum) or its re-analysis (UpdateNum) moved on.
+   Private Sub tmrData_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrData.Tick
+      UpdateDataFromvpProcess()
+      If VectorProMem.ops <> OpsLast Or VectorProMem.ShotNum <> ShotNumLast Or VectorProMem.UpdateNum <> UpdateNumLast Then
+         OpsLast = VectorProMem.ops
+         Status_Update_Msg(VectorProMem.ops)
+      End If
    End Sub
 
 

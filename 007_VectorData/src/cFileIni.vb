@@ -25,7 +25,7 @@ Namespace Global.cFileIni
                 Dim SectionEnd As Integer
                 Dim KeyLine As Integer = FindKey(Lines.ToArray(), Section, Key, SectionEnd)
                 If KeyLine >= 0 Then
-                    Lines(KeyLine) = Key & "=" & Value
+                    Lines(KeyLine) = Left(Lines(KeyLine), InStr(Lines(KeyLine), "=")) & Value
                 ElseIf SectionEnd >= 0 Then
                     Lines.Insert(SectionEnd, Key & "=" & Value)
                 Else

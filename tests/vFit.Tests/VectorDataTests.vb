@@ -1,0 +1,117 @@
+Imports Xunit
+Imports System.IO
+Imports System.Reflection
+Imports VectorData
+
+Public Class VectorDataTests
+    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+    Private ReadOnly Got As New List(Of String)
+
+    ' Begins behind the licence check, as this test's own call: sets vData's private SecurityPassed and its
+    ' engine process, maps the memory and starts the stand-in engine (shots are given on its stdin).
+    Private Function StartEngine(ByVal v As vData, ByVal Passed As Boolean) As Process
+        GetType(vData).GetField("SecurityPassed", Hidden).SetValue(v, Passed)
+        AddHandler v.StatusUpdate, Sub(msg, TwoClick) Got.Add(msg & If(TwoClick, " TwoClick", ""))
+        v.StartFileMapping(5414900)
+        Dim engine As Process = Process.Start(New ProcessStartInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "vpProcess.exe")) With {.UseShellExecute = False, .RedirectStandardInput = True})
+        GetType(vData).GetField("p", Hidden).SetValue(v, engine)
+        Return engine
+    End Function
+
+    Private Sub StopEngine(ByVal v As vData, ByVal engine As Process)
+        v.Engine_ShutDown()
+        If Not engine.WaitForExit(5000) Then engine.Kill()
+        v.VectorDataActive = False
+    End Sub
+
+    ' pumps the messages (the data poll's timer) until Done or 10 s
+    Private Sub PumpUntil(ByVal Done As Func(Of Boolean))
+        Dim Limit As Date = Now.AddSeconds(10)
+        Do Until Done() Or Now > Limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    <Fact>
+    Public Sub ShotArrivesAsTeeOffThenAnalysisAndBelowMinBallSpeedAs302()
+        Dim ini As New cFileIni.cFileIni
+        Dim Folder As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Bratetec"
+        Dim vectorProINI As String = Folder & "\VectorPro\VectorPro.ini"
+        Dim HadFolder As Boolean = Directory.Exists(Folder)
+        Dim Saved() As Byte = If(File.Exists(vectorProINI), File.ReadAllBytes(vectorProINI), Nothing)
+        Directory.CreateDirectory(Folder & "\VectorPro")
+        ini.WriteIniKeyValue(vectorProINI, "Setup", "MinBallSpeed", "100")
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "Temperature", "70")
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "Humidity", "50")
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "Barometer", "29.92")
+        Dim v As New vData
+        Dim engine As Process = StartEngine(v, True)
+        Try
+            engine.StandardInput.WriteLine("220 12 2800 -300 1.5")
+            PumpUntil(Function() Got.Contains("303") Or Got.Contains("302"))
+            Got.Remove("305")
+            Assert.Equal(New String() {"301", "303"}, Got.ToArray())
+            Assert.Equal("220.0", v.BallSpeedFPS)
+            Dim Carry As Double = Val(v.FlightCarryDRyds)
+            Assert.InRange(Carry, 180, 300)
+            Assert.InRange(Val(v.ClubSpeedFPS), 120, 200)
+
+            ' under the INI's MinBallSpeed: 302, and the last accepted shot's flight stays
+            Got.Clear()
+            engine.StandardInput.WriteLine("90 12 2800 -300 1.5")
+            PumpUntil(Function() Got.Contains("303") Or Got.Contains("302"))
+            Assert.Equal(New String() {"301", "302"}, Got.ToArray())
+            Assert.Equal("90.0", v.BallSpeedFPS)
+            Assert.Equal(Carry, Val(v.FlightCarryDRyds))
+        Finally
+            StopEngine(v, engine)
+            If Saved IsNot Nothing Then File.WriteAllBytes(vectorProINI, Saved) Else File.Delete(vectorProINI)
+            If Not HadFolder Then Directory.Delete(Folder, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NothingIsRaisedWithoutSecurityAndCommandsBringTheirStatus()
+        Dim v As New vData
+        Dim engine As Process = StartEngine(v, False)
+        Try
+            engine.StandardInput.WriteLine("220 12 2800 -300 1.5")
+            PumpUntil(Function() v.vp_Status = 303)
+            Assert.Equal(303, v.vp_Status)
+            Assert.Empty(Got)
+
+            GetType(vData).GetField("SecurityPassed", Hidden).SetValue(v, True)
+            v.Engine_Calibrate()
+            PumpUntil(Function() Got.Contains("402"))
+            Assert.Equal(New String() {"402"}, Got.ToArray())
+
+            ' CLICK re-analyses the last shot: UpdateNum moves on, 303 comes as TwoClick
+            v.VectorProAction(vData.vpCmd.VP_CMD_CLICK, 0, 0, "")
+            PumpUntil(Function() Got.Count > 1)
+            Assert.Equal(New String() {"402", "303 TwoClick"}, Got.ToArray())
+        Finally
+            StopEngine(v, engine)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub IniReadsGiveDefaultWhenMissingAndWritesAddOrReplace()
+        Dim ini As New cFileIni.cFileIni
+        Dim f As String = Path.Combine(Path.GetTempPath(), "vdata-" & Guid.NewGuid().ToString() & ".ini")
+        Try
+            Assert.Equal("none", ini.GetIniKeyValue(f, "Setup", "Language", "none"))
+            Assert.True(ini.WriteIniKeyValue(f, "Setup", "Language", "English"))
+            Assert.True(ini.WriteIniKeyValue(f, "Setup", "Handed", "Left-handed"))
+            Assert.True(ini.WriteIniKeyValue(f, "Weather", "Units", "Metric"))
+            Assert.True(ini.WriteIniKeyValue(f, "setup", "LANGUAGE", "Japanese"))
+            Assert.Equal(New String() {"[Setup]", "Language=Japanese", "Handed=Left-handed", "[Weather]", "Units=Metric"}, File.ReadAllLines(f))
+            Assert.Equal("Japanese", ini.GetIniKeyValue(f, "SETUP", "language", "none"))
+            Assert.Equal("Metric", ini.GetIniKeyValue(f, "Weather", "Units", "none"))
+            Assert.Equal("none", ini.GetIniKeyValue(f, "Weather", "Language", "none"))
+            Assert.False(ini.WriteIniKeyValue(Path.Combine(f, "under-a-file.ini"), "Setup", "Language", "English"))
+        Finally
+            File.Delete(f)
+        End Try
+    End Sub
+End Class
