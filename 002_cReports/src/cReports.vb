@@ -92,7 +92,7 @@ Public Class cReports
         lCustomer.Text = "Customer: " & CustomerName & vbNewLine & "Activity: " & Session_Activity & "   Item: " & Session_Item
         lLastShot.Text = "Ball speed: " & SpeedNbrLastShot & " " & SpeedUnit & "   Launch: " & LaunchLastShot & " deg   Spin: " & SpinLastShot _
             & " rpm   Side spin: " & SideSpinLastShot & " rpm   Side angle: " & SideAngleLastShot & " deg" & vbNewLine _
-            & "Carry: " & CarryLastShot & dist & "   Total: " & TotalLastShot & dist & "   Offline: " & OfflineLastShot & dist
+            & "Carry: " & CarryLastShot & dist & "   Total: " & TotalLastShot & dist & "   Offline: " & OfflineLastShot
         CopyGrid(gridShot, grdShotCopy)
         CopyGrid(grdAnal, grdAnalCopy)
         lComment.Text = IIf(withComment, Comment, "")
