@@ -1,7 +1,7 @@
 ' Stand-in for C1.Win.C1FlexGrid.C1FlexGrid (a commercial grid control that can't be had): a small working grid.
 ' Cells hold values by row and column (index or name); row 0 is the header row with the captions. It paints
 ' cells with their styles, scrolls rows that don't fit, selects the row under a click, keeps Subtotal node rows
-' above groups of rows, and saves as tab-separated text or as a spreadsheet.
+' above groups of rows, and saves as tab-separated text or as an Excel workbook.
 Imports System.ComponentModel
 Imports System.Text.RegularExpressions
 
@@ -194,9 +194,10 @@ Public Class C1FlexGrid
 
     ''' <summary>
     ''' Consecutive data rows with equal values in columns groupFrom to groupTo form a group. Each group gets one node
-    ''' row above it (the one already there is kept, with its cells and Collapsed), whose cell in Tree.Column holds
-    ''' caption with {0} the group's value and whose cell in column totalOn holds the average or the (sample) standard
-    ''' deviation of that column over the group's data rows. Node rows are never counted in.
+    ''' row above it (the node right above it is kept, with its cells and Collapsed; other node rows go), whose cell in
+    ''' Tree.Column holds caption with {0} the group's value and whose cell in column totalOn holds the average or the
+    ''' (sample) standard deviation of that column over the group's data rows. Node rows are never counted in. There is
+    ''' one level of nodes: level is accepted.
     ''' </summary>
     Public Sub Subtotal(ByVal aggregate As AggregateEnum, ByVal level As Integer, ByVal groupFrom As Integer, ByVal groupTo As Integer, ByVal totalOn As Integer, ByVal caption As String)
         Dim result As New List(Of Row) From {Rows(0)}
@@ -205,7 +206,7 @@ Public Class C1FlexGrid
         Dim key As String = Nothing
         For Each r As Row In Rows.List.Skip(1)
             If r.IsNode Then
-                If waiting Is Nothing Then waiting = r
+                waiting = r
                 Continue For
             End If
             Dim k As String = String.Join(vbTab, Enumerable.Range(groupFrom, groupTo - groupFrom + 1).Select(Function(c) CStr(Cell(r, Cols(c)))))
@@ -236,7 +237,28 @@ Public Class C1FlexGrid
 
     ''' <summary>Tab-separated text, one line per row; line breaks inside a cell become spaces.</summary>
     Public Sub SaveGrid(ByVal fileName As String, ByVal format As FileFormatEnum, ByVal flags As FileFlags)
-        IO.File.WriteAllText(fileName, String.Join("", Table(flags).Select(Function(line) String.Join(vbTab, line.Select(Function(v) Regex.Replace(CStr(v), "\r?\n", " "))) & vbCrLf)))
+        IO.File.WriteAllText(fileName, String.Join("", Table(flags).Select(Function(line) String.Join(vbTab, line.Select(Function(v) Regex.Replace(Convert.ToString(v), "\r?\n", " "))) & vbCrLf)))
+    End Sub
+
+    ''' <summary>A real Excel workbook (.xls, written by NPOI) with one sheet of the cells; numbers stay numbers.</summary>
+    Public Sub SaveExcel(ByVal fileName As String, ByVal sheetName As String, ByVal flags As FileFlags)
+        Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook()
+        Dim sheet As NPOI.SS.UserModel.ISheet = book.CreateSheet(sheetName)
+        Dim y As Integer = 0
+        For Each line As Object() In Table(flags)
+            Dim cells As NPOI.SS.UserModel.IRow = sheet.CreateRow(y)
+            y += 1
+            For x As Integer = 0 To line.Length - 1
+                If IsNumeric(line(x)) AndAlso Not TypeOf line(x) Is String Then
+                    cells.CreateCell(x).SetCellValue(CDbl(line(x)))
+                ElseIf line(x) IsNot Nothing Then
+                    cells.CreateCell(x).SetCellValue(CStr(line(x)).Replace(vbCr, ""))
+                End If
+            Next
+        Next
+        Using file As New IO.FileStream(fileName, IO.FileMode.Create)
+            book.Write(file)
+        End Using
     End Sub
 
     ''' <summary>The cells to save: every row and column, less the header row and fixed columns unless flags include them.</summary>
@@ -282,7 +304,7 @@ Public Class C1FlexGrid
         Dim y As Integer = 0
         For Each r As Integer In {0}.Concat(ShownRows().Skip(vs.Value))
             If r >= Rows.Count OrElse y >= ClientSize.Height Then Exit For
-            result.Add(New Rectangle(0, y, r, Rows(r).Height))
+            result.Add(New Rectangle(r, y, 0, Rows(r).Height))
             y += Rows(r).Height
         Next
         Return result
@@ -332,9 +354,10 @@ Public Class C1FlexGrid
                 Dim own As CellStyle = Nothing
                 r.Style.TryGetValue(c, own)
                 Dim kind As CellStyle = If(line.X = 0 OrElse c.Index < Cols.Fixed, mStyles.Find("Fixed"), If(r.IsNode, mStyles.Find("Subtotal"), Nothing))
-                Dim chain() As CellStyle = If(selected, {mStyles.Find("Highlight"), own, kind, normal}, {own, kind, normal})
-                Dim back As Color = Pick(chain, Function(s) s.BackColor, If(selected, SystemColors.Highlight, BackColor))
-                Dim fore As Color = Pick(chain, Function(s) s.ForeColor, If(selected, SystemColors.HighlightText, ForeColor))
+                Dim chain() As CellStyle = {own, kind, normal}
+                Dim marked() As CellStyle = {mStyles.Find("Highlight")}
+                Dim back As Color = If(selected, Pick(marked, Function(s) s.BackColor, SystemColors.Highlight), Pick(chain, Function(s) s.BackColor, BackColor))
+                Dim fore As Color = If(selected, Pick(marked, Function(s) s.ForeColor, SystemColors.HighlightText), Pick(chain, Function(s) s.ForeColor, ForeColor))
                 Using b As New SolidBrush(back)
                     e.Graphics.FillRectangle(b, box)
                 End Using

@@ -192,7 +192,7 @@ Public Class Row
 
     Public Property Height As Integer
         Get
-            Return If(mHeight < 0, Grid.Font.Height + 6, mHeight)
+            Return If(mHeight < 0, Grid.Font.Height + 4, mHeight)
         End Get
         Set(ByVal value As Integer)
             mHeight = value
