@@ -42,7 +42,7 @@ Partial Public Class Form1
 
     '----- IMPACT VARIABLES -------------------------------------------------------------------------------------
     Public VectorProINI As String = Application.StartupPath & "\vFit.ini"
-    Dim appPath As String = Application.StartupPath
+    Friend appPath As String = Application.StartupPath
     Dim twoClickFlag As Boolean = False
     Dim demoFlag As Boolean = False
     Dim DoAnalysisFlag As Boolean = False
@@ -50,7 +50,7 @@ Partial Public Class Form1
     ''' VB runs field initializers in declaration order. INI and vpProcessPath must stay above the
     ''' fields that call INI.GetIniKeyValue, or those calls run on Nothing.
     ''' </summary>
-    Dim INI As New cFileIni.cFileIni
+    Friend INI As New cFileIni.cFileIni
     Public inProcess As Boolean = False
 
     ''' <summary>
@@ -60,13 +60,13 @@ Partial Public Class Form1
     Public ScoreType As String = ""
     Public ViewingSavedSession As Boolean = False
     '----- C1FlexGrid default locations 
-    Dim distUnit As String = ""
-    Dim speedUnit As String = ""
-    Dim CurrDatabase As String = "\v.mdb"
-    Dim CurrLanguage As String = INI.GetIniKeyValue(vpProcessPath & "\vpProcess.ini", "Setup", "Language", "")
-    Dim Hand As String = INI.GetIniKeyValue(vpProcessPath & "\" & vpINIFile, "Setup", "Handed", "Right-handed")
+    Friend distUnit As String = ""
+    Friend speedUnit As String = ""
+    Friend CurrDatabase As String = "\v.mdb"
+    Friend CurrLanguage As String = INI.GetIniKeyValue(vpProcessPath & "\vpProcess.ini", "Setup", "Language", "")
+    Friend Hand As String = INI.GetIniKeyValue(vpProcessPath & "\" & vpINIFile, "Setup", "Handed", "Right-handed")
     Friend WithEvents TmrVectorConnected As New System.Windows.Forms.Timer
-    Private loadingDataFlag As Boolean = False
+    Friend loadingDataFlag As Boolean = False
     Dim grdClickRowFlag As Boolean = False
     Dim ZoomFlag As Boolean = False
     Dim ZoomFlagLoad As Boolean = False
@@ -78,7 +78,7 @@ Partial Public Class Form1
     Public CurrentView As Integer = 0
     Dim MouseRow As Integer = 0
 
-    Dim uNameID As Integer
+    Friend uNameID As Integer
 
     Public ShotAnalyzed As Boolean = False
     Dim resetDisplayFlag As Boolean = False
@@ -235,9 +235,9 @@ Partial Public Class Form1
         ' Only the exact text "Right-handed" selects right-handed; any other value, including a
         ' blank one, selects left-handed.
         If Hand = "Right-handed" Then
-            vd.Set_Hand(vData.Hand.Right_Handed)
+            vd.Set_Hand(vData.Hand.Right_Hand)
         Else
-            vd.Set_Hand(vData.Hand.Left_Handed)
+            vd.Set_Hand(vData.Hand.Left_Hand)
         End If
 
         Dim msg As String = INI.GetIniKeyValue(VectorProINI, "Calibrate", "Msg", "")
@@ -314,11 +314,6 @@ Partial Public Class Form1
     End Sub
 
     '-----Convert a value to another unit -----------------------------------------------------------------------------------------
-    Friend Enum UnitType
-        Distance = 0
-        Speed = 1
-    End Enum
-
     ''' <summary>
     ''' Converts between feet/fps and the display units in distUnit and speedUnit. By default the
     ''' input is in feet or fps; ReverseToFeet turns a display value back into feet or fps. A unit

@@ -99,7 +99,7 @@ Partial Public Class Form1
         ' Turns a grid row into a shot number by counting the rows with a positive shot value up
         ' to the selected row. If rows 1, 2 and 4 hold shots and SelRow is 4, the shot number is
         ' 3.
-        If CLng(grdShot.GetData(SelRow, "shot")) > 0 Then
+        If CLng(grdShot.GetData(CInt(SelRow), "shot")) > 0 Then
             For i = 1 To SelRow
                 If CLng(grdShot.GetData(i, "shot")) > 0 Then
                     cntShot += 1

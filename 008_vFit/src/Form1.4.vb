@@ -51,7 +51,7 @@ Partial Public Class Form1
                     End If
                     picBall.Image = GetPicImage(vpProcessPath & "\" & "vpComp.bmp")
 
-                Case vData.vData_CommandType.Calibration_Complete_Fail
+                Case vData.vpStatus.VP_CALIBRATE_ERROR
                     lCalibrationComplete.Text = "Calibration Failed"
                     ' Blocks this handler for one second, then hides the calibration message and
                     ' panel and re-enables the panels, menus and Analyze button.
@@ -66,7 +66,7 @@ Partial Public Class Form1
                     lOptions.Enabled = True
                     lHelp.Enabled = True
                     butAnalyze.Enabled = True
-                Case vData.vData_CommandType.Calibration_Complete_Pass
+                Case vData.vpStatus.VP_CALIBRATE_SUCCESS
                     lCalibrationComplete.Text = "Calibration Successful"
                     Thread.Sleep(1000)
                     lCalibrationComplete.Visible = False
@@ -93,10 +93,10 @@ Partial Public Class Form1
 
                     DialBackSpin.DialValue = .BallBackSpin
                     DialLaunchAngle.DialValue = Format(Val(.BallVerticalAngle), "0.0") & My.Resources.PracticeRange.Degree
-                    DialSideAngle.DialValue = Format(Math.Abs(.BallSideAngle), "0.0") & My.Resources.PracticeRange.Degree
+                    DialSideAngle.DialValue = Format(Math.Abs(Val(.BallSideAngle)), "0.0") & My.Resources.PracticeRange.Degree
                     DialSideAngle.Dial_SideAngleValue = Val(.BallSideAngle)
 
-                    DialSideSpin.DialValue = Math.Abs(.BallSideSpin)
+                    DialSideSpin.DialValue = Math.Abs(Val(.BallSideSpin))
                     DialSideSpin.Dial_SpinValue = Val(.BallSideSpin)
 
                     DialBallSpeed.DialValue = CInt(Convert(Val(.BallSpeedFPS), UnitType.Speed, False))

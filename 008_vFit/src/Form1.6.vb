@@ -207,6 +207,14 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Runs the analysis table from the ball fields, as vd_StatusUpdate does after a shot: the ball
+    ''' speed goes back to ft/s.
+    ''' </summary>
+    Friend Sub butAnalyze_button_Click() Handles butAnalyze.button_Click
+        Analysis.DoAnalysis(Convert(Val(txtBallSpeed.Text), UnitType.Speed, True), Val(txtLaunchAngle.Text), Val(txtBackSpin.Text), Val(txtSideSpin.Text), Val(txtSideAngle.Text))
+    End Sub
+
 
 #End Region
 
@@ -256,6 +264,15 @@ Partial Public Class Form1
             TmrVectorConnected.Enabled = True
 
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The designer leaves the window at Opacity 0; Form1_Load starts this timer, which fades the
+    ''' window in and then stops.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Me.Opacity += 0.25
+        If Me.Opacity >= 1 Then Timer1.Enabled = False
     End Sub
 
     Private Sub butColorOk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butColorOk.Load
@@ -334,7 +351,7 @@ Partial Public Class Form1
         ' Maps the click from control pixels to image pixels with integer division, because the
         ' picture is scaled to fit the box. For example, a click at X=100 in a 320-wide box over a
         ' 640-wide image sends 100*640\320 = 200.
-        vd.VectorProAction(VectorData.vData.vpCmd.ManualImpactMark, (e.X * picBall.Image.PhysicalDimension.Width) \ picBall.Width, (e.Y * picBall.Image.PhysicalDimension.Height) \ picBall.Height, "")
+        vd.VectorProAction(VectorData.vData.vpCmd.VP_CMD_CLICK, (e.X * picBall.Image.PhysicalDimension.Width) \ picBall.Width, (e.Y * picBall.Image.PhysicalDimension.Height) \ picBall.Height, "")
 
     End Sub
 

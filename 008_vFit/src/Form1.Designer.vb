@@ -421,7 +421,7 @@ Partial Class Form1
         Me.Impact1.LaunchAngle = ""
         Me.Impact1.Location = New System.Drawing.Point(12, 22)
         Me.Impact1.Name = "Impact1"
-        Me.Impact1.Show_Data = cImpact.Impact.ShowData.Pos
+        Me.Impact1.Show_Data = cImpact.Impact.ShowData.NumbersOnly
         Me.Impact1.Show_Japanese = False
         Me.Impact1.ShowText = False
         Me.Impact1.Size = New System.Drawing.Size(590, 283)
@@ -837,11 +837,11 @@ Partial Class Form1
         Me.panAnalysis.TabIndex = 224
         Me.panAnalysis.Tag = "12, 337"
         'Analysis
-        Me.Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.Yds
+        Me.Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.Carry
         Me.Analysis.Location = New System.Drawing.Point(9, 23)
         Me.Analysis.Margin = New System.Windows.Forms.Padding(4)
         Me.Analysis.Name = "Analysis"
-        Me.Analysis.Set_Distance_Type = cAnalysis.cAnalysis.DistanceType.Int
+        Me.Analysis.Set_Distance_Type = cAnalysis.cAnalysis.DistanceType.Yards
         Me.Analysis.Set_Speed_Unit = ""
         Me.Analysis.Size = New System.Drawing.Size(626, 275)
         Me.Analysis.TabIndex = 137
@@ -1241,7 +1241,7 @@ Partial Class Form1
         Me.Label9.Text = "Calibration is required for accurate data." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Please select menu Options and select Calibrate."
         'SideView
         Me.SideView.BottomBuffer = 275
-        Me.SideView.CurrentView = cSideView.cSideView1.Current_View.Profile
+        Me.SideView.CurrentView = cSideView.cSideView1.Current_View.SideView
         Me.SideView.Flight_Total_Steps = 0
         Me.SideView.Hand_Orintation = cSideView.cSideView1.Hand_Type.Right
         Me.SideView.Location = New System.Drawing.Point(0, 0)
@@ -1280,7 +1280,7 @@ Partial Class Form1
         Me.DialDescAngle.Dial_Value_Position_Left = 52
         Me.DialDescAngle.Dial_Value_Position_Top = 26
         Me.DialDescAngle.Dial_Value_Position_Width = 72
-        Me.DialDescAngle.DialImage = vBFM_Dial.Dial.Dials.DescAngle
+        Me.DialDescAngle.DialImage = vBFM_Dial.Dial.Dials.DescendingAngle
         Me.DialDescAngle.DialValue = "33.5"
         Me.DialDescAngle.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DialDescAngle.Location = New System.Drawing.Point(505, 686)

@@ -109,6 +109,7 @@ Partial Public Class Form1
     Private Wether As Weather
     Private DoReportDef As Integer
     Private ShowUIDef As Integer
+    Private Error_Reporting_Key As String
     Friend frmRpt As frmReports
 #End Region
 

@@ -203,13 +203,13 @@ Public Class frmOption
             ' The default hand is always saved, but the current data's hand changes only when the
             ' customer label contains "Select".
             If InStr(fMain.lCustName.Text, "Select") > 0 Then
-                fMain.vd.Set_Hand(VectorData.vData.Hand.Right)
+                fMain.vd.Set_Hand(VectorData.vData.Hand.Right_Hand)
                 fMain.Hand = fMain.Default_Hand
             End If
         Else
             fMain.Default_Hand = "Left-handed"
             If InStr(fMain.lCustName.Text, "Select") > 0 Then
-                fMain.vd.Set_Hand(VectorData.vData.Hand.Left)
+                fMain.vd.Set_Hand(VectorData.vData.Hand.Left_Hand)
                 fMain.Hand = fMain.Default_Hand
             End If
         End If
@@ -219,7 +219,7 @@ Public Class frmOption
             st.WriteIniKeyValue(vectorProINI, "Analysis", "Type", "Carry")
         End If
         If radTotal.Checked Then
-            fMain.Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.Total
+            fMain.Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.TotalDistance
             st.WriteIniKeyValue(vectorProINI, "Analysis", "Type", "Total")
         End If
         If radRoll.Checked Then

@@ -34,9 +34,9 @@ Public Class frmUser
     Private Sub setHandIni(ByVal hand As String)
         fMain.Hand = hand
         If hand = "Right-handed" Then
-            fMain.vd.Set_Hand(VectorData.vData.Hand.RightHand)
+            fMain.vd.Set_Hand(VectorData.vData.Hand.Right_Hand)
         Else
-            fMain.vd.Set_Hand(VectorData.vData.Hand.LeftHand)
+            fMain.vd.Set_Hand(VectorData.vData.Hand.Left_Hand)
         End If
     End Sub
     '------------------
