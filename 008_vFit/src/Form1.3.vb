@@ -299,8 +299,9 @@ L0:
                 vd = Nothing
             End If
         End If
-        ' Closes every open form and ends the message loop.
-        System.Windows.Forms.Application.Exit()
+        ' Closes every open form and ends the message loop. When the close comes from Application.Exit
+        ' (Exit, the close button) that is under way already: calling it again from here would start over.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then System.Windows.Forms.Application.Exit()
     End Sub
     Private Sub InitVectorData()
         Try

@@ -379,6 +379,19 @@ Partial Public Class Form1
         DrawLines()
     End Sub
 
+    ''' <summary>
+    ''' Plots on the side view, through bf, each grid row whose Plot cell holds a colour, in the colour that
+    ''' grdShot_CellChanged fills the cell with, in the current view (CurrentView 0 side profile, else top view).
+    ''' </summary>
+    Friend Sub DrawLines()
+        For i As Integer = 1 To grdShot.Rows.Count - 1
+            Dim PlotStyle As C1.Win.C1FlexGrid.CellStyle = grdShot.GetCellStyle(i, 3)
+            If grdShot.GetData(i, 3) <> "None" And PlotStyle IsNot Nothing Then
+                bf.FlyBall(Convert(Val(grdShot.GetData(i, "BallSpeed")), UnitType.Speed, True), Val(grdShot.GetData(i, "LaunchAngle")), Val(grdShot.GetData(i, "BackSpin")), Val(grdShot.GetData(i, "SideSpin")), Val(grdShot.GetData(i, "SideAngle")), PlotStyle.BackColor, CurrentView)
+            End If
+        Next
+    End Sub
+
     Private Sub lExportExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lExportExcel.Click
         Try
             ' Writes to a fixed file in the startup folder, overwriting the previous export. The
