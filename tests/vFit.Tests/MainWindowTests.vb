@@ -6,21 +6,9 @@ Public Class MainWindowTests
     ' in a message box, which the test answers as a user would.
     <Fact>
     Public Sub MainWindowOpensWithItsIni()
-        Dim main As New Global.vFit.Form1
-        Dim boxes As New List(Of Form)
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms
-                                        If f.Modal And Not boxes.Contains(f) Then boxes.Add(f)
-                                    Next
-                                    boxes.ForEach(Sub(box) box.Close())
-                                End Sub
-        answer.Start()
-        main.Show()
-        answer.Stop()
-        Assert.Equal(1, boxes.Count)
-        ' Mono leaves the box undisposed; its finalizer would reach for the main window later.
-        boxes.ForEach(Sub(box) box.Dispose())
+        Dim Boxes As Integer
+        Dim main As Global.vFit.Form1 = OpenMain(Boxes)
+        Assert.Equal(1, Boxes)
 
         ' [Setup] units reach the labels and dials; the grid keeps only its header, captions broken at spaces.
         Assert.Equal("Yards", main.Controls.Find("ldistMeasurent", True)(0).Text)
@@ -40,7 +28,6 @@ Public Class MainWindowTests
             Application.DoEvents()
         End While
         Assert.Equal(1.0, main.Opacity)
-        CType(main.GetType().GetProperty("TmrVectorConnected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main), Timer).Stop()
-        main.Dispose()
+        CloseMain(main)
     End Sub
 End Class

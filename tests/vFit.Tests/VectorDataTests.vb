@@ -4,34 +4,12 @@ Imports System.Reflection
 Imports VectorData
 
 Public Class VectorDataTests
-    Private Const Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
     Private ReadOnly Got As New List(Of String)
 
-    ' Begins behind the licence check, as this test's own call: sets vData's private SecurityPassed and its
-    ' engine process, maps the memory and starts the stand-in engine (shots are given on its stdin).
     Private Function StartEngine(ByVal v As vData, ByVal Passed As Boolean) As Process
-        GetType(vData).GetField("SecurityPassed", Hidden).SetValue(v, Passed)
         AddHandler v.StatusUpdate, Sub(msg, TwoClick) Got.Add(msg & If(TwoClick, " TwoClick", ""))
-        v.StartFileMapping(5414900)
-        Dim engine As Process = Process.Start(New ProcessStartInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "vpProcess.exe")) With {.UseShellExecute = False, .RedirectStandardInput = True})
-        GetType(vData).GetField("p", Hidden).SetValue(v, engine)
-        Return engine
+        Return Harness.StartEngine(v, Passed)
     End Function
-
-    Private Sub StopEngine(ByVal v As vData, ByVal engine As Process)
-        v.Engine_ShutDown()
-        If Not engine.WaitForExit(5000) Then engine.Kill()
-        v.VectorDataActive = False
-    End Sub
-
-    ' pumps the messages (the data poll's timer) until Done or 10 s
-    Private Sub PumpUntil(ByVal Done As Func(Of Boolean))
-        Dim Limit As Date = Now.AddSeconds(10)
-        Do Until Done() Or Now > Limit
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
 
     <Fact>
     Public Sub ShotArrivesAsTeeOffThenAnalysisAndBelowMinBallSpeedAs302()
