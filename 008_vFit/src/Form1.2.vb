@@ -413,6 +413,10 @@ Partial Public Class Form1
                 Sel = RGB_Color(190, 190, 190, 255)
             End If
 
+            ' The cell is filled with the colour through a style named after it, which DrawLines plots in.
+            Dim PlotStyle As CellStyle = grdShot.Styles.Add(CStr(Selected))
+            PlotStyle.BackColor = Sel
+            grdShot.SetCellStyle(e.Row, e.Col, PlotStyle)
         End If
 
     End Sub

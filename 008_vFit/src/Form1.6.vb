@@ -503,4 +503,96 @@ Partial Public Class Form1
 
 #End Region
 
+    ''' <summary>
+    ''' The colour chosen on the colour panel (a name of ColorsList, or "None"), which butColorOk writes into the
+    ''' Plot cell of the row the panel was opened for (MouseRow).
+    ''' </summary>
+    Dim PlotColor As String = "None"
+
+    Private Sub grdShot_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdShot.Click
+        grdShotClick(grdShot.Row)
+    End Sub
+
+    ''' <summary>
+    ''' A press on the Plot cell (column 3) of a shot row opens the colour panel for that row.
+    ''' </summary>
+    Private Sub grdShot_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles grdShot.MouseDown
+        If e.Button = MouseButtons.Left And grdShot.MouseCol = 3 And grdShot.MouseRow > 0 Then
+            If Val(grdShot.GetData(grdShot.MouseRow, "Shot")) > 0 Then
+                MouseRow = grdShot.MouseRow
+                panColor.Visible = True
+                panColor.BringToFront()
+            End If
+        End If
+    End Sub
+
+    Private Sub radColor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radNone.CheckedChanged, radBlue.CheckedChanged, radDarkGreen.CheckedChanged, radRed.CheckedChanged, radPurple.CheckedChanged, radOrange.CheckedChanged, radYellow.CheckedChanged, radLightGreen.CheckedChanged, radTeal.CheckedChanged, radGold.CheckedChanged, radPink.CheckedChanged, radFuchsia.CheckedChanged, radBrown.CheckedChanged, radGrey.CheckedChanged
+        If sender.Checked Then
+            ' The names grdShot_CellChanged knows: radBlue gives "Blue", radNone "None".
+            Select Case sender.Name
+                Case "radDarkGreen"
+                    PlotColor = "DGreen"
+                Case "radLightGreen"
+                    PlotColor = "LGreen"
+                Case Else
+                    PlotColor = Mid(sender.Name, 4)
+            End Select
+        End If
+    End Sub
+
+    Private Sub butColorOk_button_Click() Handles butColorOk.button_Click
+        ' Setting the cell colours it (grdShot_CellChanged); the plots are drawn again with it.
+        grdShot.SetData(MouseRow, 3, PlotColor)
+        panColor.Visible = False
+        SideView.Clear_Tracers()
+        Application.DoEvents()
+        DrawLines()
+    End Sub
+
+    ''' <summary>
+    ''' Delete Shot (the grid's menu): the selected shot leaves the grid, the session's memory (sShotData), the plot
+    ''' and the database; the averages and the plots are worked out again.
+    ''' </summary>
+    Private Sub DelShot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DelShot.Click
+        Dim sel As Integer = grdShot.Row
+        If sel < 1 Or sel >= grdShot.Rows.Count Then Exit Sub
+        If Val(grdShot.GetData(sel, "Shot")) <= 0 Then Exit Sub
+        ' The shot's place in sShotData, counted as grdNavigate counts it: the shot rows down to the selected one.
+        Dim ShotNbr As Integer = 0
+        For i As Integer = 1 To sel
+            If Val(grdShot.GetData(i, "Shot")) > 0 Then ShotNbr += 1
+        Next
+
+        Dim dbConnect As New Jet.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & CurrDatabase & "; Persist Security Info=False; Password=DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=DB_PASSWORD")
+        Dim DBcmd As New Jet.OleDb.OleDbCommand("DELETE FROM tShotData WHERE ID = ?", dbConnect)
+        DBcmd.Parameters.AddWithValue("@ID", sShotData(ShotNbr).recID)
+        DBcmd.Connection.Open()
+        DBcmd.ExecuteNonQuery()
+        dbConnect.Close()
+
+        bf.Shot_Delete(ShotNbr)
+        For i As Integer = ShotNbr To CurrentShortNbr - 1
+            sShotData(i) = sShotData(i + 1)
+        Next
+        CurrentShortNbr = CurrentShortNbr - 1
+        ReDim Preserve sShotData(CurrentShortNbr)
+        MaxShots = CurrentShortNbr
+        lShotMaxCnt.Text = CurrentShortNbr
+        lShotCnt.Text = CurrentShortNbr
+
+        ' The group rows are worked out again as AddRow works them out.
+        grdShot.RemoveItem(sel)
+        For i As Integer = 4 To 19
+            grdShot.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Average, 0, 1, 1, i, "{0}")
+        Next
+        grdShot.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Std, 0, 1, 1, grdShot.Cols("CarryStd").Index, "{0}")
+        grdShot.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Std, 0, 1, 1, grdShot.Cols("OffLineStd").Index, "{0}")
+        If CurrentShortNbr > 0 Then
+            CalcAvg()
+        End If
+        SideView.Clear_Tracers()
+        Application.DoEvents()
+        DrawLines()
+    End Sub
+
 End Class

@@ -324,18 +324,34 @@ Public Class C1FlexGrid
         If vs.Visible Then vs.Value = Math.Max(0, Math.Min(vs.Value - Math.Sign(e.Delta) * 3, vs.Maximum - vs.LargeChange + 1))
     End Sub
 
-    ''' <summary>A click on a cell below the header selects its row and column; Click follows.</summary>
-    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
-        Focus()
+    ''' <summary>The row and the column under the mouse pointer, -1 where there is none.</summary>
+    Public ReadOnly Property MouseRow As Integer = -1
+    Public ReadOnly Property MouseCol As Integer = -1
+
+    Protected Overrides Sub OnMouseMove(ByVal e As MouseEventArgs)
+        HitTest(e)
+        MyBase.OnMouseMove(e)
+    End Sub
+
+    Private Sub HitTest(ByVal e As MouseEventArgs)
         Dim line As Rectangle = Lines().Find(Function(l) e.Y >= l.Y AndAlso e.Y < l.Y + l.Height)
+        _MouseRow = If(line.Height > 0, line.X, -1)
+        _MouseCol = -1
         Dim x As Integer = 0
         For c As Integer = 0 To Cols.Count - 1
             x += ColWidth(Cols(c))
             If e.X < x Then
-                If line.X > 0 Then [Select](line.X, c)
+                _MouseCol = c
                 Exit For
             End If
         Next
+    End Sub
+
+    ''' <summary>A press on a cell below the header selects its row and column (MouseDown sees them); Click follows.</summary>
+    Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+        Focus()
+        HitTest(e)
+        If MouseRow > 0 AndAlso MouseCol >= 0 Then [Select](MouseRow, MouseCol)
         MyBase.OnMouseDown(e)
     End Sub
 

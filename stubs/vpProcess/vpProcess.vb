@@ -2,6 +2,7 @@
 ' It shares the "VectorProIF" memory with VectorData (VectorData's own VectorProBridge.SharedMemory layout),
 ' reports the unit connected with its firmware version, carries out the commands written to cmd, and plays
 ' the shots given to it on stdin, one a line: ball speed (ft/s), launch angle, back spin, side spin, side angle.
+' Like the engine it leaves the camera images of each shot in its folder (Program Files\Bratetec\vpProcess).
 Imports System.Runtime.InteropServices
 Imports System.Threading
 
@@ -19,6 +20,7 @@ Module vpProcess
     ' the structure VectorData marshals (Friend there, so its public fields are reached late-bound)
     Private Mem As Object = Activator.CreateInstance(GetType(VectorData.vData).Assembly.GetType("VectorData.VectorProBridge+SharedMemory"))
     Private View As IntPtr
+    Private ReadOnly Folder As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Bratetec\vpProcess"
 
     Sub Main()
         View = MapViewOfFile(CreateFileMapping(New IntPtr(-1), IntPtr.Zero, 4, 0, 5414900, "VectorProIF"), &H2, 0, 0, 0)
@@ -68,6 +70,7 @@ Module vpProcess
                 Dim Speed As Double = Val(v(0)), Launch As Double = Val(v(1)), Back As Double = Val(v(2)), Side As Double = Val(v(3)), SideAngle As Double = Val(v(4))
                 Change(Sub(m) m.ops = VP_OPS_TEE_OFF)
                 Thread.Sleep(HoldMs)
+                WriteImages(Speed, Launch)
                 Change(Sub(m)
                            m.SpeedFPS = Speed : m.SpeedMPH = Speed * 3600 / 5280 : m.VAngle = Launch : m.SAngle = SideAngle
                            m.BackSpin = Back : m.SideSpin = Side : m.TotalSpin = Math.Sqrt(Back * Back + Side * Side)
@@ -78,6 +81,30 @@ Module vpProcess
             End If
             Line = Console.ReadLine()
         Loop
+    End Sub
+
+    ' the camera's view of the ball leaving the tee in four frames, along the launch angle and as far apart as its
+    ' speed takes it: vpComp.bmp and vpProcess.bmp, and vpCompOverlay.bmp with the launch line drawn over it
+    Private Sub WriteImages(ByVal Speed As Double, ByVal Launch As Double)
+        IO.Directory.CreateDirectory(Folder)
+        Dim Up As Double = Launch * Math.PI / 180
+        Using Picture As New Bitmap(640, 480), g As Graphics = Graphics.FromImage(Picture)
+            g.Clear(Color.DimGray)
+            For Frame As Integer = 0 To 3
+                Dim Travel As Double = Frame * Speed / 2
+                g.FillEllipse(Brushes.White, CSng(60 + Travel * Math.Cos(Up)), CSng(400 - Travel * Math.Sin(Up)), 24, 24)
+            Next
+            Save(Picture, "vpComp.bmp")
+            Save(Picture, "vpProcess.bmp")
+            g.DrawLine(Pens.Yellow, 72, 412, CSng(72 + 600 * Math.Cos(Up)), CSng(412 - 600 * Math.Sin(Up)))
+            Save(Picture, "vpCompOverlay.bmp")
+        End Using
+    End Sub
+
+    Private Sub Save(ByVal Picture As Bitmap, ByVal Name As String)
+        Using f As New IO.FileStream(Folder & "\" & Name, IO.FileMode.Create)
+            Picture.Save(f, Imaging.ImageFormat.Bmp)
+        End Using
     End Sub
 
 End Module
