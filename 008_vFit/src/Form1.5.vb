@@ -549,4 +549,105 @@ Partial Public Class Form1
         lOptions.BackColor = RGB_Color(130, 130, 130, 255)
     End Sub
 
+    Private Sub lOptions_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lOptions.MouseLeave
+        lOptions.BackColor = Color.Transparent
+    End Sub
+
+    Private Sub lHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lHelp.Click
+        panHelp.Visible = True
+        panHelp.BringToFront()
+    End Sub
+
+    Private Sub lHelp_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles lHelp.MouseHover
+        lHelp.BackColor = RGB_Color(130, 130, 130, 255)
+    End Sub
+
+    Private Sub lHelp_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lHelp.MouseLeave
+        lHelp.BackColor = Color.Transparent
+    End Sub
+
+    Private Sub lSetPreferences_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lSetPreferences.Click
+
+        panMenuOptions.Visible = False
+        Dim oFrmOption As New frmOption
+
+        oFrmOption.SetRef(Me)
+
+        oFrmOption.ShowDialog(Me)
+    End Sub
+
+    Private Sub lSetPreferences_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lSetPreferences.MouseLeave
+        lSetPreferences.BackColor = Color.Transparent
+    End Sub
+
+    Private Sub lSetPreferences_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lSetPreferences.MouseMove
+        lSetPreferences.BackColor = RGB_Color(244, 244, 244, 255)
+    End Sub
+
+    Private Sub lSetupWizard_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lSetupWizard.MouseLeave
+        lSetupWizard.BackColor = Color.Transparent
+    End Sub
+
+    Private Sub lSetupWizard_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lSetupWizard.MouseMove
+        lSetupWizard.BackColor = RGB_Color(244, 244, 244, 255)
+    End Sub
+
+    Private Sub lShowAdvMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lShowAdvMode.Click
+        panMenuOptions.Visible = False
+        vd.Engine_ShowAdvance()
+    End Sub
+
+    Private Sub lShowAdvMode_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lShowAdvMode.MouseLeave
+        lShowAdvMode.BackColor = Color.Transparent
+    End Sub
+
+    Private Sub lShowAdvMode_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lShowAdvMode.MouseMove
+        lShowAdvMode.BackColor = RGB_Color(244, 244, 244, 255)
+    End Sub
+
+    Private Sub lPlusStudent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lPlusStudent.Click
+        ' SetRef opens the window on its student panel.
+        Dim oFrmUser As New frmUser
+        oFrmUser.SetRef(Me)
+        oFrmUser.ShowDialog(Me)
+    End Sub
+
+    Private Sub lPlusActivity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lPlusActivity.Click
+        Dim oFrmUser As New frmUser
+        oFrmUser.SetRef(Me)
+        oFrmUser.ActivityTab_Click()
+        oFrmUser.ShowDialog(Me)
+    End Sub
+
+    Private Sub lPlusItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lPlusItem.Click, llItem.Click
+        Dim oFrmUser As New frmUser
+        oFrmUser.SetRef(Me)
+        oFrmUser.ItemTab_Click()
+        oFrmUser.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' panProfile, panClubImpact and panAnalysis share one place (12, 337). The strip at the top of each panel's
+    ''' picture holds their three tabs in that order, a third of the place's width each; a press brings that panel to the front.
+    ''' </summary>
+    Private Sub picAnalysis_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picAnalysis.MouseDown, picClubImpact.MouseDown, SideView.MouseDown_Fairway
+        If e.Y >= 22 Then Exit Sub
+        Select Case e.X * 3 \ panAnalysis.Width
+            Case 0
+                panProfile.BringToFront()
+            Case 1
+                panClubImpact.BringToFront()
+            Case Else
+                panAnalysis.BringToFront()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' A press anywhere on the bare form moves the borderless window as a press on a title bar would.
+    ''' </summary>
+    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+        ReleaseCapture()
+        SendMessage(Me.Handle.ToInt32, WM_NCLBUTTONDOWN, HTCAPTION, 0)
+    End Sub
+
 End Class

@@ -66,7 +66,7 @@ Partial Public Class Form1
 
 #Region "Practice Range Event Handlers"
 
-    Private Sub lReset_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lReset_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lReset.MouseLeave
         lReset.BackColor = Color.Transparent
     End Sub
 

@@ -2,6 +2,8 @@
 ' It shares the "VectorProIF" memory with VectorData (VectorData's own VectorProBridge.SharedMemory layout),
 ' reports the unit connected with its firmware version, carries out the commands written to cmd, and plays
 ' the shots given to it on stdin, one a line: ball speed (ft/s), launch angle, back spin, side spin, side angle.
+' Arguments, both optional: the unit's firmware version (4.1.0.2 unless given) and the calibration's answer
+' (402, success, unless given), e.g. vpProcess 6.0.1.0 403.
 Imports System.Runtime.InteropServices
 Imports System.Threading
 
@@ -20,7 +22,9 @@ Module vpProcess
     Private Mem As Object = Activator.CreateInstance(GetType(VectorData.vData).Assembly.GetType("VectorData.VectorProBridge+SharedMemory"))
     Private View As IntPtr
 
-    Sub Main()
+    Sub Main(ByVal Args() As String)
+        Dim Firm() As String = If(Args.Length > 0, Args(0), "4.1.0.2").Split("."c)
+        Dim Calibration As Integer = If(Args.Length > 1, CInt(Args(1)), VP_CALIBRATE_SUCCESS)
         View = MapViewOfFile(CreateFileMapping(New IntPtr(-1), IntPtr.Zero, 4, 0, 5414900, "VectorProIF"), &H2, 0, 0, 0)
         If View = IntPtr.Zero Then
             Console.Error.WriteLine("vpProcess: can't map VectorProIF")
@@ -28,7 +32,7 @@ Module vpProcess
         End If
         Change(Sub(m)
                    m.cmd = VP_CMD_NONE : m.err = VP_ERR_NONE : m.connected = 1 : m.ops = VP_OPS_VPRO_CONNECTED
-                   m.Firm_Major = 4 : m.Firm_Minor = 1 : m.Firm_Fix = 0 : m.Firm_Special = 2
+                   m.Firm_Major = CInt(Firm(0)) : m.Firm_Minor = CInt(Firm(1)) : m.Firm_Fix = CInt(Firm(2)) : m.Firm_Special = CInt(Firm(3))
                End Sub)
         Dim Shots As New Thread(AddressOf PlayShots)
         Shots.IsBackground = True
@@ -40,7 +44,7 @@ Module vpProcess
                        Command = m.cmd
                        Select Case Command
                            Case VP_CMD_EXIT : m.connected = 0 : m.ops = VP_OPS_VPRO_DISCONNECTED
-                           Case VP_CMD_CALIBRATE : m.calibrated = 1 : m.ops = VP_CALIBRATE_SUCCESS
+                           Case VP_CMD_CALIBRATE : m.calibrated = If(Calibration = VP_CALIBRATE_SUCCESS, 1, 0) : m.ops = Calibration
                            Case VP_CMD_SHOW : m.visible = 1
                            Case VP_CMD_HIDE : m.visible = 0
                            Case VP_CMD_CLICK : m.UpdateNum += 1 : m.ops = VP_OPS_ANALYSIS_COMPLETE

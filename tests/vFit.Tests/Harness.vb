@@ -33,11 +33,12 @@ Friend Module Harness
     End Sub
 
     ' Begins behind the licence check, as the test's own call: sets vData's private SecurityPassed and its engine
-    ' process, maps the memory and starts the stand-in engine (shots are given on its stdin).
-    Friend Function StartEngine(ByVal v As vData, Optional ByVal Passed As Boolean = True) As Process
+    ' process, maps the memory and starts the stand-in engine (shots are given on its stdin; Arguments: its firmware
+    ' version and calibration answer).
+    Friend Function StartEngine(ByVal v As vData, Optional ByVal Passed As Boolean = True, Optional ByVal Arguments As String = "") As Process
         GetType(vData).GetField("SecurityPassed", Hidden).SetValue(v, Passed)
         v.StartFileMapping(5414900)
-        Dim engine As Process = Process.Start(New ProcessStartInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "vpProcess.exe")) With {.UseShellExecute = False, .RedirectStandardInput = True})
+        Dim engine As Process = Process.Start(New ProcessStartInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "vpProcess.exe"), Arguments) With {.UseShellExecute = False, .RedirectStandardInput = True})
         GetType(vData).GetField("p", Hidden).SetValue(v, engine)
         Return engine
     End Function
