@@ -48,11 +48,11 @@ Public Class ShotTests
         Dim HadFolder As Boolean = Directory.Exists("\Bratetec")
         main = OpenMain()
         grid = Find(Of C1FlexGrid)("grdShot")
-        ' begins behind the licence check and the unit's firmware check (the stand-in reports 4.1, the program asks 6)
-        CType(Member("TmrVectorConnected"), Timer).Stop()
-        GetType(Global.vFit.Form1).GetField("FirmWareFlag", Hidden).SetValue(main, True)
+        ' begins behind the licence check; the calibration warning is closed, and the connection timer sees the unit's firmware
+        Find(Of Control)("panCalibrationWarning").Visible = False
         Dim vd As vData = Member("vd")
         Dim engine As Process = StartEngine(vd)
+        PumpUntil(Function() Find(Of Label)("lFirmware").Text <> "")
         Try
             engine.StandardInput.WriteLine("220 12 2800 -300 1.5")
             PumpUntil(Function() grid.Rows.Count = 3)
