@@ -41,7 +41,7 @@ Public Class frmReports
                     If (Not r.IsDBNull(r.GetOrdinal("LogoPath"))) Then
                         If Len(Trim(r("LogoPath"))) > 0 Then
                             If Len(Dir(r("LogoPath"))) > 0 Then
-                                CReports1.CompanyLogo = Image.FromFile(r("LogoPath"))
+                                CReports1.CompanyLogo = Image.FromFile(Replace(r("LogoPath"), "\", IO.Path.DirectorySeparatorChar)) ' GDI+ takes only the platform separator
                             End If
                         End If
                     End If

@@ -323,7 +323,7 @@ Public Class frmUser
         ' Only the first row is used (Exit While below): it supplies the folder, so when the
         ' selected session has no rows the student's files are left in place.
         While rdr.Read
-            shotDir = Application.StartupPath & "\StudentFiles" & rdr("fk_tCustomer")
+            shotDir = Application.StartupPath & "\StudentFiles\StudentFiles" & rdr("fk_tCustomer")
             If Len(Dir(shotDir & "\*.*", FileAttribute.Normal)) > 0 Then 'It there are any files...delete them
                 Kill(shotDir & "\*.*")
                 ' This polls up to 11 times, one second apart on the UI thread, and removes the
@@ -501,7 +501,7 @@ Public Class frmUser
         End If
         ' 6 is the Yes result of MsgBox.
         If ret = 6 Then    'YES
-            treeItem.Nodes.Remove(nd)
+            nd.Remove()
         Else
             Exit Sub
         End If
@@ -776,7 +776,7 @@ Public Class frmUser
         While rdr.Read
 
             ' Delete Ball, Traj and video images
-            shotDir = fMain.appPath & "\StudentFiles" & rdr("fk_tCustomer")
+            shotDir = fMain.appPath & "\StudentFiles\StudentFiles" & rdr("fk_tCustomer")
             'If File or Path exists, Continue
             If Len(Dir(shotDir, FileAttribute.Directory)) > 0 Then
                 shotFile = Mid(rdr("BallFile"), 1, InStr(rdr("BallFile"), ".") - 1) & "pv.bmp"
