@@ -8,7 +8,10 @@ Public Class RecordsTests
 
     Private Shared Function Fresh() As Global.vFit.Form1
         File.Delete(Path.Combine(Beside, "v.mdb"))
-        If Directory.Exists(Path.Combine(Beside, "StudentFiles")) Then Directory.Delete(Path.Combine(Beside, "StudentFiles"), True)
+        ' the students' folders go; StudentFiles\TestShots, which ships with the program, stays
+        For Each Folder As String In Directory.GetDirectories(Path.Combine(Beside, "StudentFiles"), "StudentFiles*")
+            Directory.Delete(Folder, True)
+        Next
         Return OpenMain()
     End Function
 
