@@ -3,15 +3,19 @@ Imports System.IO
 Imports vFit
 
 ' The main window's menus, dialogs, panel strip, calibration and firmware status, through their handlers as the
-' controls raise them. The vFit.ini beside the tests is put back after each test.
+' controls raise them. The vFit.ini beside the tests and the engine's INI are put back after each test.
 Public Class MenuTests
     Implements IDisposable
 
     Private ReadOnly IniFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "vFit.ini")
     Private ReadOnly Saved() As Byte = File.ReadAllBytes(IniFile)
+    ' and the engine's INI, where vd.Set_Hand writes the hand
+    Private ReadOnly EngineIni As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Bratetec\vpProcess\vpProcess.ini"
+    Private ReadOnly EngineSaved() As Byte = If(File.Exists(EngineIni), File.ReadAllBytes(EngineIni), Nothing)
 
     Public Sub Dispose() Implements IDisposable.Dispose
         File.WriteAllBytes(IniFile, Saved)
+        If EngineSaved IsNot Nothing Then File.WriteAllBytes(EngineIni, EngineSaved) Else If File.Exists(EngineIni) Then File.Delete(EngineIni)
     End Sub
 
     Private Shared Function Find(ByVal f As Control, ByVal Name As String) As Control
