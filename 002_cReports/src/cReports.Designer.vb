@@ -155,8 +155,7 @@ Partial Class cReports
         '
         'cReports
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.Controls.Add(Me.panReport)
         Me.Name = "cReports"
         Me.Size = New System.Drawing.Size(800, 645)
