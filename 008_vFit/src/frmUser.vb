@@ -948,7 +948,7 @@ Public Class frmUser
             fMain.lActivity.Text = TreeSkill.SelectedNode.Text
         End If
 
-        fMain.llItem.Text = IIf(IsNothing(treeItem.SelectedNode), "", treeItem.SelectedNode.Text)
+        fMain.llItem.Text = If(IsNothing(treeItem.SelectedNode), "", treeItem.SelectedNode.Text)
 
         ' The date part uses the current culture's date separator in place of "/", and it must
         ' stay free of spaces because the view code takes the activity as everything after the

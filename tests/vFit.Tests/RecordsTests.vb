@@ -271,6 +271,21 @@ Public Class RecordsTests
         CloseMain(main)
     End Sub
 
+    ' "Select Item ..." with the item list empty: Save closes the window, the program goes on with no item.
+    <Fact>
+    Public Sub SaveItemWithNoItemChosenLeavesTheItemEmpty()
+        Dim main = Fresh()
+        Dim f = OpenUser(main)
+        f.GetType().GetMethod("ItemTab_Click", Hidden).Invoke(f, Nothing)
+        Find(main, "llItem").Text = "Driver 9.5"
+        Press(f, "butSaveItem1")
+        Assert.True(f.IsDisposed)
+        Assert.False(main.IsDisposed)
+        Assert.Equal("Practice", Find(main, "lActivity").Text)
+        Assert.Equal("", Find(main, "llItem").Text)
+        CloseMain(main)
+    End Sub
+
     <Fact>
     Public Sub CompanyIsInsertedThenUpdatedItsLogoCopiedAndTheReportShowsIt()
         Dim main = Fresh()
