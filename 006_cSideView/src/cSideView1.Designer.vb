@@ -41,7 +41,7 @@ Partial Class cSideView1
     'cSideView1
     '
     Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+    Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
     Me.Controls.Add(pic1)
     Me.DoubleBuffered = True
     Me.Name = "cSideView1"

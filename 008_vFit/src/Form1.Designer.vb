@@ -1421,7 +1421,7 @@ Partial Class Form1
         Me.DialBallSpeed.TabIndex = 160
         'Form1
         Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 18.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.Black
         Me.BackgroundImage = My.Resources.PracticeRange.vfit10
         Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None

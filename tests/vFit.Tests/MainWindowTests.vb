@@ -28,6 +28,9 @@ Public Class MainWindowTests
             Application.DoEvents()
         End While
         Assert.Equal(1.0, main.Opacity)
+        ' the designed sizes, not scaled by font: the 1024x768 window over its art and the 639x308 profile
+        Assert.Equal(New Size(1024, 768), main.ClientSize)
+        Assert.Equal(New Size(639, 308), main.Controls.Find("SideView", True)(0).Size)
         CloseMain(main)
     End Sub
 End Class
