@@ -53,6 +53,7 @@ Partial Public Class Form1
 
                 Case vData.vpStatus.VP_CALIBRATE_ERROR
                     lCalibrationComplete.Text = "Calibration Failed"
+                    Application.DoEvents()
                     ' Blocks this handler for one second, then hides the calibration message and
                     ' panel and re-enables the panels, menus and Analyze button.
                     Thread.Sleep(1000)
@@ -68,6 +69,7 @@ Partial Public Class Form1
                     butAnalyze.Enabled = True
                 Case vData.vpStatus.VP_CALIBRATE_SUCCESS
                     lCalibrationComplete.Text = "Calibration Successful"
+                    Application.DoEvents()
                     Thread.Sleep(1000)
                     lCalibrationComplete.Visible = False
                     panCalibration.Visible = False

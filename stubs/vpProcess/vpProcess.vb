@@ -4,7 +4,8 @@
 ' the shots given to it on stdin, one a line: ball speed (ft/s), launch angle, back spin, side spin, side angle.
 ' Like the engine it leaves the camera images of each shot in its folder (Program Files\Bratetec\vpProcess).
 ' Arguments, both optional: the unit's firmware version (6.0.1.0 unless given) and the calibration's answer
-' (402, success, unless given), e.g. vpProcess 6.0.1.0 403.
+' (402, success, unless given), e.g. vpProcess 6.0.1.0 403. A calibration passes through waiting before its answer,
+' so that each one is answered even when the last answer is the same.
 Imports System.Runtime.InteropServices
 Imports System.Threading
 
@@ -14,7 +15,7 @@ Module vpProcess
     Declare Function MapViewOfFile Lib "kernel32" (ByVal hFileMappingObject As IntPtr, ByVal dwDesiredAccess As UInteger, ByVal dwFileOffsetHigh As UInteger, ByVal dwFileOffsetLow As UInteger, ByVal dwNumberOfBytesToMap As UInteger) As IntPtr
 
     Const VP_CMD_NONE = &H1000, VP_CMD_EXIT = &H1001, VP_CMD_CALIBRATE = &H1002, VP_CMD_SHOW = &H1005, VP_CMD_HIDE = &H1006, VP_CMD_CLICK = &H1022
-    Const VP_OPS_TEE_OFF = 301, VP_OPS_ANALYSIS_COMPLETE = 303, VP_OPS_VPRO_CONNECTED = 305, VP_OPS_VPRO_DISCONNECTED = 306, VP_CALIBRATE_SUCCESS = 402
+    Const VP_OPS_WAITING = &H2001, VP_OPS_TEE_OFF = 301, VP_OPS_ANALYSIS_COMPLETE = 303, VP_OPS_VPRO_CONNECTED = 305, VP_OPS_VPRO_DISCONNECTED = 306, VP_CALIBRATE_SUCCESS = 402
     Const VP_ERR_NONE = &H3000
     ' each status is held this long, so that VectorData's 100 ms poll sees it
     Const HoldMs = 400
@@ -46,13 +47,19 @@ Module vpProcess
                        Command = m.cmd
                        Select Case Command
                            Case VP_CMD_EXIT : m.connected = 0 : m.ops = VP_OPS_VPRO_DISCONNECTED
-                           Case VP_CMD_CALIBRATE : m.calibrated = If(Calibration = VP_CALIBRATE_SUCCESS, 1, 0) : m.ops = Calibration
+                           Case VP_CMD_CALIBRATE : m.ops = VP_OPS_WAITING
                            Case VP_CMD_SHOW : m.visible = 1
                            Case VP_CMD_HIDE : m.visible = 0
                            Case VP_CMD_CLICK : m.UpdateNum += 1 : m.ops = VP_OPS_ANALYSIS_COMPLETE
                        End Select
                        If Command <> 0 Then m.cmd = VP_CMD_NONE
                    End Sub)
+            If Command = VP_CMD_CALIBRATE Then
+                Thread.Sleep(HoldMs)
+                Change(Sub(m)
+                           m.calibrated = If(Calibration = VP_CALIBRATE_SUCCESS, 1, 0) : m.ops = Calibration
+                       End Sub)
+            End If
         Loop Until Command = VP_CMD_EXIT
     End Sub
 

@@ -230,6 +230,13 @@ Public Class MenuTests
             PumpUntil(Function() Not panel.Visible)
             Assert.Equal("Calibration Successful", Find(main, "lCalibrationComplete").Text)
             Assert.True(options.Enabled)
+
+            ' a second calibration in a row is answered too
+            Click(Find(main, "lSetupWizard"))
+            Press(Find(main, "butCalibrate"))
+            Assert.True(panel.Visible)
+            PumpUntil(Function() Not panel.Visible)
+            Assert.True(Not panel.Visible And options.Enabled)
         Finally
             CloseWithEngine(main, engine)
         End Try
