@@ -103,12 +103,16 @@ Public Class cReports
         dst.ColumnCount = 0
         If src Is Nothing Then Exit Sub
         dst.ColumnCount = src.Cols.Count
+        ' each row as high as its tallest text (border and padding 6), so that captions of several lines show whole
+        dst.DefaultCellStyle.WrapMode = DataGridViewTriState.True
         For r As Integer = 0 To src.Rows.Count - 1
-            Dim cells(src.Cols.Count - 1) As Object
+            Dim cells(src.Cols.Count - 1) As Object, tallest As Integer = 0
             For c As Integer = 0 To src.Cols.Count - 1
-                cells(c) = src.GetData(r, c)
+                cells(c) = src.GetDataDisplay(r, c)
+                tallest = Math.Max(tallest, TextRenderer.MeasureText(cells(c), dst.Font).Height)
             Next
             dst.Rows.Add(cells)
+            dst.Rows(r).Height = Math.Max(dst.Rows(r).Height, tallest + 6)
         Next
     End Sub
 

@@ -105,6 +105,12 @@ Public Class C1FlexGrid
         Return Cell(Rows(row), Cols(colName))
     End Function
 
+    ''' <summary>The cell's text as the grid shows it: the value in its column's Format.</summary>
+    Public Function GetDataDisplay(ByVal row As Integer, ByVal col As Integer) As String
+        Dim v As Object = GetData(row, col)
+        Return If(Cols(col).Format <> "" AndAlso TypeOf v Is IFormattable, DirectCast(v, IFormattable).ToString(Cols(col).Format, Nothing), CStr(v))
+    End Function
+
     Private Shared Function Cell(ByVal r As Row, ByVal c As Column) As Object
         Dim v As Object = Nothing
         r.Data.TryGetValue(c, v)
@@ -378,8 +384,7 @@ Public Class C1FlexGrid
                     e.Graphics.FillRectangle(b, box)
                 End Using
                 Dim v As Object = Cell(r, c)
-                Dim text As String = If(c.Format <> "" AndAlso TypeOf v Is IFormattable, DirectCast(v, IFormattable).ToString(c.Format, Nothing), CStr(v))
-                TextRenderer.DrawText(e.Graphics, text, Font, Rectangle.Inflate(box, -2, 0), fore,
+                TextRenderer.DrawText(e.Graphics, GetDataDisplay(line.X, c.Index), Font, Rectangle.Inflate(box, -2, 0), fore,
                     If(line.X = 0, TextFormatFlags.HorizontalCenter Or TextFormatFlags.WordBreak, If(IsNumeric(v), TextFormatFlags.Right, TextFormatFlags.Left)) Or TextFormatFlags.VerticalCenter)
                 Dim border As CellBorder = Array.Find(chain, Function(s) s IsNot Nothing AndAlso s.Border.Color <> Color.Empty)?.Border
                 If border Is Nothing OrElse border.Style <> 0 Then

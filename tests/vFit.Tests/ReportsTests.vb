@@ -18,9 +18,9 @@ Public Class ReportsTests
             Dim report As New cReports.cReports
             window.Controls.Add(report)
             Dim shots As New C1.Win.C1FlexGrid.C1FlexGrid
-            shots.Cols.Count = 3
+            shots.ColumnInfo = "3,0,0,0,0,60,Columns:2{Name:""BallSpeed"";Caption:""Ball Speed"";Format:""0.0"";}"
             shots.Rows.Count = 2
-            shots.SetData(1, 2, "149.8")
+            shots.SetData(1, 2, 1725 / 11)
             report.SetRef(fmain)
             report.Company__Name = "Fit Center"
             report.Company_City = "Austin"
@@ -44,7 +44,8 @@ Public Class ReportsTests
             Assert.Contains("Offline: 5R", Find(report, "lLastShot").Text)
             Dim copy = CType(Find(report, "grdShotCopy"), DataGridView)
             Assert.Equal(2, copy.Rows.Count)
-            Assert.Equal("149.8", copy.Rows(1).Cells(2).Value)
+            ' an average, as the grid shows it
+            Assert.Equal("156.8", copy.Rows(1).Cells(2).Value)
             Assert.Equal("", Find(report, "lComment").Text)
         End Using
     End Sub
