@@ -80,6 +80,7 @@ Partial Public Class cAnalysis
         ' The measured shot is simulated first so each cell is compared with the simulator's own
         ' figure for that shot.
         asGetFlightYd(carryDistYd, offlineYd, totaldistanceYd, dblVal, rollMPH, MaxHPFT, hangTime)
+        mCarryYd = carryDistYd : mCarryOL = offlineYd : mTotal = totaldistanceYd
 
         i = 1
         ' There are thirteen angles in half-degree steps, from three below to three above the

@@ -69,6 +69,9 @@ Public Class AnalysisTests
             Dim carry As Integer = CheckColours(a, 9, 7)(9, 7)
             Assert.InRange(carry, 230, 265)
             Assert.True(CInt(a.grdAnal.GetData(9, 1)) < carry)
+            ' the shot's own flight, in yards
+            Assert.InRange(a.CarryYd, carry - 1, carry + 1)
+            Assert.True(a.TotalYd > a.CarryYd)
 
             ' A shot under 10 ft/s or under 1 degree leaves the table as it was.
             Dim data = Cells(a, False), styles = Cells(a, True)
