@@ -4,8 +4,8 @@
 ''' </summary>
 Public Class RoundButton
     ''' <summary>
-    ''' Only the ButtonBackColor and ButtonBackColor2 setters fill these; the mouse handlers rebuild
-    ''' the panel gradient from them.
+    ''' New takes them from the panel's own colours and the ButtonBackColor and ButtonBackColor2
+    ''' setters replace them; the mouse handlers rebuild the panel gradient from them.
     ''' </summary>
     Dim butColorBackColor As Color
     Dim butColorBackColor2 As Color
@@ -170,6 +170,8 @@ Public Class RoundButton
 
     Public Sub New()
         InitializeComponent()
+        butColorBackColor = CustomPanel1.BackColor
+        butColorBackColor2 = CustomPanel1.BackColor2
         Me.CustomPanel1.Invalidate()
     End Sub
 End Class

@@ -17,6 +17,9 @@ Public Class RoundButtonTests
             Assert.Equal(2, b.ButtonBorderWidth)
             release.Invoke(label, {e})
             Assert.Equal(1, b.ButtonBorderWidth)
+            ' never given colours, it keeps its panel's own gradient
+            Assert.Equal(Color.Azure, b.ButtonBackColor)
+            Assert.Equal(Color.MediumBlue, b.ButtonBackColor2)
         End Using
     End Sub
 End Class
