@@ -305,7 +305,7 @@ Public Class Impact
                     lBallPath.Text = lVal & IIf(Jpn = False, " Push", " " & My.Resources.ResourceJPN.Push)
                     lBallPathLarge.Text = lBallPath.Text
                 Case Else
-                    lBallPath.Text = IIf(Jpn = False, "Center", " " & My.Resources.ResourceJPN.Push)
+                    lBallPath.Text = IIf(Jpn = False, "Center", " " & My.Resources.ResourceJPN.Straight)
                     lBallPathLarge.Text = lBallPath.Text
             End Select
         End Set
@@ -465,16 +465,16 @@ Public Class Impact
         ' picLarge.
         If Size_Mode = 0 Then
             ' -1 * Val undoes the negation made in ClubFaceAngle and recovers the sign as it was
-            ' passed in. Here a negative result picks the Closed image, while the large layout
-            ' below picks Open for the same sign.
+            ' passed in. A negative result picks the Open image and a positive one the Closed
+            ' image, as the face label and the large layout below show them.
             Select Case (-1 * Val(lClubFaceAngle.Tag))
-                Case Is < 0
+                Case Is > 0
                     If Use_DriverImage Then
                         Show_Club_Image(Images.Driver_Closed)
                     Else
                         Show_Club_Image(Images.Iron_Closed)
                     End If
-                Case Is > 0
+                Case Is < 0
                     If Use_DriverImage Then
                         Show_Club_Image(Images.Driver_Open)
                     Else
@@ -544,6 +544,7 @@ Public Class Impact
             g.Dispose()
         End If
         penLine.Dispose()
+        brushLine.Dispose()
 
     End Sub
 

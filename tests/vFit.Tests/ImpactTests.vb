@@ -31,6 +31,9 @@ Public Class ImpactTests
             Assert.Equal("Center", Shown(imp, "lBallPath"))
             imp.BallPath = "-0.5"
             Assert.Equal("Center", Shown(imp, "lBallPath"))
+            imp.Show_Japanese = True
+            imp.BallPath = "0"
+            Assert.Equal(" ストレート", Shown(imp, "lBallPath"))
         End Using
     End Sub
 
