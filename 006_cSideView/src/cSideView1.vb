@@ -285,10 +285,12 @@ Public Class cSideView1
         g = Graphics.FromHwnd(pic1.Handle)
         Dim gP As Drawing2D.GraphicsPath = New Drawing2D.GraphicsPath
 
+        Dim TracerPen As New Pen(cColor, TracerWidth)
         g.SmoothingMode = SmoothingMode.AntiAlias
         gP.StartFigure()
         gP.AddCurve(pt)
-        g.DrawPath(New Pen(cColor, TracerWidth), gP)
+        g.DrawPath(TracerPen, gP)
+        TracerPen.Dispose() : gP.Dispose() : g.Dispose()
 
     End Sub
 
@@ -298,24 +300,29 @@ Public Class cSideView1
         ' ResetBaseGraphic.
         gfProfileView = Graphics.FromImage(gPicSideView)
         Dim gP As Drawing2D.GraphicsPath = New Drawing2D.GraphicsPath
+        Dim TracerPen As New Pen(cColor, TracerWidth)
         gfProfileView.SmoothingMode = SmoothingMode.AntiAlias
         gP.StartFigure()
         gP.AddCurve(pt)
-        gfProfileView.DrawPath(New Pen(cColor, TracerWidth), gP)
+        gfProfileView.DrawPath(TracerPen, gP)
+        TracerPen.Dispose() : gP.Dispose() : gfProfileView.Dispose()
     End Sub
     Private Sub PlotXYMemoryTopView(ByVal cColor As System.Drawing.Color, ByVal pt() As System.Drawing.Point)
         If pt(1).Y < 50 Or pt(1).Y > 270 Then Exit Sub
         gfTopView = Graphics.FromImage(gPicTopView)
         Dim gP As Drawing2D.GraphicsPath = New Drawing2D.GraphicsPath
+        Dim TracerPen As New Pen(cColor, TracerWidth)
         gfTopView.SmoothingMode = SmoothingMode.AntiAlias
         gP.StartFigure()
         gP.AddCurve(pt)
-        gfTopView.DrawPath(New Pen(cColor, TracerWidth), gP)
+        gfTopView.DrawPath(TracerPen, gP)
+        TracerPen.Dispose() : gP.Dispose() : gfTopView.Dispose()
     End Sub
 
     Public Sub ResetBaseGraphic()
         ' The pictures are taken from resources again, so later memory plots start from the plain
-        ' fairway.
+        ' fairway. The pictures they replace are released.
+        gPicSideView.Dispose() : gPicTopView.Dispose()
         gPicSideView = My.Resources.ResImages.tab_profile_sideview
         gPicTopView = My.Resources.ResImages.tab_profile_topview
     End Sub
