@@ -361,7 +361,7 @@ Friend Class VectorProBridge
                RaiseEvent Mem_status_update(303, TwoClick)
                TwoClick = False
             Else
-               UpdateNumLast = 0
+               UpdateNumLast = VectorProMem.UpdateNum
                RaiseEvent Mem_status_update(303, TwoClick)
             End If
 

@@ -769,13 +769,16 @@ Public Class vData
             ' the carriage return.
             Temp1 = Int(((CheckSum / 256) - Temp2) * 256)
             'add checksum and ending chr(13)
-            finalstr = finalstr + Chr(Temp1) + Chr(Temp2) + Chr(13)
+            finalstr = finalstr + ChrW(Temp1) + ChrW(Temp2) + Chr(13)
 
             ser.PortName = ComPortLinks
             ser.BaudRate = 9600
             ser.Parity = Parity.None
             ser.DataBits = 8
             ser.StopBits = StopBits.One
+            ' Latin-1 sends each character as the byte of its code, so checksum bytes of 128 and over
+            ' go out as they are (the default ASCII encoding sends them as "?").
+            ser.Encoding = System.Text.Encoding.GetEncoding(28591)
             ' The port is opened for every forwarded shot and closed right after the write, so
             ' nothing holds it between shots. If Open throws, for example for a missing or
             ' busy port, the empty Catch drops the shot without any notice.
@@ -1593,7 +1596,7 @@ Public Class vData
         HumidityPercent = Val(INIReader.GetIniKeyValue(vectorProINI, "Weather", "Humidity", ""))
         BarometerINHG = Val(INIReader.GetIniKeyValue(vectorProINI, "Weather", "Barometer", ""))
         WindSpeedMPH = Val(INIReader.GetIniKeyValue(vectorProINI, "Weather", "WindSpeed", ""))
-        WindDirectionDegree = Val(INIReader.GetIniKeyValue(vectorProINI, "Weather", "WindDirection", ""))
+        WindDirectionDegree = Val(INIReader.GetIniKeyValue(vectorProINI, "Weather", "WindDir", ""))
 
 
     End Sub
@@ -1741,9 +1744,9 @@ Public Class vData
     'temperature
     Property Weather_Temperature() As Double
         Get
-            ' The INI text is converted to Double implicitly, so a missing key (empty string)
-            ' throws instead of returning 0, unlike the Val reads in GetWeather.
-            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "Temperature", "")
+            ' The INI text is converted to Double implicitly; a missing key reads as 0, as in
+            ' GetWeather.
+            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "Temperature", "0")
         End Get
         Set(ByVal Value As Double)
             ' The value is written in its current-culture string form.
@@ -1754,7 +1757,7 @@ Public Class vData
     'humidity
     Property Weather_Humidity() As Double
         Get
-            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "Humidity", "")
+            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "Humidity", "0")
         End Get
         Set(ByVal Value As Double)
             INIReader.WriteIniKeyValue(vectorProINI, "Weather", "Humidity", Value)
@@ -1764,7 +1767,7 @@ Public Class vData
     'altitude
     Property Weather_Altitude() As Double
         Get
-            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "Altitude", "")
+            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "Altitude", "0")
         End Get
         Set(ByVal Value As Double)
             INIReader.WriteIniKeyValue(vectorProINI, "Weather", "Altitude", Value)
@@ -1774,7 +1777,7 @@ Public Class vData
     'barometer
     Property Weather_Barometer() As Double
         Get
-            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "Barometer", "")
+            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "Barometer", "0")
         End Get
         Set(ByVal Value As Double)
             INIReader.WriteIniKeyValue(vectorProINI, "Weather", "Barometer", Value)
@@ -1784,7 +1787,7 @@ Public Class vData
     'wind speed
     Property Weather_WindSpeed() As Double
         Get
-            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "WindSpeed", "")
+            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "WindSpeed", "0")
         End Get
         Set(ByVal Value As Double)
             INIReader.WriteIniKeyValue(vectorProINI, "Weather", "WindSpeed", Value)
@@ -1794,7 +1797,7 @@ Public Class vData
     'wind direction
     Property Weather_WindDirection() As Double
         Get
-            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "WindDir", "")
+            Return INIReader.GetIniKeyValue(vectorProINI, "Weather", "WindDir", "0")
         End Get
         Set(ByVal Value As Double)
             INIReader.WriteIniKeyValue(vectorProINI, "Weather", "WindDir", Value)

@@ -73,6 +73,33 @@ Public Class VectorDataTests
         End Try
     End Sub
 
+    ' The weather set through vData's properties reaches FlyBall: a missing key reads as 0, and a crosswind moves the
+    ' ball off line where a headwind doesn't.
+    <Fact>
+    Public Sub WeatherSettingsReachTheFlight()
+        Dim f As String = Path.Combine(Path.GetTempPath(), "vdata-" & Guid.NewGuid().ToString() & ".ini")
+        Dim v As New vData With {.applicationINI = f}
+        Dim Offline = Function(Direction As Double) As Double
+                          v.Weather_WindDirection = Direction
+                          v.FlyBall(220, 12, 2800, 0, 0, False)
+                          Dim Carry, CarryOL, Total, TotalOL, Roll, Height, Time As Double
+                          v.GetFlight(Carry, CarryOL, Total, TotalOL, Roll, Height, Time)
+                          Return CarryOL
+                      End Function
+        Try
+            Assert.Equal(0.0, v.Weather_Temperature)
+            v.Weather_Temperature = 70 : v.Weather_Humidity = 50 : v.Weather_Barometer = 29.92
+            v.Weather_WindSpeed = 20
+            Assert.Equal(0.0, Offline(0), 1)
+            Assert.True(Math.Abs(Offline(90)) > 2)
+        Finally
+            ' the flight library keeps the weather: back to calm for the other tests
+            v.Weather_WindSpeed = 0
+            Offline(0)
+            File.Delete(f)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub IniReadsGiveDefaultWhenMissingAndWritesAddOrReplace()
         Dim ini As New cFileIni.cFileIni
