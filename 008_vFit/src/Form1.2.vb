@@ -63,6 +63,8 @@ Partial Public Class Form1
     Friend distUnit As String = ""
     Friend speedUnit As String = ""
     Friend CurrDatabase As String = "\v.mdb"
+    ' The database password, a setting of vFit.ini's [Database] section.
+    Friend DBPassword As String = INI.GetIniKeyValue(VectorProINI, "Database", "Password", "")
     Friend CurrLanguage As String = INI.GetIniKeyValue(vpProcessPath & "\vpProcess.ini", "Setup", "Language", "")
     Friend Hand As String = INI.GetIniKeyValue(vpProcessPath & "\" & vpINIFile, "Setup", "Handed", "Right-handed")
     Friend WithEvents TmrVectorConnected As New System.Windows.Forms.Timer

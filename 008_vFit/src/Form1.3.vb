@@ -325,7 +325,7 @@ L0:
 
             End With
         Catch ex As Exception
-
+            MsgBox("Error: InitVectorData: " & ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -361,9 +361,13 @@ L0:
                 fstr = New FileStream(picPath, FileMode.Open)
 
             End Try
-            Dim bm As Bitmap = New Bitmap(fstr)
-            fstr.Close()
-            Return bm
+            ' A Bitmap made from a stream needs the stream for its whole life, so the copy is returned and the
+            ' stream closed, also when the file is no image.
+            Using fstr
+                Using bm As Bitmap = New Bitmap(fstr)
+                    Return New Bitmap(bm)
+                End Using
+            End Using
         Else
             Return Nothing
         End If

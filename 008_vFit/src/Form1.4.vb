@@ -133,7 +133,7 @@ Partial Public Class Form1
                             If IsNumeric(.Score) = True Then
                                 ' An LE score is rounded to a whole number. A PTI score is shown
                                 ' as reported.
-                                ShotScore = CInt(.Score)
+                                ShotScore = CInt(Val(.Score))
                             Else
                                 ShotScore = ""
                             End If
@@ -158,7 +158,7 @@ Partial Public Class Form1
                     Me.insertShotData(uNameID, CurrSessionName, llItem.Text, CurrentShortNbr,
                      "None", .ClubSpeedFPS, Val(.BallSpeedFPS), Val(.BallVerticalAngle),
                      .BallBackSpin, .BallTotalSpin, .BallSideSpin, Val(Val(.FlightCarryDRft)), .BallSideAngle,
-                     Val(.FlightCarryOLft), .FlightFlightTime, .FlightMaxHeight, "feet", CInt(.Score),
+                     Val(.FlightCarryOLft), .FlightFlightTime, .FlightMaxHeight, "feet", CInt(Val(.Score)),
                       FileName, lActivity.Text, 1, .ClubAngleOfAttack, .ClubPathAngle, .ClubFaceAngle, Val(.FlightTotalDRft),
                       Val(.FlightTotalOLft), "", "", Val(.ClubEffectiveLoft), Val(.FlightRollft), Val(.BallDescendingAngle), _
                       TwoClick)

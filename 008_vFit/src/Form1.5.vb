@@ -46,7 +46,7 @@ Partial Public Class Form1
             End If
 
 
-            strConnection = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & CurrDatabase & "; Persist Security Info=False; Password=DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=DB_PASSWORD"
+            strConnection = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & CurrDatabase & "; Persist Security Info=False; Password=" & DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & DBPassword
 
             dbConnect = New OleDbConnection(strConnection)
 
@@ -159,15 +159,16 @@ Partial Public Class Form1
                 dbConnect.Close()
 
                 ' This branch does not write file names back to the row. The out names are rebuilt
-                ' from the current date and the stored recID, so they match the names written at
-                ' insert only on the same day.
-                HistoryFile = Trim(Format(Now(), "yyMMdd_" & sShotData(CInt(Val(ShotNbr))).recID)) & ".avi"
-                BallFile = Trim(Format(Now(), "yyMMdd_" & sShotData(CInt(Val(ShotNbr))).recID)) & ".bmp"
+                ' from the day the shot was recorded (today for a shot with no date) and the stored
+                ' recID, so they match the names written at insert.
+                Dim ShotDate As Date = IIf(sShotData(CInt(Val(ShotNbr))).DateCreated = "", Now(), sShotData(CInt(Val(ShotNbr))).DateCreated)
+                HistoryFile = Trim(Format(ShotDate, "yyMMdd_" & sShotData(CInt(Val(ShotNbr))).recID)) & ".avi"
+                BallFile = Trim(Format(ShotDate, "yyMMdd_" & sShotData(CInt(Val(ShotNbr))).recID)) & ".bmp"
 
                 VideoFileName = HistoryFile
 
-                AnnotationVideoName = Trim(Format(Now(), "yyMMdd_" & sShotData(CInt(Val(ShotNbr))).recID)) & "V.ann"
-                AnnotationFlagName = Trim(Format(Now(), "yyMMdd_" & sShotData(CInt(Val(ShotNbr))).recID)) & "F.ann"
+                AnnotationVideoName = Trim(Format(ShotDate, "yyMMdd_" & sShotData(CInt(Val(ShotNbr))).recID)) & "V.ann"
+                AnnotationFlagName = Trim(Format(ShotDate, "yyMMdd_" & sShotData(CInt(Val(ShotNbr))).recID)) & "F.ann"
 
 
             End If

@@ -343,10 +343,11 @@ Partial Public Class Form1
     Private Sub picBall_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picBall.MouseDown
         ' The X is drawn straight onto the window and is not stored, so any repaint of picBall
         ' removes it. The -5 offsets roughly centre the glyph on the click point.
-        Dim oGraphics As Graphics = Graphics.FromHwnd(picBall.Handle)
-        With oGraphics
-            .DrawString("X", New Font(Me.Font.Bold, 10), Brushes.Red, e.X - 5, e.Y - 5)
-        End With
+        Using oGraphics As Graphics = Graphics.FromHwnd(picBall.Handle), oFont As New Font(Me.Font.Bold, 10)
+            With oGraphics
+                .DrawString("X", oFont, Brushes.Red, e.X - 5, e.Y - 5)
+            End With
+        End Using
 
         ' Maps the click from control pixels to image pixels with integer division, because the
         ' picture is scaled to fit the box. For example, a click at X=100 in a 320-wide box over a
@@ -399,7 +400,7 @@ Partial Public Class Form1
             grdShot.SaveExcel(Application.StartupPath & "\shot.xls", "Sheet1", C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
             Help.ShowHelp(Me, Application.StartupPath & "\shot.xls")
         Catch ex As Exception
-
+            MsgBox("Error SaveExcel: " & ex.Message)
         End Try
 
     End Sub
@@ -420,12 +421,12 @@ Partial Public Class Form1
         oFrmcomp.SetRef(Me)
 
         oFrmcomp.ShowDialog(Me)
+        oFrmcomp.Dispose()
     End Sub
 
     Private Sub lExportTxt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lExportTxt.Click
         Try
-            ' Same fixed-path overwrite as the Excel export, but here failures are reported to the
-            ' user.
+            ' Same fixed-path overwrite as the Excel export; failures are reported to the user.
             grdShot.SaveGrid(Application.StartupPath & "\shot.txt", C1.Win.C1FlexGrid.FileFormatEnum.TextTab, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
             Help.ShowHelp(Me, Application.StartupPath & "\shot.txt")
         Catch ex As Exception
@@ -563,7 +564,7 @@ Partial Public Class Form1
             If Val(grdShot.GetData(i, "Shot")) > 0 Then ShotNbr += 1
         Next
 
-        Dim dbConnect As New Jet.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & CurrDatabase & "; Persist Security Info=False; Password=DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=DB_PASSWORD")
+        Dim dbConnect As New Jet.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & CurrDatabase & "; Persist Security Info=False; Password=" & DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & DBPassword)
         Dim DBcmd As New Jet.OleDb.OleDbCommand("DELETE FROM tShotData WHERE ID = ?", dbConnect)
         DBcmd.Parameters.AddWithValue("@ID", sShotData(ShotNbr).recID)
         DBcmd.Connection.Open()

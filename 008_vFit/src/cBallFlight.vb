@@ -284,9 +284,13 @@ Public Class cBallFlight
                 isplash_r = New FileStream(picPath, FileMode.Open)
             End Try
 
-            isplash = New Bitmap(isplash_r)
-            isplash_r.Close()
-            GetPicImage = isplash
+            ' The copy is returned and the stream closed, also when the file is no image: a Bitmap made from a
+            ' stream needs the stream for its whole life.
+            Using isplash_r
+                isplash = New Bitmap(isplash_r)
+                GetPicImage = New Bitmap(isplash)
+                isplash.Dispose()
+            End Using
         Else
             GetPicImage = Nothing
         End If

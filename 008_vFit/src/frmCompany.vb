@@ -40,7 +40,7 @@ Public Class frmCompany
         Dim cmd1 As OleDbCommand
         ' CurrDatabase is appended straight to StartupPath, so it has to begin with a path
         ' separator.
-        Dim ocon As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=DB_PASSWORD_PLACEHOLDER;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER")
+        Dim ocon As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         Dim odr As OleDbDataReader
 
         Aquery = "Select * from Company;"
@@ -79,7 +79,7 @@ Public Class frmCompany
     Private Sub butUpdate_button_Click() Handles butUpdate.button_Click
         On Error GoTo pEH
 
-        Dim ocon As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=DB_PASSWORD_PLACEHOLDER;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=DB_PASSWORD_PLACEHOLDER")
+        Dim ocon As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         Dim iRet As Integer
         Dim sPracticePath As String = ""
         Dim sLogoPath As String = ""
@@ -166,8 +166,8 @@ Public Class frmCompany
         Exit Sub
 pEH:
         MsgBox("Error Updating Company Information." & vbCrLf & vbCrLf & Err.Description, , "Error")
-        ' Execution continues after the statement that failed, so the remaining steps still run.
-        Resume Next
+        ' The steps after the one that failed don't run and the window stays open, so nothing is stored as saved.
+        Exit Sub
     End Sub
 
     Private Sub butClose_button_Click() Handles butClose.button_Click

@@ -17,7 +17,7 @@ Public Class frmReports
             Dim cm As OleDbCommand
             Dim cn As OleDbConnection
             Dim r As OleDbDataReader
-            cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fmain.CurrDatabase & "; Persist Security Info=False; Password=<DB_PASSWORD>;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=<DB_PASSWORD>")
+            cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fmain.CurrDatabase & "; Persist Security Info=False; Password=" & fmain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fmain.DBPassword)
 
             cm = New OleDbCommand("SELECT * FROM Company", cn)
 

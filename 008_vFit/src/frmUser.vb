@@ -45,7 +45,7 @@ Public Class frmUser
         Dim i As Integer
         Dim rdr As OleDbDataReader
         Try
-            cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+            cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
             ' ReDim without Preserve resets every entry to 0, so no ID from an earlier search
             ' survives.
             ReDim NameID(1000)
@@ -83,6 +83,9 @@ Public Class frmUser
                     ' CustomerChanged sets uNameID to 0 and a following Save inserts a new
                     ' customer instead of updating one.
                     cmbResults.Items.Add("No Match ...") 'added to fix japanese form autosize issue
+                Else
+                    ' In Japanese the placeholder is empty; index 0 must exist for the selection below.
+                    cmbResults.Items.Add("")
                 End If
                 cmbResults.SelectedIndex = 0
             End If
@@ -103,7 +106,7 @@ Public Class frmUser
             '----------------------
             fMain.uNameID = NameID(cmbResults.SelectedIndex) 'Remember USER Selection
             Dim rdr As OleDbDataReader, cmd As OleDbCommand, cn As OleDbConnection
-            cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+            cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
             cmd = New OleDbCommand("SELECT * FROM tCustomer where ID = " & NameID(cmbResults.SelectedIndex) & " ", cn)
             cmd.Connection.Open()
             rdr = cmd.ExecuteReader(CommandBehavior.Default)
@@ -239,7 +242,7 @@ Public Class frmUser
         Dim rdr As OleDbDataReader
         Dim cmd, cmdDelShot As OleDbCommand
         Dim shotFile, shotDir, videoFile, annFlagFile, annVideoFile, annLabelFile As String
-        Dim cn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+        Dim cn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         cmd = New OleDbCommand("SELECT * FROM tshotdata WHERE SessionName = ? AND fk_tCustomer = ? order by Shot_Nbr", cn)
         cmd.Parameters.AddWithValue("@SessionName", cmbSession.Text)
         cmd.Parameters.AddWithValue("@fk_tCustomer", fMain.uNameID)
@@ -256,7 +259,7 @@ Public Class frmUser
             ' Check to Objects associated with this Session and Delete them
 
             ' Delete Ball, Traj and video images
-            shotDir = Application.StartupPath & "\StudentFiles" & rdr("fk_tCustomer")
+            shotDir = Application.StartupPath & "\StudentFiles\StudentFiles" & rdr("fk_tCustomer")
             'If File or Path exists, Continue
             If Len(Dir(shotDir, FileAttribute.Directory)) > 0 Then
                 ' The trajectory image name is the ball file name up to its first dot plus
@@ -314,7 +317,7 @@ Public Class frmUser
         Dim intRecords As Integer
         Dim x As Integer = 0
         If Trim(cmbResults.Text) = "" Then Exit Sub
-        cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+        cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         cmd = New OleDbCommand("SELECT * FROM tshotdata WHERE SessionName = ? AND fk_tCustomer = ? order by Shot_Nbr", cn)
         cmd.Parameters.AddWithValue("@SessionName", cmbSession.Text)
         cmd.Parameters.AddWithValue("@fk_tCustomer", fMain.uNameID)
@@ -377,7 +380,7 @@ Public Class frmUser
         'SKILL CATEGORY AREA
         Dim rdr As OleDbDataReader
         'LOAD SKILL CATEGORY LIST
-        cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & fMain.appPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+        cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & fMain.appPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         cmd = New OleDbCommand("SELECT skill FROM lkuSkill", cn)
         cmd.Connection.Open()
         rdr = cmd.ExecuteReader(CommandBehavior.Default)
@@ -393,10 +396,10 @@ Public Class frmUser
         Dim sItmTmp As String = ""
         Dim itmCount As Integer
 
-        cn2 = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+        cn2 = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         cmd2 = New OleDbCommand
         cmd2.CommandText = "SELECT id, Item, Club FROM lkuItem order by id"
-        cmd2.Connection = cn
+        cmd2.Connection = cn2
         cmd2.Connection.Open()
         rdr2 = cmd2.ExecuteReader(CommandBehavior.Default)
         treeItem.Nodes.Clear()
@@ -427,7 +430,7 @@ Public Class frmUser
         Dim cmd As OleDbCommand, cn As OleDbConnection
         Dim records As Integer
         Dim skill, strSql As String
-        cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+        cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         ' Both lookup tables are emptied and rebuilt from the trees, so whatever the trees hold
         ' when this runs becomes the whole list.
         cmd = New OleDbCommand("Delete * from lkuSkill", cn)
@@ -662,7 +665,7 @@ Public Class frmUser
                 fMain.lCustName.Text = txtName.Text & "  (" & hand & ")"
                 fMain.uName = txtName.Text
                 '- Populate Grid with data from Data recordset
-                cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+                cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
                 ' uNameID is an Integer and goes into the text; only the session name is passed as
                 ' a parameter.
                 Dim strSql As String = "SELECT * FROM tshotdata WHERE fk_tCustomer = " & fMain.uNameID & " AND SessionName = ? order by ID"
@@ -704,6 +707,7 @@ Public Class frmUser
                     fMain.sShotData(fMain.CurrentShortNbr).score = rdr("launchEfficiency") : fMain.sShotData(fMain.CurrentShortNbr).sideAngle = rdr("Side_Angle")
                     fMain.sShotData(fMain.CurrentShortNbr).sideSpin = rdr("Side_Spin") : fMain.sShotData(fMain.CurrentShortNbr).TotalDist = rdr("Total_Distance")
                     fMain.sShotData(fMain.CurrentShortNbr).TotalOffLine = rdr("Total_OffLine")
+                    fMain.sShotData(fMain.CurrentShortNbr).DateCreated = rdr("Date_Created")
 
                     fMain.sShotData(fMain.CurrentShortNbr).descendingAngle = rdr("DescendingAngle") : fMain.sShotData(fMain.CurrentShortNbr).roll = rdr("Roll")
                     ' The path matches the folder made on save: for customer 42 it is the startup
@@ -764,7 +768,7 @@ Public Class frmUser
         Dim rdr As OleDbDataReader
         Dim cmd, cmdDelShot As OleDbCommand
         Dim shotFile, shotDir As String
-        Dim cn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+        Dim cn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         cmd = New OleDbCommand("SELECT * FROM tshotdata WHERE SessionName = ? AND fk_tCustomer = ? order by Shot_Nbr", cn)
         cmd.Parameters.AddWithValue("@SessionName", cmbSession.Text)
         cmd.Parameters.AddWithValue("@fk_tCustomer", fMain.uNameID)
@@ -820,7 +824,7 @@ Public Class frmUser
 
         fMain.ResetDisplay(True, True)
         '----------------------
-        Dim cn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=YOUR_DB_PASSWORD;User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=YOUR_DB_PASSWORD")
+        Dim cn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         Dim strSql As String, records As Integer = 0
         Dim hand As String = ""
         Dim hand2 As String
@@ -904,7 +908,7 @@ Public Class frmUser
 
             fMain.CurrSessionName = cmbSession.Text
 
-            fMain.llItem.Text = "vls"
+            fMain.llItem.Text = "Select Item ... "
 
             ActivityTab_Click()
         Else

@@ -124,6 +124,16 @@ Public Class RecordsTests
         Press(f, "butFind")
         Assert.Equal({"No Match ..."}, results.Items.Cast(Of String))
         Assert.Equal(0, Field(main, "uNameID"))
+        ' the same in Japanese, with an empty placeholder
+        Dim Culture = Threading.Thread.CurrentThread.CurrentUICulture
+        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("ja-JP")
+        Try
+            Assert.Empty(Answering(Sub() Press(f, "butFind")))
+        Finally
+            Threading.Thread.CurrentThread.CurrentUICulture = Culture
+        End Try
+        Assert.Equal({""}, results.Items.Cast(Of String))
+        Assert.Equal(0, Field(main, "uNameID"))
         f.Close()
         CloseMain(main)
     End Sub
@@ -190,6 +200,7 @@ Public Class RecordsTests
         Store(main, bob, "01/02/2025 Driving", 2, 176, 600)
         Dim video As String = Store(main, bob, "01/03/2025 Irons", 1, 180, 480)(18)
         File.WriteAllText(Path.Combine(Beside, "StudentFiles", "StudentFiles" & bob, video), "")
+        Query("UPDATE tShotData SET Date_Created = '2025-01-02 10:00:00' WHERE SessionName = '01/02/2025 Driving'")
         Find(f, "txtSearch").Text = "Bob"
         Press(f, "butFind")
         CType(Find(f, "cmbSession"), ComboBox).SelectedIndex = 1
@@ -206,6 +217,8 @@ Public Class RecordsTests
         Assert.Equal(135.0, CDbl(grid.GetData(avg, "BallSpeed")), 1)
         Assert.Equal(225.0, CDbl(grid.GetData(avg, "Carry")), 1)
         Assert.Equal({150.0, 120.0}, rows.Where(Function(r) r <> avg).Select(Function(r) Math.Round(CDbl(grid.GetData(r, "BallSpeed")), 1)))
+        ' a second click on a shot of an earlier day gives back the files of that day
+        Assert.Equal("250102_1.avi", Store(main, bob, "01/02/2025 Driving", 1, 220, 760, True)(18))
 
         ' Delete session: the chosen session's rows and files go, the other session stays
         f = OpenUser(main)
@@ -217,6 +230,12 @@ Public Class RecordsTests
         Assert.Equal(2L, Query("SELECT count(*) FROM tShotData"))
         Assert.False(File.Exists(Path.Combine(Beside, "StudentFiles", "StudentFiles" & bob, video)))
         Assert.Equal({"01/02/2025 Driving"}, CType(Find(f, "cmbSession"), ComboBox).Items.Cast(Of String))
+        ' deleteSession does the same for the session chosen
+        video = Path.Combine(Beside, "StudentFiles", "StudentFiles" & bob, Query("SELECT VideoFile FROM tShotData WHERE ID = 1"))
+        File.WriteAllText(video, "")
+        f.GetType().GetMethod("deleteSession", Hidden).Invoke(f, Nothing)
+        Assert.Equal(0L, Query("SELECT count(*) FROM tShotData"))
+        Assert.False(File.Exists(video))
         f.Close()
         CloseMain(main)
     End Sub
@@ -294,7 +313,22 @@ Public Class RecordsTests
             b.Save(logo)
         End Using
         File.Delete(Path.Combine(Beside, "images", "fitlogo.bmp"))
+        ' with no images folder the logo can't be copied: the error is shown, nothing is saved and the window stays
         Dim c As New Global.vFit.frmCompany
+        c.SetRef(main)
+        c.Show()
+        Find(c, "txtLogoPath").Text = logo
+        Directory.Move(Path.Combine(Beside, "images"), Path.Combine(Beside, "images.away"))
+        Try
+            Assert.Single(Answering(Sub() Press(c, "butUpdate")))
+        Finally
+            Directory.Move(Path.Combine(Beside, "images.away"), Path.Combine(Beside, "images"))
+        End Try
+        Assert.False(c.IsDisposed)
+        Assert.Equal(0L, Query("SELECT count(*) FROM Company"))
+        c.Close()
+
+        c = New Global.vFit.frmCompany
         c.SetRef(main)
         c.Show()
         Find(c, "txtName").Text = "Fit Center"
