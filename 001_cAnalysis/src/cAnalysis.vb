@@ -43,10 +43,8 @@ Partial Public Class cAnalysis
         setStyle = Me.grdAnal.Styles.Add("White")
         setStyle.BackColor = Color.FromArgb(255, 29, 29, 29)
         setStyle.ForeColor = Color.White
-        Dim sText As String = ""
         For r = 1 To 13
             For c = 1 To 15
-                sText = ""
                 Me.grdAnal.SetCellStyle(c, r, setStyle)
                 Me.grdAnal.SetData(c, r, Nothing, True)
             Next
@@ -74,9 +72,8 @@ Partial Public Class cAnalysis
         'launch angle
         startAngle = Int(launchAngle) - 3
         stopAngle = Int(launchAngle) + 3
-        Dim f As Integer
 
-        f = asFlight(ballSpeedFPS, launchAngle, backSpin, sideSpin, sideAngle)
+        asFlight(ballSpeedFPS, launchAngle, backSpin, sideSpin, sideAngle)
         ' The measured shot is simulated first so each cell is compared with the simulator's own
         ' figure for that shot.
         asGetFlightYd(carryDistYd, offlineYd, totaldistanceYd, dblVal, rollMPH, MaxHPFT, hangTime)
@@ -98,9 +95,8 @@ Partial Public Class cAnalysis
         If (startSpin < stopSpin) Then startSpin = stopSpin
 
         Dim h As Integer = 1
-        Dim s As Integer = startSpin
         ' h runs from 1 to 15, one header for each spin row of the 16-row grid.
-        While (h < (13 + 2) + 1)
+        While (h < Me.grdAnal.Rows.Count)
             Me.grdAnal.SetData(h, 0, startSpin, True)
             startSpin = startSpin + p2
             h = h + 1
@@ -135,11 +131,7 @@ Partial Public Class cAnalysis
 
         For ys As Integer = 1 To 13
             For a As Integer = 1 To 15
-                If ys = 1 Then
-                    f = asFlight(ballSpeedFPS, Me.grdAnal.GetData(0, ys), Me.grdAnal.GetData(a, 0), sideSpin, sideAngle)
-                Else
-                    f = asFlight(ballSpeedFPS, Me.grdAnal.GetData(0, ys), Me.grdAnal.GetData(a, 0), sideSpin, sideAngle)
-                End If
+                asFlight(ballSpeedFPS, Me.grdAnal.GetData(0, ys), Me.grdAnal.GetData(a, 0), sideSpin, sideAngle)
                 asGetFlightYd(MaxYDFT, offlineYd, MaxHPYARD, dblVal, RunoutYd, MaxHPFT, hangTime)
 
                 MaxYDFT = CInt(Convert(MaxYDFT * 3, UnitType.Distance, False))
