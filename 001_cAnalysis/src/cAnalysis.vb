@@ -7,7 +7,7 @@ Partial Public Class cAnalysis
     ''' the asFlight call it reports on, so the two calls must stay paired and in that order.
     ''' </summary>
     Private Declare Function asFlight Lib "asFlight.dll" (ByVal v As Double, ByVal a As Double, ByVal b As Double, ByVal s As Double, ByVal sa As Double) As Integer
-    Private Declare Function asSetWeather Lib "asFlight.dll" (ByVal altitude As Double, ByVal tempeture As Double, ByVal HumidityPercent As Double, ByVal BarometerINHG As Double, ByVal WindSpeedMPH As Double, ByVal WindDirectionDegree As Double) As Boolean
+    Private Declare Function asSetWeather Lib "asFlight.dll" (ByVal altitude As Double, ByVal temperature As Double, ByVal HumidityPercent As Double, ByVal BarometerINHG As Double, ByVal WindSpeedMPH As Double, ByVal WindDirectionDegree As Double) As Boolean
     Private Declare Function asGetFlightYd Lib "asFlight.dll" (ByRef cdr As Double, ByRef col As Double, ByRef tdr As Double, ByRef tol As Double, ByRef roll As Double, ByRef alt As Double, ByRef t As Double) As Boolean
 
     Private mCarryYd As Double = 0
@@ -33,20 +33,20 @@ Partial Public Class cAnalysis
     End Enum
 
     ''' <summary>
-    ''' The first index is the row, so c runs over the 15 spin rows and r over the 13 angle columns.
-    ''' Headers in row 0 and column 0 are kept.
+    ''' The first index is the row, so row runs over the 15 spin rows and col over the 13 angle
+    ''' columns. Headers in row 0 and column 0 are kept.
     ''' </summary>
     Public Sub resetGrid()
         Dim setStyle As CellStyle
-        Dim c, r As Integer
+        Dim row, col As Integer
 
         setStyle = Me.grdAnal.Styles.Add("White")
         setStyle.BackColor = Color.FromArgb(255, 29, 29, 29)
         setStyle.ForeColor = Color.White
-        For r = 1 To 13
-            For c = 1 To 15
-                Me.grdAnal.SetCellStyle(c, r, setStyle)
-                Me.grdAnal.SetData(c, r, Nothing, True)
+        For col = 1 To 13
+            For row = 1 To 15
+                Me.grdAnal.SetCellStyle(row, col, setStyle)
+                Me.grdAnal.SetData(row, col, Nothing, True)
             Next
         Next
     End Sub
@@ -58,15 +58,15 @@ Partial Public Class cAnalysis
     Public Sub DoAnalysis(ByVal ballSpeedFPS As Double, ByVal launchAngle As Double, _
                           ByVal backSpin As Double, ByVal sideSpin As Double, ByVal sideAngle As Double)
 
-        Dim rollMPH, totaldistanceYd As Double
+        Dim rollYd, totaldistanceYd As Double
         ' A shot that is too slow or too flat leaves the previous table as it was.
         If (ballSpeedFPS < 10 Or launchAngle < 1) Then Exit Sub
 
         Dim startAngle, stopAngle As Double
-        Dim startSpin, stopSpin As Integer
-        Dim dblVal As Double
-        Dim carryDistYd, offlineYd, MaxHPFT, hangTime As Double
-        Dim MaxYDFT, MaxHPYARD, RunoutYd As Double
+        Dim startSpin, minSpin As Integer
+        Dim totalOfflineYd As Double
+        Dim carryDistYd, offlineYd, maxHeight, hangTime As Double
+        Dim cellCarry, cellTotal, cellRoll As Double
         Dim i As Integer
 
         'launch angle
@@ -76,7 +76,7 @@ Partial Public Class cAnalysis
         asFlight(ballSpeedFPS, launchAngle, backSpin, sideSpin, sideAngle)
         ' The measured shot is simulated first so each cell is compared with the simulator's own
         ' figure for that shot.
-        asGetFlightYd(carryDistYd, offlineYd, totaldistanceYd, dblVal, rollMPH, MaxHPFT, hangTime)
+        asGetFlightYd(carryDistYd, offlineYd, totaldistanceYd, totalOfflineYd, rollYd, maxHeight, hangTime)
         mCarryYd = carryDistYd : mCarryOL = offlineYd : mTotal = totaldistanceYd
 
         i = 1
@@ -87,18 +87,18 @@ Partial Public Class cAnalysis
             i = i + 1
         Next
 
-        startSpin = 500 : stopSpin = 0 : Dim p2 As Integer = 250
+        startSpin = 500 : minSpin = 0 : Dim spinStep As Integer = 250
         ' backSpin is rounded down to a multiple of 500 and the start is set 1750 below that,
         ' floored at 0. For example, 3200 gives rows 1250 to 4750 in steps of 250. The top row
         ' always exceeds backSpin, so a marker cell always exists.
         startSpin = CInt(startSpin * Int(backSpin / startSpin) - 1750)
-        If (startSpin < stopSpin) Then startSpin = stopSpin
+        If (startSpin < minSpin) Then startSpin = minSpin
 
         Dim h As Integer = 1
         ' h runs from 1 to 15, one header for each spin row of the 16-row grid.
         While (h < Me.grdAnal.Rows.Count)
             Me.grdAnal.SetData(h, 0, startSpin, True)
-            startSpin = startSpin + p2
+            startSpin = startSpin + spinStep
             h = h + 1
         End While
 
@@ -127,81 +127,81 @@ Partial Public Class cAnalysis
         ' way, so they compare in whole units.
         carryDistYd = CInt(Convert(carryDistYd * 3, UnitType.Distance, False))
         totaldistanceYd = CInt(Convert(totaldistanceYd * 3, UnitType.Distance, False))
-        rollMPH = CInt(Convert(rollMPH * 3, UnitType.Distance, False))
+        rollYd = CInt(Convert(rollYd * 3, UnitType.Distance, False))
 
-        For ys As Integer = 1 To 13
-            For a As Integer = 1 To 15
-                asFlight(ballSpeedFPS, Me.grdAnal.GetData(0, ys), Me.grdAnal.GetData(a, 0), sideSpin, sideAngle)
-                asGetFlightYd(MaxYDFT, offlineYd, MaxHPYARD, dblVal, RunoutYd, MaxHPFT, hangTime)
+        For angleCol As Integer = 1 To 13
+            For spinRow As Integer = 1 To 15
+                asFlight(ballSpeedFPS, Me.grdAnal.GetData(0, angleCol), Me.grdAnal.GetData(spinRow, 0), sideSpin, sideAngle)
+                asGetFlightYd(cellCarry, offlineYd, cellTotal, totalOfflineYd, cellRoll, maxHeight, hangTime)
 
-                MaxYDFT = CInt(Convert(MaxYDFT * 3, UnitType.Distance, False))
-                MaxHPYARD = CInt(Convert(MaxHPYARD * 3, UnitType.Distance, False))
-                RunoutYd = CInt(Convert(RunoutYd * 3, UnitType.Distance, False))
+                cellCarry = CInt(Convert(cellCarry * 3, UnitType.Distance, False))
+                cellTotal = CInt(Convert(cellTotal * 3, UnitType.Distance, False))
+                cellRoll = CInt(Convert(cellRoll * 3, UnitType.Distance, False))
 
                 ' DistanceAnalyzed starts at 0, which is Carry.
                 Select Case DistanceAnalyzed
                     Case Flight_Distance.Roll
                         ' A value within one unit either way counts as equal. With a measured 150,
                         ' a cell of 148 is red, 149 to 151 is black and 152 is green.
-                        If (RunoutYd < (rollMPH - 1)) Then
-                            Me.grdAnal.SetCellStyle(a, ys, sRed)
-                        ElseIf RunoutYd > (rollMPH + 1) Then
-                            Me.grdAnal.SetCellStyle(a, ys, sGreen)
+                        If (cellRoll < (rollYd - 1)) Then
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sRed)
+                        ElseIf cellRoll > (rollYd + 1) Then
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sGreen)
                         Else
-                            Me.grdAnal.SetCellStyle(a, ys, sBlack)
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sBlack)
                         End If
-                        Me.grdAnal.SetData(a, ys, RunoutYd, True)
+                        Me.grdAnal.SetData(spinRow, angleCol, cellRoll, True)
 
                     Case Flight_Distance.TotalDistance
-                        If (MaxHPYARD < (totaldistanceYd - 1)) Then
-                            Me.grdAnal.SetCellStyle(a, ys, sRed)
-                        ElseIf MaxHPYARD > (totaldistanceYd + 1) Then
-                            Me.grdAnal.SetCellStyle(a, ys, sGreen)
+                        If (cellTotal < (totaldistanceYd - 1)) Then
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sRed)
+                        ElseIf cellTotal > (totaldistanceYd + 1) Then
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sGreen)
                         Else
-                            Me.grdAnal.SetCellStyle(a, ys, sBlack)
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sBlack)
                         End If
-                        Me.grdAnal.SetData(a, ys, MaxHPYARD, True)
+                        Me.grdAnal.SetData(spinRow, angleCol, cellTotal, True)
 
                     Case Flight_Distance.Carry
-                        If (MaxYDFT < (carryDistYd - 1)) Then
-                            Me.grdAnal.SetCellStyle(a, ys, sRed)
-                        ElseIf MaxYDFT > (carryDistYd + 1) Then
-                            Me.grdAnal.SetCellStyle(a, ys, sGreen)
+                        If (cellCarry < (carryDistYd - 1)) Then
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sRed)
+                        ElseIf cellCarry > (carryDistYd + 1) Then
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sGreen)
                         Else
-                            Me.grdAnal.SetCellStyle(a, ys, sBlack)
+                            Me.grdAnal.SetCellStyle(spinRow, angleCol, sBlack)
                         End If
-                        Me.grdAnal.SetData(a, ys, MaxYDFT, True)
+                        Me.grdAnal.SetData(spinRow, angleCol, cellCarry, True)
                 End Select
 
                 ' Only the first cell in this scan order whose angle and spin both reach the
                 ' measured values is marked. The marker then goes to whichever is nearer: that
                 ' cell or the previous column and row. Ties go to the later cell.
                 If (Not bHit) Then
-                    If (Me.grdAnal.GetData(0, ys) >= launchAngle) And _
-                       (Me.grdAnal.GetData(a, 0) >= backSpin) Then
+                    If (Me.grdAnal.GetData(0, angleCol) >= launchAngle) And _
+                       (Me.grdAnal.GetData(spinRow, 0) >= backSpin) Then
                         Dim x1, x2, y1, y2 As Double
                         Dim rAngle, rSpin As Integer
 
-                        ' ys is at least 2 here because column 1 is always below launchAngle, so
-                        ' ys - 1 is a real angle column. x1 and y1 are never negative.
-                        x1 = (Me.grdAnal.GetData(0, ys) - launchAngle)
-                        x2 = Math.Abs(Me.grdAnal.GetData(0, (ys - 1)) - launchAngle)
-                        y1 = (Me.grdAnal.GetData(a, 0) - backSpin)
-                        y2 = Math.Abs(Me.grdAnal.GetData(a - 1, 0) - backSpin)
+                        ' angleCol is at least 2 here because column 1 is always below launchAngle,
+                        ' so angleCol - 1 is a real angle column. x1 and y1 are never negative.
+                        x1 = (Me.grdAnal.GetData(0, angleCol) - launchAngle)
+                        x2 = Math.Abs(Me.grdAnal.GetData(0, (angleCol - 1)) - launchAngle)
+                        y1 = (Me.grdAnal.GetData(spinRow, 0) - backSpin)
+                        y2 = Math.Abs(Me.grdAnal.GetData(spinRow - 1, 0) - backSpin)
 
                         If (x1 > x2) Then
-                            rAngle = (ys - 1)
+                            rAngle = (angleCol - 1)
                         Else
-                            rAngle = ys
+                            rAngle = angleCol
                         End If
 
                         If (y1 > y2) Then
-                            rSpin = (a - 1)
+                            rSpin = (spinRow - 1)
                         Else
-                            rSpin = a
+                            rSpin = spinRow
                         End If
                         ' Row 1 can only be the hit when the start spin was floored at 0, and then
-                        ' a - 1 is the header row. This keeps the marker on a value row.
+                        ' spinRow - 1 is the header row. This keeps the marker on a value row.
                         If rSpin = 0 Then rSpin = 1
 
                         Me.grdAnal.SetCellStyle(rSpin, rAngle, sYellow)
@@ -323,12 +323,12 @@ Partial Public Class cAnalysis
         style.BackColor = Color.FromArgb(255, 29, 29, 29)
         style.ForeColor = Color.White
 
-        For dValue As Integer = 0 To Me.grdAnal.Rows.Count - 1
-            Me.grdAnal.SetCellStyle(dValue, 0, style)
+        For row As Integer = 0 To Me.grdAnal.Rows.Count - 1
+            Me.grdAnal.SetCellStyle(row, 0, style)
         Next
 
-        For dValue As Integer = 0 To Me.grdAnal.Cols.Count - 1
-            Me.grdAnal.SetCellStyle(0, dValue, style)
+        For col As Integer = 0 To Me.grdAnal.Cols.Count - 1
+            Me.grdAnal.SetCellStyle(0, col, style)
         Next
 
 
