@@ -1,23 +1,23 @@
 Public Class frmComment
-    Private f1 As cReports
+    Private report As cReports
     ''' <summary>
-    ''' Call before OK or Cancel is clicked; both handlers use f1.
+    ''' Call before OK or Cancel is clicked; both handlers use report.
     ''' </summary>
-    Public Sub setRef(ByRef fmain As cReports)
-        f1 = fmain
+    Public Sub setRef(ByRef reportControl As cReports)
+        report = reportControl
     End Sub
     Private Sub frmComment_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtComments.Focus()
     End Sub
 
     Private Sub butOk1_button_Click() Handles butOk1.button_Click
-        f1.Comment = Trim(txtComments.Text)
-        f1.ShowGrd()
+        report.Comment = Trim(txtComments.Text)
+        report.ShowGrd()
     End Sub
 
     Private Sub butCancel1_button_Click() Handles butCancel1.button_Click
         ' Cancel overwrites any comment the report window already held.
-        f1.Comment = ""
-        f1.ShowCancel()
+        report.Comment = ""
+        report.ShowCancel()
     End Sub
 End Class
