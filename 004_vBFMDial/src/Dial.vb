@@ -38,7 +38,7 @@ Public Class Dial
             ' Zero clears the caption, while any other value shows a label, even Center. The spin
             ' and side angle setters and Dial_Text all write this same caption, so whichever is
             ' set last wins.
-            lText.Text = IIf(value = 0, "", SideSpinTxt(Val(Real_SpinValue)))
+            lText.Text = IIf(value = 0, "", SideSpinTxt(Real_SpinValue))
         End Set
     End Property
     Private Real_SideAngleValue As Double
@@ -48,7 +48,7 @@ Public Class Dial
         End Get
         Set(ByVal value As Double)
             Real_SideAngleValue = value
-            lText.Text = IIf(value = 0, "", SideAngletxt(Val(Real_SideAngleValue)))
+            lText.Text = IIf(value = 0, "", SideAngleTxt(Real_SideAngleValue))
         End Set
     End Property
 
@@ -163,9 +163,9 @@ Public Class Dial
                 Return "Center"
         End Select
     End Function
-    Private Function SideAngletxt(ByVal SideAngleNbr As Double) As String
+    Private Function SideAngleTxt(ByVal SideAngleNbr As Double) As String
         ' The limits are exclusive here too: 0.5 gives Center, 0.6 gives Push and -0.6 gives Pull.
-        Select Case Val(SideAngleNbr)
+        Select Case SideAngleNbr
             Case Is < -0.5
                 Return "Pull"
             Case Is > 0.5
