@@ -16,7 +16,7 @@ Public Class Dial
     ''' No picture appears until DialImage is assigned, because this default does not set
     ''' BackgroundImage.
     ''' </summary>
-    Private Dial_Value As Dials = Dials.BallSpeed
+    Private Dial_Image As Dials = Dials.BallSpeed
     ''' <summary>
     ''' The text is shown exactly as given, with no number formatting.
     ''' </summary>
@@ -54,11 +54,11 @@ Public Class Dial
 
     Public Property DialImage() As Dials
         Get
-            Return Dial_Value
+            Return Dial_Image
         End Get
         Set(ByVal value As Dials)
-            Dial_Value = value
-            Select Case Dial_Value
+            Dial_Image = value
+            Select Case Dial_Image
                 Case Dials.BackSpin
                     Me.BackgroundImage = My.Resources.Resource1.Dial_backspin
                 Case Dials.BallSpeed
@@ -120,7 +120,7 @@ Public Class Dial
             lText.Text = value
         End Set
     End Property
-    Public Property Dial_Text_Font() As Font
+    Public Property Dial_Value_Font() As Font
         Get
             Return lValue.Font
         End Get

@@ -1273,7 +1273,7 @@ Partial Class Form1
         Me.DialDescAngle.Dial_SpinValue = 0.0R
         Me.DialDescAngle.Dial_Text = ""
         Me.DialDescAngle.Dial_Text_Color = System.Drawing.Color.WhiteSmoke
-        Me.DialDescAngle.Dial_Text_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DialDescAngle.Dial_Value_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DialDescAngle.Dial_Text_Left = 45
         Me.DialDescAngle.Dial_Text_Top = 49
         Me.DialDescAngle.Dial_Value_Position_Height = 25
@@ -1295,7 +1295,7 @@ Partial Class Form1
         Me.DialSideAngle.Dial_SpinValue = 0.0R
         Me.DialSideAngle.Dial_Text = "Push"
         Me.DialSideAngle.Dial_Text_Color = System.Drawing.Color.WhiteSmoke
-        Me.DialSideAngle.Dial_Text_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DialSideAngle.Dial_Value_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DialSideAngle.Dial_Text_Left = 45
         Me.DialSideAngle.Dial_Text_Top = 49
         Me.DialSideAngle.Dial_Value_Position_Height = 25
@@ -1317,7 +1317,7 @@ Partial Class Form1
         Me.DialSideSpin.Dial_SpinValue = 0.0R
         Me.DialSideSpin.Dial_Text = "Hook"
         Me.DialSideSpin.Dial_Text_Color = System.Drawing.Color.WhiteSmoke
-        Me.DialSideSpin.Dial_Text_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DialSideSpin.Dial_Value_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DialSideSpin.Dial_Text_Left = 45
         Me.DialSideSpin.Dial_Text_Top = 49
         Me.DialSideSpin.Dial_Value_Position_Height = 25
@@ -1339,7 +1339,7 @@ Partial Class Form1
         Me.DialBackSpin.Dial_SpinValue = 0.0R
         Me.DialBackSpin.Dial_Text = ""
         Me.DialBackSpin.Dial_Text_Color = System.Drawing.Color.WhiteSmoke
-        Me.DialBackSpin.Dial_Text_Font = New System.Drawing.Font("Arial Narrow", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DialBackSpin.Dial_Value_Font = New System.Drawing.Font("Arial Narrow", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DialBackSpin.Dial_Text_Left = 45
         Me.DialBackSpin.Dial_Text_Top = 50
         Me.DialBackSpin.Dial_Value_Position_Height = 25
@@ -1361,7 +1361,7 @@ Partial Class Form1
         Me.DialLaunchAngle.Dial_SpinValue = 0.0R
         Me.DialLaunchAngle.Dial_Text = ""
         Me.DialLaunchAngle.Dial_Text_Color = System.Drawing.Color.WhiteSmoke
-        Me.DialLaunchAngle.Dial_Text_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DialLaunchAngle.Dial_Value_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DialLaunchAngle.Dial_Text_Left = 45
         Me.DialLaunchAngle.Dial_Text_Top = 49
         Me.DialLaunchAngle.Dial_Value_Position_Height = 25
@@ -1383,7 +1383,7 @@ Partial Class Form1
         Me.DialClubSpeed.Dial_SpinValue = 0.0R
         Me.DialClubSpeed.Dial_Text = ""
         Me.DialClubSpeed.Dial_Text_Color = System.Drawing.Color.WhiteSmoke
-        Me.DialClubSpeed.Dial_Text_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DialClubSpeed.Dial_Value_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DialClubSpeed.Dial_Text_Left = 45
         Me.DialClubSpeed.Dial_Text_Top = 49
         Me.DialClubSpeed.Dial_Value_Position_Height = 25
@@ -1405,7 +1405,7 @@ Partial Class Form1
         Me.DialBallSpeed.Dial_SpinValue = 0.0R
         Me.DialBallSpeed.Dial_Text = ""
         Me.DialBallSpeed.Dial_Text_Color = System.Drawing.Color.WhiteSmoke
-        Me.DialBallSpeed.Dial_Text_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DialBallSpeed.Dial_Value_Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DialBallSpeed.Dial_Text_Left = 45
         Me.DialBallSpeed.Dial_Text_Top = 49
         Me.DialBallSpeed.Dial_Value_Position_Height = 25
