@@ -6,7 +6,7 @@ Public Class Impact
     ''' This starts as TextOnly, but the effective launch labels are shown or hidden only when
     ''' Show_Data is set.
     ''' </summary>
-    Private Show_Text As Integer = ShowData.TextOnly
+    Private Show_Mode As Integer = ShowData.TextOnly
     Private Use_DriverImage As Boolean = True
     Private Jpn As Boolean = False
     Private Size_Mode As Integer = 0
@@ -72,14 +72,14 @@ Public Class Impact
 #Region "Show_Data"
     Public Property Show_Data() As ShowData
         Get
-            Return Show_Text
+            Return Show_Mode
         End Get
         Set(ByVal ShowIt As ShowData)
             ' Only the effective launch labels change visibility here. Values already shown keep
             ' their old format until their properties are set again, so set this before the angle
             ' values.
-            Show_Text = ShowIt
-            If Show_Text = ShowData.TextOnly Then
+            Show_Mode = ShowIt
+            If Show_Mode = ShowData.TextOnly Then
                 lEffLabel.Visible = False
                 lEffLoft.Visible = False
                 Label7.Visible = False
@@ -122,7 +122,7 @@ Public Class Impact
             End If
             lAttackAngle.Tag = lVal
             lAttackLarge.Tag = lVal
-            Select Case Show_Text
+            Select Case Show_Mode
                 Case ShowData.NumbersOnly
                     ' NumbersOnly drops the sign, so up and down read the same. The Tag keeps the
                     ' signed value for DrawLines.
@@ -177,7 +177,7 @@ Public Class Impact
                 lVal = Str(-1 * Val(lVal))
                 lPath.Tag = lVal
                 lClubPathLarge.Tag = lVal
-                Select Case Show_Text
+                Select Case Show_Mode
                     Case ShowData.NumbersOnly
                         lPath.Text = lVal
                         lClubPathLarge.Text = lVal
@@ -227,7 +227,7 @@ Public Class Impact
                 lVal = Str(-1 * Val(lVal))
                 lClubFaceAngle.Tag = lVal
                 lClubFaceLarge.Tag = lVal
-                Select Case Show_Text
+                Select Case Show_Mode
                     Case ShowData.NumbersOnly
                         lClubFaceAngle.Text = lVal
                         lClubFaceLarge.Text = lVal
