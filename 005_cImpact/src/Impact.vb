@@ -384,7 +384,6 @@ Public Class Impact
     Public Sub DrawLines()
         Dim rVal As Integer = 160
         Dim pRval As Integer = 71
-        Dim fRVal As Integer = 53
         ' These centres are pixel positions in the club bitmap, not in the control, because the
         ' lines are drawn through Graphics.FromImage onto the image itself.
         Dim ballCx As Integer = 299
