@@ -382,8 +382,8 @@ Public Class Impact
     ''' from the Tags of the small-layout labels, so set those values before calling it.
     ''' </summary>
     Public Sub DrawLines()
-        Dim rVal As Integer = 160
-        Dim pRval As Integer = 71
+        Dim lineLen As Integer = 160
+        Dim faceLen As Integer = 71
         ' These centres are pixel positions in the club bitmap, not in the control, because the
         ' lines are drawn through Graphics.FromImage onto the image itself.
         Dim ballCx As Integer = 299
@@ -395,11 +395,11 @@ Public Class Impact
         Dim faceRad1, faceRad2 As Double
         Dim attackRad As Double
         Dim ballPathRad As Double '24 MAR 2010
-        Dim club_face1, club_face2 As Double
+        Dim faceRad3, faceRad4 As Double
         Dim attX1, attY1 As Integer
 
         Dim patX1, patY1 As Integer
-        Dim BallX7, BallY7 As Integer '24 MAR 2010
+        Dim ballPathX, ballPathY As Integer '24 MAR 2010
 
         Dim faceX1, faceY1, faceX2, faceY2, faceX3, faceY3, faceX4, faceY4 As Integer
         Dim shaftX, shaftY As Integer
@@ -426,34 +426,34 @@ Public Class Impact
         ballPathRad = (360 - (-1 * Val(lBallPath.Tag))) * Math.PI / 180
 #End Region
 #Region "ClubFace"
-        club_face1 = ((360 + Val(lClubFaceAngle.Tag) - 86) * Math.PI / 180)
-        club_face2 = ((360 + Val(lClubFaceAngle.Tag) + 88) * Math.PI / 180)
+        faceRad3 = ((360 + Val(lClubFaceAngle.Tag) - 86) * Math.PI / 180)
+        faceRad4 = ((360 + Val(lClubFaceAngle.Tag) + 88) * Math.PI / 180)
 #End Region
 
         ' Assigning a Double to an Integer here rounds to the nearest whole pixel rather than
         ' truncating.
-        shaftX = (rVal * Math.Cos(shaftRad) + headCx)
-        shaftY = (rVal * Math.Sin(shaftRad) + headCy + 4)
+        shaftX = (lineLen * Math.Cos(shaftRad) + headCx)
+        shaftY = (lineLen * Math.Sin(shaftRad) + headCy + 4)
 
-        faceX1 = (pRval * Math.Cos(faceRad1) + headCx)
-        faceY1 = (pRval * Math.Sin(faceRad1) + headCy)
-        faceX2 = (pRval * Math.Cos(faceRad2) + headCx)
-        faceY2 = (pRval * Math.Sin(faceRad2) + headCy)
+        faceX1 = (faceLen * Math.Cos(faceRad1) + headCx)
+        faceY1 = (faceLen * Math.Sin(faceRad1) + headCy)
+        faceX2 = (faceLen * Math.Cos(faceRad2) + headCx)
+        faceY2 = (faceLen * Math.Sin(faceRad2) + headCy)
 
-        attX1 = (rVal * Math.Cos(attackRad) + headCx)
-        attY1 = (rVal * Math.Sin(attackRad) + headCy)
+        attX1 = (lineLen * Math.Cos(attackRad) + headCx)
+        attY1 = (lineLen * Math.Sin(attackRad) + headCy)
 
-        BallX7 = (rVal * Math.Cos(ballPathRad) + ballCx)
-        BallY7 = (rVal * Math.Sin(ballPathRad) + ballCy)
+        ballPathX = (lineLen * Math.Cos(ballPathRad) + ballCx)
+        ballPathY = (lineLen * Math.Sin(ballPathRad) + ballCy)
 
-        faceX3 = (pRval * Math.Cos(club_face1) + ballCx)
-        faceY3 = (pRval * Math.Sin(club_face1) + ballCy)
+        faceX3 = (faceLen * Math.Cos(faceRad3) + ballCx)
+        faceY3 = (faceLen * Math.Sin(faceRad3) + ballCy)
 
-        faceX4 = (pRval * Math.Cos(club_face2) + ballCx)
-        faceY4 = (pRval * Math.Sin(club_face2) + ballCy)
+        faceX4 = (faceLen * Math.Cos(faceRad4) + ballCx)
+        faceY4 = (faceLen * Math.Sin(faceRad4) + ballCy)
 
-        patX1 = (rVal * Math.Cos(pathRad) + ballCx)
-        patY1 = (rVal * Math.Sin(pathRad) + ballCy)
+        patX1 = (lineLen * Math.Cos(pathRad) + ballCx)
+        patY1 = (lineLen * Math.Sin(pathRad) + ballCy)
 
         Dim penLine As New Pen(Drawing.Color.GreenYellow, 2)
         Dim brushLine As New SolidBrush(Drawing.Color.GreenYellow)
@@ -493,13 +493,13 @@ Public Class Impact
             g.FillEllipse(brushLine, headCx, headCy, 7, 7)
             ' The ball's left edge is always at 160+299-40 = 419, which centres the 80-pixel ball
             ' at x 459. Only y follows the computed end point.
-            g.DrawImage(My.Resources.Resource1.GolfBall, rVal + ballCx - 40, BallY7 - 40, 80, 80)
-            g.DrawImage(My.Resources.Resource1.GolfBall, rVal + headCx - 40, shaftY - 40, 80, 80)
+            g.DrawImage(My.Resources.Resource1.GolfBall, lineLen + ballCx - 40, ballPathY - 40, 80, 80)
+            g.DrawImage(My.Resources.Resource1.GolfBall, lineLen + headCx - 40, shaftY - 40, 80, 80)
             g.DrawLine(penLine, headCx + 4, headCy + 4, shaftX, shaftY)
             g.DrawLine(penLine, headCx + 2, headCy + 4, faceX1, faceY1)
             g.DrawLine(penLine, headCx + 4, headCy + 4, faceX2, faceY2)
             g.DrawLine(penLine, headCx + 4, headCy + 4, attX1, attY1)
-            g.DrawLine(penLine, ballCx + 4, ballCy, BallX7, BallY7)
+            g.DrawLine(penLine, ballCx + 4, ballCy, ballPathX, ballPathY)
             g.DrawLine(penLine, ballCx + 4, ballCy, patX1, patY1)
             g.DrawLine(penLine, ballCx + 2, ballCy, faceX3, faceY3)
             g.DrawLine(penLine, ballCx + 4, ballCy, faceX4, faceY4)
@@ -529,13 +529,13 @@ Public Class Impact
             g = Graphics.FromImage(picLarge.Image)
             g.FillEllipse(brushLine, ballCx, ballCy - 2, 7, 7)
             g.FillEllipse(brushLine, headCx, headCy - 2, 7, 7)
-            g.DrawImage(My.Resources.Resource1.GolfBall, rVal + ballCx - 40, BallY7 - 40, 80, 80)
-            g.DrawImage(My.Resources.Resource1.GolfBall, rVal + headCx - 40, shaftY - 40, 80, 80)
+            g.DrawImage(My.Resources.Resource1.GolfBall, lineLen + ballCx - 40, ballPathY - 40, 80, 80)
+            g.DrawImage(My.Resources.Resource1.GolfBall, lineLen + headCx - 40, shaftY - 40, 80, 80)
             g.DrawLine(penLine, headCx + 4, headCy + 4 - 2, shaftX, shaftY - 2)
             g.DrawLine(penLine, headCx + 4, headCy + 4, faceX1, faceY1)
             g.DrawLine(penLine, headCx + 4, headCy + 4, faceX2 + 2, faceY2)
             g.DrawLine(penLine, headCx + 4, headCy + 2, attX1, attY1 + 2)
-            g.DrawLine(penLine, ballCx + 4, ballCy + 2, BallX7, BallY7 + 1)
+            g.DrawLine(penLine, ballCx + 4, ballCy + 2, ballPathX, ballPathY + 1)
             g.DrawLine(penLine, ballCx + 4, ballCy + 1, patX1, patY1 + 1)
             g.DrawLine(penLine, ballCx + 4, ballCy + 4, faceX3, faceY3)
             g.DrawLine(penLine, ballCx + 4, ballCy + 4, faceX4 + 1, faceY4)
