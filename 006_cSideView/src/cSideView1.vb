@@ -19,10 +19,6 @@ Public Class cSideView1
     Dim TotalOL_Yds As Integer = 90
     Dim Top_Buffer As Integer = 0
     Dim Bottom_Buffer As Integer = Me.Height
-    Dim TracerColorR As Integer = 255
-    Dim TracerColorG As Integer = 255
-    Dim TracerColorB As Integer = 0
-    Dim TracerColorAlpha As Integer = 255
     Dim Hand As Integer = 1 'Right
 
     Dim gfProfileView As Graphics
