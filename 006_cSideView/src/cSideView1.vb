@@ -217,7 +217,6 @@ Public Class cSideView1
     ''' </summary>
     Public Sub PlotTopView(ByVal TraceColor As System.Drawing.Color, Optional ByVal MemoryOnly As Boolean = False)
         Dim A As Integer
-        Dim gP As Drawing2D.GraphicsPath = New Drawing2D.GraphicsPath
         Dim pts(1) As Point
         Dim Ypos As Double
 
