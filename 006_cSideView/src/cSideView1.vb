@@ -19,7 +19,7 @@ Public Class cSideView1
     Dim TotalOL_Yds As Integer = 90
     Dim Top_Buffer As Integer = 0
     Dim Bottom_Buffer As Integer = Me.Height
-    Dim Hand As Integer = 1 'Right
+    Dim Hand As Integer = Hand_Type.Right
 
     Dim gfProfileView As Graphics
     Dim gfTopView As Graphics
@@ -195,7 +195,7 @@ Public Class cSideView1
         End Set
     End Property
 
-    Dim CurrView As Integer = 0
+    Dim CurrView As Integer = Current_View.SideView
 
     Dim gPicSideView As Image = My.Resources.ResImages.tab_profile_sideview
     Dim gPicTopView As Image = My.Resources.ResImages.tab_profile_topview
