@@ -322,13 +322,13 @@ Public Class cSideView1
         gPicTopView = My.Resources.ResImages.tab_profile_topview
     End Sub
 
-    Private Sub pic1_MouseDown1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pic1.MouseDown
+    Private Sub pic1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pic1.MouseDown
         ' Panel clicks are passed on with the panel as sender, so coordinates are relative to
         ' pic1.
         RaiseEvent MouseDown_Fairway(sender, e)
     End Sub
 
-    Private Sub pic1_Paint1(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pic1.Paint
+    Private Sub pic1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pic1.Paint
         RaiseEvent Pic_Paint(sender, e)
     End Sub
 
