@@ -191,7 +191,7 @@ Public Class cSideView1
             Return CType(Hand, Hand_Type)
         End Get
         Set(ByVal value As Hand_Type)
-            Hand = CType(value, Integer)
+            Hand = value
         End Set
     End Property
 
@@ -337,7 +337,7 @@ Public Class cSideView1
             Return CType(CurrView, Current_View)
         End Get
         Set(ByVal value As Current_View)
-            CurrView = CType(value, Integer)
+            CurrView = value
         End Set
     End Property
 
