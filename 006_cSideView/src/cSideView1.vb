@@ -19,11 +19,7 @@ Public Class cSideView1
     Dim TotalOL_Yds As Integer = 90
     Dim Top_Buffer As Integer = 0
     Dim Bottom_Buffer As Integer = Me.Height
-    Dim TracerColorR As Integer = 255
-    Dim TracerColorG As Integer = 255
-    Dim TracerColorB As Integer = 0
-    Dim TracerColorAlpha As Integer = 255
-    Dim Hand As Integer = 1 'Right
+    Dim Hand As Integer = Hand_Type.Right
 
     Dim gfProfileView As Graphics
     Dim gfTopView As Graphics
@@ -195,11 +191,11 @@ Public Class cSideView1
             Return CType(Hand, Hand_Type)
         End Get
         Set(ByVal value As Hand_Type)
-            Hand = CType(value, Integer)
+            Hand = value
         End Set
     End Property
 
-    Dim CurrView As Integer = 0
+    Dim CurrView As Integer = Current_View.SideView
 
     Dim gPicSideView As Image = My.Resources.ResImages.tab_profile_sideview
     Dim gPicTopView As Image = My.Resources.ResImages.tab_profile_topview
@@ -221,7 +217,6 @@ Public Class cSideView1
     ''' </summary>
     Public Sub PlotTopView(ByVal TraceColor As System.Drawing.Color, Optional ByVal MemoryOnly As Boolean = False)
         Dim A As Integer
-        Dim gP As Drawing2D.GraphicsPath = New Drawing2D.GraphicsPath
         Dim pts(1) As Point
         Dim Ypos As Double
 
@@ -327,13 +322,13 @@ Public Class cSideView1
         gPicTopView = My.Resources.ResImages.tab_profile_topview
     End Sub
 
-    Private Sub pic1_MouseDown1(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pic1.MouseDown
+    Private Sub pic1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pic1.MouseDown
         ' Panel clicks are passed on with the panel as sender, so coordinates are relative to
         ' pic1.
         RaiseEvent MouseDown_Fairway(sender, e)
     End Sub
 
-    Private Sub pic1_Paint1(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pic1.Paint
+    Private Sub pic1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pic1.Paint
         RaiseEvent Pic_Paint(sender, e)
     End Sub
 
@@ -342,7 +337,7 @@ Public Class cSideView1
             Return CType(CurrView, Current_View)
         End Get
         Set(ByVal value As Current_View)
-            CurrView = CType(value, Integer)
+            CurrView = value
         End Set
     End Property
 
