@@ -1,5 +1,4 @@
 Imports Microsoft.Win32
-Imports vBFM_Dial.DialControl
 Imports VectorData
 Imports C1.Win
 Imports System

@@ -1,7 +1,5 @@
 Imports C1.Win.C1FlexGrid
 Imports cFileIni.cFileIni
-Imports cImpact.cImpact
-Imports cSideView.cSideView
 Imports cAnalysis.cAnalysis
 Imports cReports.cReports
 Imports System.Threading
@@ -9,7 +7,6 @@ Imports System.Windows
 Imports System.Reflection
 Imports VectorData
 Imports System.Runtime.InteropServices
-Imports vBFM_Dial.BFMDial
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
-Imports vFit.Helpers
 Imports System.Threading
 Imports C1.Win.C1FlexGrid
 Imports System
@@ -12,21 +11,11 @@ Imports System.Drawing
 Imports System.Collections.Generic
 Imports System.Data.OleDb
 Imports Microsoft
-Imports CodeTitans.JSon
-Imports cBallFlightTakeOff
-Imports cCoeffCalibration
 Imports cFileIni
-Imports cSaveRestore
 Imports cSideView
 Imports cAnalysis
 Imports cImpact
 Imports cReports
-Imports VectorSensor
-Imports Vector.VBDataProviderBase
-Imports Vector.VBVectorData
-Imports Vector.PCQueryTyp
-Imports Vector.PCResponseTyp
-Imports Vector.ErrorCode
 Imports Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.PowerPacks
 Imports CustomPanelControl
@@ -34,7 +23,6 @@ Imports WindowsControlLibrary1
 Imports vBFM_Dial.Dial
 Imports VectorData
 Imports ZBobb
-Imports cDataBaseFox
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Form1
