@@ -25,19 +25,12 @@ Partial Public Class Form1
         Try
 
             Dim BallFile As String
-            Dim AnnotationFlagFile As String
             Dim HistoryFile As String
-            Dim AnnotationVideoFile As String
             Dim strConnection As String
             Dim dbConnect As OleDbConnection
 
             Dim sqlInsert As String
             Dim DBcmd As OleDbCommand
-            Dim numEffected As Integer
-            Dim ErrFlag As Boolean = False
-
-
-            ErrFlag = False
 
             ' A blank or whitespace-only session name is replaced by a dated "Practice Shots"
             ' name, so every row has a session.
@@ -101,7 +94,7 @@ Partial Public Class Form1
                 End With
 
                 DBcmd.Connection.Open()
-                numEffected = DBcmd.ExecuteNonQuery()
+                DBcmd.ExecuteNonQuery()
 
                 ' This must run on the same connection, still open from the insert, because
                 ' @@IDENTITY is per connection. Closing or reopening before this line would lose
@@ -129,7 +122,7 @@ Partial Public Class Form1
                 sqlInsert = "UPDATE tShotData SET VideoFile = '" & HistoryFile & "', BallFile = '" & BallFile & "', AnnotationVideoFile = '" & AnnotationVideoName & "', AnnotationFlagFile = '" & AnnotationFlagName & "' where ID = " & ID & ";"
                 DBcmd = New OleDbCommand(sqlInsert, dbConnect)
                 DBcmd.Connection.Open()
-                numEffected = DBcmd.ExecuteNonQuery()
+                DBcmd.ExecuteNonQuery()
 
                 dbConnect.Close()
             Else
@@ -154,7 +147,7 @@ Partial Public Class Form1
                     .AddWithValue("@DescendingAngle", If(DescendingAngle, ""))
                 End With
                 UpDBcmd.Connection.Open()
-                numEffected = UpDBcmd.ExecuteNonQuery()
+                UpDBcmd.ExecuteNonQuery()
 
                 dbConnect.Close()
 
@@ -291,14 +284,7 @@ Partial Public Class Form1
         On Error Resume Next
 
         Dim nR As Integer
-        Dim PreR As Integer
-        Dim s As Integer
         Dim i As Integer
-        Dim q As Integer
-        Dim CurrShank As Integer
-        Dim CurrClub As String
-        Dim Club1 As String
-        Dim Club2 As String
 
         With grdShot
 
@@ -432,7 +418,6 @@ Partial Public Class Form1
     Private Sub CreateStudentDirectory()
 
         ' see if directory exists, if not create it
-        Dim ErrMessage As String = ""
 
         Try
             ' Dir with the Directory attribute returns an empty string when the folder is absent,
@@ -503,10 +488,6 @@ Partial Public Class Form1
         ' Application.Exit closes all open forms, not only this one.
         Application.Exit()
     End Sub
-
-    '******************************************
-    'end end end end end end end end end 
-    '******************************************
 
     Private Sub lExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lExit.Click
         Application.Exit()

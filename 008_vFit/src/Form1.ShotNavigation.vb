@@ -118,8 +118,6 @@ Partial Public Class Form1
         ' own control unchanged.
         On Error GoTo L0
         lStatus.Text = ""
-        Dim ccur As Integer
-        ccur = CurrentShortNbr
         DialBallSpeed.DialValue = CInt(Format(Convert(sShotData(ShotNbr).ballspeed, UnitType.Speed, False), "0.0"))
         DialClubSpeed.DialValue = CInt(Format(Convert(sShotData(ShotNbr).clubspeed, UnitType.Speed, False), "0.0"))
 

@@ -14,13 +14,7 @@ Partial Public Class Form1
     '----- VECTOR SUB/CLASSES -----------------------------------------------------------------------------------
     Friend WithEvents vd As New vData
     Public butList As List(Of PictureBox)
-    Private butListGroup1 As List(Of PictureBox)
     Private vpProcessRunningAtStartup As Boolean = False
-    'Mouse cursor/pointer
-    Private moveing As Boolean
-    Private mDragging As Boolean
-    Dim mXOffset As Integer
-    Dim mYOffset As Integer
 
     '----- WARNING: ANY CHANGE IN INI COMMON KEYNAMES AND VALIES BETWEEN 'VPPRO AND VPWIZARD MODULES         |
     '----- WILL CRIPPLE THE FUNCTIONALITY OF VPWIZARD*************************************************************************
@@ -40,8 +34,6 @@ Partial Public Class Form1
     '----- IMPACT VARIABLES -------------------------------------------------------------------------------------
     Public VectorProINI As String = Application.StartupPath & "\vFit.ini"
     Friend appPath As String = Application.StartupPath
-    Dim twoClickFlag As Boolean = False
-    Dim demoFlag As Boolean = False
     Dim DoAnalysisFlag As Boolean = False
     ''' <summary>
     ''' VB runs field initializers in declaration order. INI and vpProcessPath must stay above the
@@ -66,9 +58,7 @@ Partial Public Class Form1
     Friend Hand As String = INI.GetIniKeyValue(vpProcessPath & "\" & vpINIFile, "Setup", "Handed", "Right-handed")
     Friend WithEvents TmrVectorConnected As New System.Windows.Forms.Timer
     Friend loadingDataFlag As Boolean = False
-    Dim grdClickRowFlag As Boolean = False
     Dim ZoomFlag As Boolean = False
-    Dim ZoomFlagLoad As Boolean = False
     ''' <summary>
     ''' Bounds of 12 give 13 slots, 0 to 12, one for each color name set in Form1_Load.
     ''' </summary>

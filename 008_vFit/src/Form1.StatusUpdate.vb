@@ -20,7 +20,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub vd_StatusUpdate(ByVal msg As Double, ByVal TwoClick As Boolean) Handles vd.StatusUpdate
         Dim ShotScore As String = ""
-        Dim ActualShotNbr As Integer = 0
         Dim FileName As String = ""
         ' While connected, every message is ignored until FirmWareFlag is set. While disconnected,
         ' messages are always handled.

@@ -70,11 +70,6 @@ Partial Public Class Form1
     Private Declare Function SetProcessWorkingSetSize Lib "kernel32.dll" (ByVal process As IntPtr, ByVal minimumWorkingSetSize As Integer, ByVal maximumWorkingSetSize As Integer) As Integer
 #End Region
 #Region "Public Variables for the Module"
-    ''' <summary>
-    ''' Code running on this thread must not use form controls directly. Controls may only be used
-    ''' from the thread that created them, so updates have to go through Invoke or BeginInvoke.
-    ''' </summary>
-    Private vpWizard As System.Threading.Thread
     Friend uName As String
     Friend uSessionID As Integer
     Friend uAddr As String
@@ -88,12 +83,6 @@ Partial Public Class Form1
     ''' looping over it before then throws.
     ''' </summary>
     Friend sShotData() As shotData
-    Private currentStudentFileName As String
-    ''' <summary>
-    ''' A Mutex is owned by the thread that acquired it. Only that thread may release it, and a
-    ''' release from any other thread throws.
-    ''' </summary>
-    Dim VectorDataReady As System.Threading.Mutex
     Private Wether As Weather
     Private DoReportDef As Integer
     Private ShowUIDef As Integer
