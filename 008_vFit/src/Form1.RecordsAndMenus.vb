@@ -233,7 +233,7 @@ Partial Public Class Form1
         Dim ShotNbr As Integer = 0
         Dim CurrItem As String = ""
 
-        For i = 1 To Val(CurrentShortNbr)
+        For i = 1 To CurrentShortNbr
             If CurrItem <> sShotData(i).Item Then
                 ShotNbr = 1
             End If

@@ -169,7 +169,7 @@ L0:
             Dim ballspeedSum As Double = 0
             Dim clubspeedSum As Double = 0
             Dim LaunchAngleSum As Double = 0
-            Dim BacskSpinSum As Double = 0
+            Dim BackSpinSum As Double = 0
             Dim SideSpinSum As Double = 0
             Dim SideAngleSum As Double = 0
             Dim TotalDistSum As Double = 0
@@ -183,7 +183,7 @@ L0:
                 ballspeedSum = ballspeedSum + Val(sShotData(i).ballspeed)
                 clubspeedSum = clubspeedSum + Val(sShotData(i).clubspeed)
                 LaunchAngleSum = LaunchAngleSum + Val(sShotData(i).launchAngle)
-                BacskSpinSum = BacskSpinSum + Val(sShotData(i).backSpin)
+                BackSpinSum = BackSpinSum + Val(sShotData(i).backSpin)
                 SideSpinSum = SideSpinSum + Val(sShotData(i).sideSpin)
                 SideAngleSum = SideAngleSum + Val(sShotData(i).sideAngle)
                 TotalDistSum = TotalDistSum + Val(sShotData(i).TotalDist)
@@ -197,7 +197,7 @@ L0:
             sShotData(0).ballspeed = Format(Convert(ballspeedSum, UnitType.Speed, False) / CurrentShortNbr, "#.0")
             sShotData(0).clubspeed = Format(Convert(clubspeedSum, UnitType.Speed, False) / CurrentShortNbr, "#.0")
             sShotData(0).launchAngle = Format(LaunchAngleSum / CurrentShortNbr, "#.0")
-            sShotData(0).backSpin = Format(BacskSpinSum / CurrentShortNbr, "#.0")
+            sShotData(0).backSpin = Format(BackSpinSum / CurrentShortNbr, "#.0")
             sShotData(0).sideSpin = Format(SideSpinSum / CurrentShortNbr, "#.0")
             sShotData(0).sideAngle = Format(SideAngleSum / CurrentShortNbr, "#.0")
             sShotData(0).TotalDist = Format(Convert(TotalDistSum, UnitType.Distance, False) / CurrentShortNbr, "#.0")

@@ -170,17 +170,14 @@ Partial Public Class Form1
         ColorsList(11) = "Brown"
         ColorsList(12) = "Grey"
 
-        Dim DSt As String
-        DSt = INI.GetIniKeyValue(VectorProINI, "Analysis", "Type", "")
-        Select Case DSt
+        Select Case INI.GetIniKeyValue(VectorProINI, "Analysis", "Type", "")
             Case "Carry"
-                ' Carry maps to 0, Roll to 1 and Total to 2. Any other value leaves
-                ' Distance_Analyzed unchanged.
-                Analysis.Distance_Analyzed = 0
+                ' Any other value leaves Distance_Analyzed unchanged.
+                Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.Carry
             Case "Total"
-                Analysis.Distance_Analyzed = 2
+                Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.TotalDistance
             Case "Roll"
-                Analysis.Distance_Analyzed = 1
+                Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.Roll
         End Select
 
         Dim Style As CellStyle = grdShot.Styles.Add("HeaderColor")
@@ -263,20 +260,15 @@ Partial Public Class Form1
     '----- UNIT TYPES AND CONVERSION -----------------------------------------------------------------------------------
     ' Initialization subroutine.
     Friend Sub getCurrentMeasureType()
-        Dim DistType As String = ""
-        Dim SpeedType As String = ""
-
         '----- GET THE UNITS
-        DistType = "Yards"
-        SpeedType = "MPH"
         distUnit = INI.GetIniKeyValue(VectorProINI, "Setup", "DistanceDisplay", "")
         If Len(Trim(distUnit)) = 0 Then
-            distUnit = DistType
+            distUnit = "Yards"
         End If
 
         speedUnit = INI.GetIniKeyValue(VectorProINI, "Setup", "SpeedDisplay", "")
         If Len(Trim(speedUnit)) = 0 Then
-            speedUnit = SpeedType
+            speedUnit = "MPH"
         End If
         DialBallSpeed.Dial_Text = speedUnit
         DialClubSpeed.Dial_Text = speedUnit

@@ -156,7 +156,7 @@ Partial Public Class Form1
                     End If
                     Me.insertShotData(uNameID, CurrSessionName, llItem.Text, CurrentShortNbr,
                      "None", .ClubSpeedFPS, Val(.BallSpeedFPS), Val(.BallVerticalAngle),
-                     .BallBackSpin, .BallTotalSpin, .BallSideSpin, Val(Val(.FlightCarryDRft)), .BallSideAngle,
+                     .BallBackSpin, .BallTotalSpin, .BallSideSpin, Val(.FlightCarryDRft), .BallSideAngle,
                      Val(.FlightCarryOLft), .FlightFlightTime, .FlightMaxHeight, "feet", CInt(Val(.Score)),
                       FileName, lActivity.Text, 1, .ClubAngleOfAttack, .ClubPathAngle, .ClubFaceAngle, Val(.FlightTotalDRft),
                       Val(.FlightTotalOLft), "", "", Val(.ClubEffectiveLoft), Val(.FlightRollft), Val(.BallDescendingAngle), _
@@ -202,7 +202,7 @@ Partial Public Class Form1
                     sShotData(CurrentShortNbr).maxHeight = .FlightMaxHeight
                     sShotData(CurrentShortNbr).Item = "Club1"
 
-                    sShotData(CurrentShortNbr).DateCreated = CDate(Now)
+                    sShotData(CurrentShortNbr).DateCreated = Now
 
                     ' Runs only after the current shot has been stored in sShotData.
                     CalcAvg()
