@@ -222,28 +222,28 @@ L0:
 
     End Sub
     Friend Sub SetWeatherMemory()
-        Wether.AltitudeFeet = INI.GetIniKeyValue(VectorProINI, "Weather", "Altitude", "")
-        Wether.TemperatureF = INI.GetIniKeyValue(VectorProINI, "Weather", "Temperature", "")
-        Wether.BarometerINHg = INI.GetIniKeyValue(VectorProINI, "Weather", "Barometer", "")
-        Wether.HumidityPercent = INI.GetIniKeyValue(VectorProINI, "Weather", "Humidity", "")
-        Wether.WindSpeedMPH = INI.GetIniKeyValue(VectorProINI, "Weather", "WindSpeed", "")
-        Wether.WindDirectionDeg = INI.GetIniKeyValue(VectorProINI, "Weather", "WindDir", "")
+        CurrWeather.AltitudeFeet = INI.GetIniKeyValue(VectorProINI, "Weather", "Altitude", "")
+        CurrWeather.TemperatureF = INI.GetIniKeyValue(VectorProINI, "Weather", "Temperature", "")
+        CurrWeather.BarometerINHg = INI.GetIniKeyValue(VectorProINI, "Weather", "Barometer", "")
+        CurrWeather.HumidityPercent = INI.GetIniKeyValue(VectorProINI, "Weather", "Humidity", "")
+        CurrWeather.WindSpeedMPH = INI.GetIniKeyValue(VectorProINI, "Weather", "WindSpeed", "")
+        CurrWeather.WindDirectionDeg = INI.GetIniKeyValue(VectorProINI, "Weather", "WindDir", "")
         ' Lowercased so the unit setting matches regardless of case.
         Dim sUnit As String = LCase(INI.GetIniKeyValue(VectorProINI, "Weather", "Units", ""))
         Select Case sUnit
             Case "english"
-                Wether.Units = "English"
-                vd.SetWeather(Wether.AltitudeFeet, Wether.TemperatureF, Wether.HumidityPercent, Wether.BarometerINHg, Wether.WindSpeedMPH, Wether.WindDirectionDeg)
+                CurrWeather.Units = "English"
+                vd.SetWeather(CurrWeather.AltitudeFeet, CurrWeather.TemperatureF, CurrWeather.HumidityPercent, CurrWeather.BarometerINHg, CurrWeather.WindSpeedMPH, CurrWeather.WindDirectionDeg)
             Case "metric"
-                Wether.Units = "Metric"
+                CurrWeather.Units = "Metric"
                 ' Stored metric values are converted to the English units the engine takes. Metres
                 ' become feet (100 / 0.3048 ≈ 328), °C becomes °F (20 → 68), hPa becomes inHg
                 ' (1013 → 29.92) and m/s becomes mph (10 / 0.44704 ≈ 22.4).
-                vd.SetWeather(Wether.AltitudeFeet / 0.3048, 1.8 * Val(Wether.TemperatureF) + 32, Wether.HumidityPercent, Wether.BarometerINHg * 29.92 / 1013, Wether.WindSpeedMPH / 0.44704, Wether.WindDirectionDeg)
+                vd.SetWeather(CurrWeather.AltitudeFeet / 0.3048, 1.8 * CurrWeather.TemperatureF + 32, CurrWeather.HumidityPercent, CurrWeather.BarometerINHg * 29.92 / 1013, CurrWeather.WindSpeedMPH / 0.44704, CurrWeather.WindDirectionDeg)
             ' An unknown or empty unit setting only sets the label. SetWeather is not called, so
             ' the engine keeps whatever weather it already had.
             Case Else
-                Wether.Units = "English"
+                CurrWeather.Units = "English"
         End Select
 
 

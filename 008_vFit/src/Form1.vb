@@ -83,7 +83,7 @@ Partial Public Class Form1
     ''' looping over it before then throws.
     ''' </summary>
     Friend sShotData() As shotData
-    Private Wether As Weather
+    Private CurrWeather As Weather
     Private DoReportDef As Integer
     Private ShowUIDef As Integer
     Private Error_Reporting_Key As String
