@@ -294,7 +294,7 @@ Partial Public Class Form1
         ' Starts at -1 so the first node row gets ColorsList(0). Colours wrap once past UBound, so
         ' 5 nodes with 3 colours get 0,1,2,0,1. ColorsList must hold at least one entry when the
         ' box is checked.
-        Dim c As Integer = -1
+        Dim colorIndex As Integer = -1
         ' Row 0 is the fixed header, so data rows start at 1.
         For i As Integer = 1 To grdShot.Rows.Count - 1 ' This routine will color the nodes
 
@@ -302,11 +302,11 @@ Partial Public Class Form1
                 If chkDisplayAvg.Checked Then
 
                     grdShot.Rows(i).Node.Collapsed = True
-                    c += 1
-                    If c > UBound(ColorsList) Then
-                        c = 0
+                    colorIndex += 1
+                    If colorIndex > UBound(ColorsList) Then
+                        colorIndex = 0
                     End If
-                    grdShot.SetData(i, 3, ColorsList(c))
+                    grdShot.SetData(i, 3, ColorsList(colorIndex))
 
                 Else
                     grdShot.Rows(i).Node.Collapsed = False
