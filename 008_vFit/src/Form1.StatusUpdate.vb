@@ -34,13 +34,13 @@ Partial Public Class Form1
         Dim itemFound As Integer
         With vd
             Select Case msg
-                Case 301
+                Case vData.vpStatus.VP_OPS_TEE_OFF
                     lStatus.ForeColor = Color.Gainsboro
 
                     lStatus.Text = "TEE OFF"
                     CurrentShortNbr = CurrentShortNbr + 1
 
-                Case 302
+                Case vData.vpStatus.VP_OPS_ANALYSIS_TERMINATED
                     lStatus.ForeColor = Color.Red
                     lStatus.Text = "ANALYSIS TERMINATED"
                     ' Undoes the 301 increment, so an aborted shot does not use up a shot number.
@@ -81,7 +81,7 @@ Partial Public Class Form1
                     lHelp.Enabled = True
                     butAnalyze.Enabled = True
 
-                Case 303
+                Case vData.vpStatus.VP_OPS_ANALYSIS_COMPLETE
                     ShotAnalyzed = False
                     Call ClearDials()
                     lStatus.ForeColor = Color.Gainsboro
