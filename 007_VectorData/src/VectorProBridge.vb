@@ -207,7 +207,7 @@ Friend Class VectorProBridge
    ''' <summary>
    ''' New replaces this with the id registered for "vpMsg".
    ''' </summary>
-   Private msgPtr As Integer = -22 ' user message message identifier (VectorProIF)
+   Private msgId As Integer = -22 ' user message message identifier (VectorProIF)
 
    WithEvents tmrData As New Windows.Forms.Timer()
    ' events or other requests
@@ -270,9 +270,9 @@ Friend Class VectorProBridge
    ''' <summary>
    ''' True means the poll timer is running.
    ''' </summary>
-   Public Property disable() As Boolean
+   Public Property PollEnabled() As Boolean
       Get
-         disable = tmrData.Enabled
+         PollEnabled = tmrData.Enabled
       End Get
       Set(ByVal Value As Boolean)
          tmrData.Enabled = Value
@@ -284,28 +284,28 @@ Friend Class VectorProBridge
       tmrData.Enabled = False
       tmrData.Interval = 100
       ' get window message id to listen for
-      msgPtr = RegisterWindowMessage("vpMsg")
+      msgId = RegisterWindowMessage("vpMsg")
       Dim fIni As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\Bratetec\VectorPro\VectorPro.ini"
 
       ' Display VP messages only if in INI says so
       showVPMsgs = IIf(Val(Trim(ini.GetIniKeyValue(fIni, "StartUp", "ShowVPMsgs", ""))) = 0, False, True)
 
       ' set up window to display review VP messages
-      Dim f As frmMsg = New frmMsg
-      f.SetRef(Me)
+      Dim msgForm As frmMsg = New frmMsg
+      msgForm.SetRef(Me)
       If Not showVPMsgs Then
          ' Show then Hide creates the window while keeping it off screen.
-         f.Left = -2000
-         f.Top = -2000
-         f.Show()
-         f.Hide()
+         msgForm.Left = -2000
+         msgForm.Top = -2000
+         msgForm.Show()
+         msgForm.Hide()
       Else
-         f.Left = 0
-         f.Top = 0
-         f.Width = 300
-         f.Height = 385
-         f.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
-         f.Show()
+         msgForm.Left = 0
+         msgForm.Top = 0
+         msgForm.Width = 300
+         msgForm.Height = 385
+         msgForm.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
+         msgForm.Show()
       End If
 
    End Sub
@@ -322,9 +322,9 @@ Friend Class VectorProBridge
    End Sub
 
 
-   Friend ReadOnly Property vpMsgPtr() As Integer
+   Friend ReadOnly Property vpMsgId() As Integer
       Get
-         vpMsgPtr = msgPtr
+         vpMsgId = msgId
       End Get
    End Property
 

@@ -915,10 +915,10 @@ Public Class vData
     'then nothing else is anyone else is sharing it.
     Property VectorDataActive() As Boolean
         Get
-            Return vMem.disable
+            Return vMem.PollEnabled
         End Get
         Set(ByVal Value As Boolean)
-            vMem.disable = Value
+            vMem.PollEnabled = Value
         End Set
     End Property
 #End Region
@@ -1913,7 +1913,7 @@ Public Class vData
                 ' engine window has handled the message.
                 vMem.VectorProAction(Command, Param1, Param2, LoadPathFile)
                 'send message vp_message_check to flush thing
-                SendMessage(vp_Hwnd, vMem.vpMsgPtr, 0, vpStatus.VP_COMMAND_CHECK)
+                SendMessage(vp_Hwnd, vMem.vpMsgId, 0, vpStatus.VP_COMMAND_CHECK)
             End If
         End If
     End Sub
