@@ -215,8 +215,6 @@ Friend Class VectorProBridge
 
    Friend showVPMsgs As Boolean = False
 
-   ' Show vpMsg window to display review VP messages
-   Dim f As frmMsg ' messages from VectorPro process
    ' ini file access
    Dim ini As New cFileIni.cFileIni
 
