@@ -343,7 +343,7 @@ Friend Class VectorProBridge
       ' "301". VP_OPS_WAITING, VP_OPS_FOCUS_MODE and VP_OPS_VPRO_COMPIMAGEREADY raise nothing.
       Select Case msg
          Case Status.VP_OPS_TEE_OFF
-            RaiseEvent Mem_status_update(301, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_TEE_OFF, TwoClick)
 
          Case Status.VP_OPS_ANALYSIS_COMPLETE
             ' VP_OPS_ANALYSIS_COMPLETE
@@ -356,11 +356,11 @@ Friend Class VectorProBridge
             If UpdateNumLast < VectorProMem.UpdateNum Then
                TwoClick = True
                UpdateNumLast = VectorProMem.UpdateNum
-               RaiseEvent Mem_status_update(303, TwoClick)
+               RaiseEvent Mem_status_update(Status.VP_OPS_ANALYSIS_COMPLETE, TwoClick)
                TwoClick = False
             Else
                UpdateNumLast = VectorProMem.UpdateNum
-               RaiseEvent Mem_status_update(303, TwoClick)
+               RaiseEvent Mem_status_update(Status.VP_OPS_ANALYSIS_COMPLETE, TwoClick)
             End If
 
          Case Status.VP_OPS_ANALYSIS_TERMINATED
@@ -368,30 +368,30 @@ Friend Class VectorProBridge
             ' done waiting to tee-off. no analysis done.
             ShotNumLast = VectorProMem.ShotNum
             UpdateNumLast = VectorProMem.UpdateNum
-            RaiseEvent Mem_status_update(302, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_ANALYSIS_TERMINATED, TwoClick)
 
          Case Status.VP_CALIBRATE_ERROR
             ' tell form that there was an error in calibration
-            RaiseEvent Mem_status_update(403, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_CALIBRATE_ERROR, TwoClick)
          Case Status.VP_CALIBRATE_SUCCESS
-            RaiseEvent Mem_status_update(402, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_CALIBRATE_SUCCESS, TwoClick)
          Case Status.VP_OPS_VPRO_CONNECTED
-            RaiseEvent Mem_status_update(305, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_CONNECTED, TwoClick)
 
          Case Status.VP_OPS_VPRO_DISCONNECTED
-            RaiseEvent Mem_status_update(306, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_DISCONNECTED, TwoClick)
 
          Case Status.VP_OPS_VPRO_FOCUSMODE_ENDED
-            RaiseEvent Mem_status_update(307, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_FOCUSMODE_ENDED, TwoClick)
 
          Case Status.VP_OPS_VPRO_BOTTOMIMAGEREADY
-            RaiseEvent Mem_status_update(202, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_BOTTOMIMAGEREADY, TwoClick)
 
          Case Status.VP_OPS_VPRO_TOPIMAGEREADY
-            RaiseEvent Mem_status_update(201, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_TOPIMAGEREADY, TwoClick)
 
          Case Status.VP_OPS_VPRO_ALLIMAGEREADY
-            RaiseEvent Mem_status_update(205, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_ALLIMAGEREADY, TwoClick)
       End Select
    End Sub
 
