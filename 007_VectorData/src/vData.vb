@@ -275,7 +275,7 @@ Public Class vData
 
     Private VectorDataReady As System.Threading.Mutex
     Private pinfo As ProcessStartInfo 'info
-    Private p As Process 'process 'engine
+    Private engineProcess As Process 'process 'engine
     Private enginePath_Name As String 'path name to vpProcess.exe
     Private Hwnd_engine_Container As IntPtr 'hwnd of the container for vp engine
 
@@ -1906,8 +1906,8 @@ Public Class vData
     Sub VectorProAction(ByVal Command As vpCmd, ByVal Param1 As Integer, ByVal Param2 As Integer, ByVal LoadPathFile As String)
         ' Commands go out only while an engine started by Engine_Start is still running.
         ' Before the first start, or after the engine exits, the call does nothing.
-        If (IsNothing(p) = False) Then
-            If p.HasExited = False Then
+        If (IsNothing(engineProcess) = False) Then
+            If engineProcess.HasExited = False Then
                 vMem.VectorProMem.result = 0
                 ' The SendMessage that follows is synchronous: it returns only after the
                 ' engine window has handled the message.
@@ -1944,7 +1944,7 @@ Public Class vData
         Dim myImage As Image
         ' Needs an engine started by Engine_Start. It waits at most 4 s; if the engine is not
         ' idle by then, or the clipboard holds no image, Nothing is returned.
-        If p.WaitForInputIdle(4000) Then
+        If engineProcess.WaitForInputIdle(4000) Then
 
             ' Alt+Print Screen copies the active window, so the target is brought to the front
             ' first. The capture replaces whatever was on the clipboard, and clipboard access
@@ -2071,22 +2071,22 @@ Public Class vData
         'start engine
         enginePath_Name = EnginePathName 'save name
         Hwnd_engine_Container = Hwnd_Destination_Container 'save parent hwnd
-        ' p is Nothing only before the first start. Later calls relaunch only if that process
+        ' engineProcess is Nothing only before the first start. Later calls relaunch only if that process
         ' has exited, and do nothing while it runs.
-        If IsNothing(p) Then
+        If IsNothing(engineProcess) Then
             'engine has not been started yet
             TmrEngine.Interval = 6000
             TmrEngine.Enabled = True
             'start engine
             Dim startInfo As New ProcessStartInfo(EnginePathName)
-            p = Process.Start(startInfo)
+            engineProcess = Process.Start(startInfo)
             'set filemapping
-            p.WaitForInputIdle()
+            engineProcess.WaitForInputIdle()
             ' WaitForInputIdle above has no timeout, so this blocks until the engine's window
             ' waits for input. MainWindowHandle is read only after that, since it is zero
             ' until the main window exists.
             StartFileMapping(MemoryMapFileSize)
-            vp_Hwnd = p.MainWindowHandle  'make sure to always set this when starting the engine
+            vp_Hwnd = engineProcess.MainWindowHandle  'make sure to always set this when starting the engine
 
             'Japanese text
             If currLanguage = "Japanese" Then
@@ -2099,13 +2099,13 @@ Public Class vData
             SetParent(vp_Hwnd, Hwnd_Destination_Container)
         Else
             'restart the engine if it has exited
-            If p.HasExited Then
+            If engineProcess.HasExited Then
                 'start engine
                 Dim restartInfo As New ProcessStartInfo(EnginePathName)
-                p = Process.Start(restartInfo)
+                engineProcess = Process.Start(restartInfo)
                 'set filemapping
-                p.WaitForInputIdle()
-                vp_Hwnd = p.MainWindowHandle  'make sure to always set this when starting the engine
+                engineProcess.WaitForInputIdle()
+                vp_Hwnd = engineProcess.MainWindowHandle  'make sure to always set this when starting the engine
                 StartFileMapping(MemoryMapFileSize)
                 ' A restarted engine is sent HIDE straight through vMem. Its window text is
                 ' set after re-parenting, in the opposite order to the first start.
@@ -2125,11 +2125,11 @@ Public Class vData
 
     ReadOnly Property Engine_Running() As Boolean
         Get
-            ' p is Nothing until Engine_Start has run once.
-            If IsNothing(p) Then
+            ' engineProcess is Nothing until Engine_Start has run once.
+            If IsNothing(engineProcess) Then
                 Return False
             Else
-                Return Not p.HasExited
+                Return Not engineProcess.HasExited
             End If
         End Get
     End Property
@@ -2140,7 +2140,7 @@ Public Class vData
 
     'show window here
     Public Sub Engine_ShowTwoClick(ByVal Hwnd_Destination_Container As IntPtr, ByVal Window_Top As Integer, ByVal Window_Left As Integer, ByVal Window_Width As Integer, ByVal Window_Height As Integer)
-        If IsNothing(p) = False Then
+        If IsNothing(engineProcess) = False Then
 
             VectorProAction(vpCmd.VP_CMD_SHOW, 0, 0, "")
             ' Blocks the calling thread for one second between SHOW and the composite view
@@ -2165,7 +2165,7 @@ Public Class vData
 
     'this (advance) doesn't need a loaded name
     Public Sub Engine_ShowAdvance()
-        If IsNothing(p) = False Then
+        If IsNothing(engineProcess) = False Then
 
             VectorProAction(vpCmd.VP_CMD_SHOW_ADV, 0, 0, "")
             If vp_Hwnd <> CType(0, IntPtr) Then
@@ -2190,7 +2190,7 @@ Public Class vData
 
     'hide engine
     Public Sub Engine_Hide()
-        If IsNothing(p) = False Then
+        If IsNothing(engineProcess) = False Then
             VectorProAction(vpCmd.VP_CMD_HIDE, 0, 0, "")
         End If
     End Sub

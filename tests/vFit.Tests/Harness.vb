@@ -39,7 +39,7 @@ Friend Module Harness
         GetType(vData).GetField("SecurityPassed", Hidden).SetValue(v, Passed)
         v.StartFileMapping(5414900)
         Dim engine As Process = Process.Start(New ProcessStartInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "vpProcess.exe"), Arguments) With {.UseShellExecute = False, .RedirectStandardInput = True})
-        GetType(vData).GetField("p", Hidden).SetValue(v, engine)
+        GetType(vData).GetField("engineProcess", Hidden).SetValue(v, engine)
         Return engine
     End Function
 
