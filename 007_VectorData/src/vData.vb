@@ -707,9 +707,9 @@ Public Class vData
 
 
     'sends the data to the com port
-    Private Sub SendDataComPort(ByVal ComPortLinks As String, ByVal BallSpeedFPS As Double, ByVal LaunchAngle As Double, ByVal SideAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double)
-        Dim BallSpeedFPSSTR, BackSpinS, SideSpinS, lachStr, CD, finalstr As String
-        Dim CheckSum, c, Temp1, Temp2 As Integer
+    Private Sub SendDataComPort(ByVal PortName As String, ByVal BallSpeedFPS As Double, ByVal LaunchAngle As Double, ByVal SideAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double)
+        Dim BallSpeedFPSSTR, BackSpinS, SideSpinS, LaunchAngleS, SideAngleS, finalstr As String
+        Dim CheckSum, c, CheckSumLow, CheckSumHigh As Integer
         Dim ser As SerialPort
 
         Try
@@ -727,15 +727,15 @@ Public Class vData
             'convert to 3digits
             BallSpeedFPSSTR = Format(BallSpeedFPS, "000.0")
             'convert to 2 digits
-            lachStr = Format(LaunchAngle, "00.00")
+            LaunchAngleS = Format(LaunchAngle, "00.00")
             'convert to 3 digits
             If SideAngle < 0 Then
                 ' The sign overwrites the leading zero, so -3.5 becomes "-03.50" and keeps the
                 ' six-character width of a positive value.
-                CD = Format(Math.Abs(SideAngle), "000.00")
-                Mid(CD, 1, 1) = "-"
+                SideAngleS = Format(Math.Abs(SideAngle), "000.00")
+                Mid(SideAngleS, 1, 1) = "-"
             Else
-                CD = Format(SideAngle, "000.00")
+                SideAngleS = Format(SideAngle, "000.00")
             End If
             'convert to 4 digits
             BackSpinS = Format(BackSpin / 60, "0000.0")
@@ -750,12 +750,12 @@ Public Class vData
             End If
 
             'build final str
-            finalstr = Chr(2) + BallSpeedFPSSTR + lachStr + CD + BackSpinS + SideSpinS
+            finalstr = Chr(2) + BallSpeedFPSSTR + LaunchAngleS + SideAngleS + BackSpinS + SideSpinS
 
             'calculate check sum
             CheckSum = 0
-            Temp1 = 0
-            Temp2 = 0
+            CheckSumLow = 0
+            CheckSumHigh = 0
             ' The checksum adds up the character codes of everything built so far, including
             ' the leading Chr(2).
             For c = 1 To Len(finalstr)
@@ -763,15 +763,15 @@ Public Class vData
             Next
 
             'split the check sum into low and high byte
-            Temp2 = Int(CheckSum / 256)
+            CheckSumHigh = Int(CheckSum / 256)
             ' Worked example: a sum of 700 gives high byte 2 (700 / 256 = 2.734375) and low
             ' byte 188 (0.734375 × 256). The low byte is appended before the high byte, then
             ' the carriage return.
-            Temp1 = Int(((CheckSum / 256) - Temp2) * 256)
+            CheckSumLow = Int(((CheckSum / 256) - CheckSumHigh) * 256)
             'add checksum and ending chr(13)
-            finalstr = finalstr + ChrW(Temp1) + ChrW(Temp2) + Chr(13)
+            finalstr = finalstr + ChrW(CheckSumLow) + ChrW(CheckSumHigh) + Chr(13)
 
-            ser.PortName = ComPortLinks
+            ser.PortName = PortName
             ser.BaudRate = 9600
             ser.Parity = Parity.None
             ser.DataBits = 8
