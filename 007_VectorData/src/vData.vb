@@ -1330,8 +1330,8 @@ Public Class vData
         Get 'returns the current side spin measured in RPM
             ' Side spin is rounded to whole rpm before testing, and ±250 itself is still
             ' centre: -300 gives "300 rpm  Slice".
-            Dim sa As String = CStr(CInt(vMem.VectorProMem.SideSpin))
-            Dim SideSpin As Double = Val(sa)
+            Dim spinStr As String = CStr(CInt(vMem.VectorProMem.SideSpin))
+            Dim SideSpin As Double = Val(spinStr)
             Dim outStr As String
             If SideSpin < -250 Then
                 outStr = "Slice"
@@ -1340,7 +1340,7 @@ Public Class vData
             Else
                 outStr = "Center"
             End If
-            Return Math.Abs(CInt(sa)) & " rpm  " & outStr
+            Return Math.Abs(CInt(spinStr)) & " rpm  " & outStr
         End Get
     End Property
 #End Region
@@ -2090,9 +2090,9 @@ Public Class vData
 
             'Japanese text
             If currLanguage = "Japanese" Then
-                Dim f As SetJ.cTextJpn
-                f = New SetJ.cTextJpn
-                f.SetTextJpn(vp_Hwnd)
+                Dim textJpn As SetJ.cTextJpn
+                textJpn = New SetJ.cTextJpn
+                textJpn.SetTextJpn(vp_Hwnd)
             End If
             ' This embeds the engine window in the caller's container. vp_Hwnd is the handle
             ' all later window calls use.
@@ -2115,9 +2115,9 @@ Public Class vData
 
                 'Japanese text
                 If currLanguage = "Japanese" Then
-                    Dim f As SetJ.cTextJpn
-                    f = New SetJ.cTextJpn
-                    f.SetTextJpn(vp_Hwnd)
+                    Dim textJpn As SetJ.cTextJpn
+                    textJpn = New SetJ.cTextJpn
+                    textJpn.SetTextJpn(vp_Hwnd)
                 End If
             End If
         End If
