@@ -150,7 +150,7 @@ Public Class vData
 
 #Region "Api Functions"
     'use these api's
-    Private Declare Function asFlight Lib "asFlight.dll" (ByVal v As Double, ByVal a As Double, ByVal b As Double, ByVal s As Double, ByVal sa As Double) As Integer
+    Private Declare Function asFlight Lib "asFlight.dll" (ByVal BallSpeed As Double, ByVal LaunchAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double, ByVal SideAngle As Double) As Integer
     ''' <summary>
     ''' A Declare without Ansi, Unicode or Auto marshals strings as ANSI.
     ''' </summary>
@@ -158,8 +158,8 @@ Public Class vData
     Private Declare Function asGetVersion Lib "asFlight.dll" () As String
     Private Declare Function asGetFlightFt Lib "asFlight.dll" (ByRef cdr As Double, ByRef col As Double, ByRef tdr As Double, ByRef tol As Double, ByRef roll As Double, ByRef alt As Double, ByRef t As Double) As Boolean
     Private Declare Function asGetFlightYd Lib "asFlight.dll" (ByRef cdr As Double, ByRef col As Double, ByRef tdr As Double, ByRef tol As Double, ByRef roll As Double, ByRef alt As Double, ByRef t As Double) As Boolean
-    Private Declare Function asGetWeather Lib "asFlight.dll" (ByRef a As Double, ByRef t As Double, ByRef h As Double, ByRef b As Double, ByRef s As Double, ByRef d As Double) As Boolean
-    Private Declare Function asSetWeather Lib "asFlight.dll" (ByVal a As Double, ByVal t As Double, ByVal h As Double, ByVal b As Double, ByVal s As Double, ByVal d As Double) As Boolean
+    Private Declare Function asGetWeather Lib "asFlight.dll" (ByRef Altitude As Double, ByRef Temperature As Double, ByRef Humidity As Double, ByRef Barometer As Double, ByRef WindSpeed As Double, ByRef WindDirection As Double) As Boolean
+    Private Declare Function asSetWeather Lib "asFlight.dll" (ByVal Altitude As Double, ByVal Temperature As Double, ByVal Humidity As Double, ByVal Barometer As Double, ByVal WindSpeed As Double, ByVal WindDirection As Double) As Boolean
     ''' <summary>
     ''' The Double array is handed to the DLL as a buffer to fill, and n is the length the
     ''' caller states for it.
@@ -168,10 +168,10 @@ Public Class vData
     Private Declare Function asGetTrajectoryOLFt Lib "asFlight.dll" (ByVal val() As Double, ByVal n As Integer) As Integer
     Private Declare Function asGetTrajectoryAltFt Lib "asFlight.dll" (ByVal val() As Double, ByVal n As Integer) As Integer
     Private Declare Function asUpdateParameters Lib "asFlight.dll" () As Integer
-    Private Declare Function asGetClub Lib "asFlight.dll" (ByRef cm As Double, ByRef cl As Double) As Boolean
-    Private Declare Function asSetClub Lib "asFlight.dll" (ByVal cm As Double, ByVal cl As Double) As Boolean
+    Private Declare Function asGetClub Lib "asFlight.dll" (ByRef ClubMass As Double, ByRef ClubLoft As Double) As Boolean
+    Private Declare Function asSetClub Lib "asFlight.dll" (ByVal ClubMass As Double, ByVal ClubLoft As Double) As Boolean
     Private Declare Function asGetImpactAngle Lib "asFlight.dll" () As Double
-    Private Declare Function asGetShotAnalysis Lib "asFlight.dll" (ByRef v As Double, ByRef a As Double, ByRef b As Double, ByRef s As Double, ByRef sa As Double, ByRef cv As Double, ByRef pti As Double, ByRef le As Double, ByRef _EffectiveLoft As Double, ByRef AngleOfAttack As Double, ByRef AngleOfFace As Double, ByRef AngleOfPath As Double) As Integer
+    Private Declare Function asGetShotAnalysis Lib "asFlight.dll" (ByRef BallSpeed As Double, ByRef LaunchAngle As Double, ByRef BackSpin As Double, ByRef SideSpin As Double, ByRef SideAngle As Double, ByRef ClubSpeed As Double, ByRef pti As Double, ByRef le As Double, ByRef EffectiveLoft As Double, ByRef AngleOfAttack As Double, ByRef AngleOfFace As Double, ByRef AngleOfPath As Double) As Integer
 
     'ShowWindow API
     Declare Function ShowWindow Lib "user32" _
@@ -188,7 +188,7 @@ Public Class vData
     Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As IntPtr) As Integer
 
     'SendMessage API
-    Public Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal s As Integer) As Integer
+    Public Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public Const WM_SETTEXT As Int32 = &HC
     ' Use SendMessage to change the caption of a window with standard interface
     Declare Function SendMessageStr Lib "user32" Alias "SendMessageA" _
@@ -1202,7 +1202,7 @@ Public Class vData
 
     'returns club speed, Loft Efficiency, spin axis angle, club head speed, effective loft, attack angle, club head path, and face angle
     Public Sub GetClubInformation(Optional ByVal Club_SpeedFPS As Double = 0)
-        ' Club_SpeedFPS is passed by reference, so whatever the DLL leaves in cv is stored in
+        ' Club_SpeedFPS is passed by reference, so whatever the DLL leaves in ClubSpeed is stored in
         ' ClubSpeed_FPS. When called from the shot handler it starts at 0. PTI, LE, loft,
         ' attack, face and path are overwritten for every later read.
         asGetShotAnalysis(vMem.VectorProMem.SpeedFPS, vMem.VectorProMem.VAngle, vMem.VectorProMem.BackSpin, vMem.VectorProMem.SideSpin, vMem.VectorProMem.SAngle, Club_SpeedFPS, PTI, LE, EffectiveLoft, AttackAngle, Club_FaceAngle, SwingPath)
