@@ -518,7 +518,7 @@ Public Class vData
         End If
 
         'update variables
-        If msg_OPS = 303 Then '303 is for tee off only
+        If msg_OPS = vpStatus.VP_OPS_ANALYSIS_COMPLETE Then '303 is for tee off only
             ' This branch runs only for status 303 (&H12F, VP_OPS_ANALYSIS_COMPLETE). Both
             ' limits are strict, and Val gives 0 for a missing INI key, so any positive speed
             ' and launch angle then pass.
@@ -546,7 +546,7 @@ Public Class vData
                 ' A shot under the limits is reported as 302 (&H12E,
                 ' VP_OPS_ANALYSIS_TERMINATED). The flight and club figures of the last
                 ' accepted shot stay in place.
-                RaiseEvent StatusUpdate(302, TwoClick)
+                RaiseEvent StatusUpdate(vpStatus.VP_OPS_ANALYSIS_TERMINATED, TwoClick)
             End If
         Else
             vMem.UpdateDataFromvpProcess()
@@ -961,15 +961,15 @@ Public Class vData
     ReadOnly Property ErrorCode() As String
         Get
             Select Case vMem.VectorProMem.err
-                Case 12288 '0x3000
+                Case VectorProBridge.Errs.VP_ERR_NONE
                     ' &H3000 is the no-error value and yields an empty string. Unknown codes
                     ' are returned with their decimal value.
                     Return ""
-                Case 12289 '0x3001
+                Case VectorProBridge.Errs.VP_ERR_NO_VECTORPRO
                     Return "No VectorPro Detected"
-                Case 12290 '0x3002
+                Case VectorProBridge.Errs.VP_ERR_INVALID_CAL
                     Return "Invalid Lens Calibration"
-                Case 12291 '0x3003 
+                Case VectorProBridge.Errs.VP_ERR_CAL_NOT_READY
                     Return "Unable To Lens Calibrate"
                 Case Else
                     Return "Undefined Error: " & vMem.VectorProMem.err
@@ -1046,10 +1046,10 @@ Public Class vData
             ' Only the exact value "Japanese" selects the resource text. WarnCode2, 4 and 5
             ' are always English.
             If currLanguage <> "Japanese" Then
-                Return IIf((2 And vMem.VectorProMem.warnings) <> 0, "Uneven illumination", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_BALL_ILLUM And vMem.VectorProMem.warnings) <> 0, "Uneven illumination", "")
 
             Else
-                Return IIf((2 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Uneven_illumination, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_BALL_ILLUM And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Uneven_illumination, "")
             End If
         End Get
     End Property
@@ -1059,10 +1059,10 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((4 And vMem.VectorProMem.warnings) <> 0, "Ball to far", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_BALL_SIZE And vMem.VectorProMem.warnings) <> 0, "Ball to far", "")
 
             Else
-                Return IIf((4 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_to_far, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_BALL_SIZE And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_to_far, "")
             End If
         End Get
     End Property
@@ -1070,7 +1070,7 @@ Public Class vData
     'Low contrast warning code
     ReadOnly Property WarnCode2() As String
         Get
-            Return IIf((1 And vMem.VectorProMem.warnings) <> 0, "Check contrast", "")
+            Return IIf((VectorProBridge.Warning.VP_WARN_CONTRAST And vMem.VectorProMem.warnings) <> 0, "Check contrast", "")
         End Get
     End Property
 
@@ -1079,9 +1079,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((8 And vMem.VectorProMem.warnings) <> 0, "Ball edge quality low", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_EDGE_QUALITY And vMem.VectorProMem.warnings) <> 0, "Ball edge quality low", "")
             Else
-                Return IIf((8 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_edge_quality_low, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_EDGE_QUALITY And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_edge_quality_low, "")
             End If
         End Get
     End Property
@@ -1089,14 +1089,14 @@ Public Class vData
     'File does not contained valid line
     ReadOnly Property WarnCode4() As String
         Get
-            Return IIf((128 And vMem.VectorProMem.warnings) <> 0, "Low pLanes", "")
+            Return IIf((VectorProBridge.Warning.VP_WARN_LOW_PLANES And vMem.VectorProMem.warnings) <> 0, "Low pLanes", "")
         End Get
     End Property
 
     'File does not contain any planes
     ReadOnly Property WarnCode5() As String
         Get
-            Return IIf((64 And vMem.VectorProMem.warnings) <> 0, "No planes", "")
+            Return IIf((VectorProBridge.Warning.VP_WARN_NO_PLANES And vMem.VectorProMem.warnings) <> 0, "No planes", "")
         End Get
     End Property
 
@@ -1105,9 +1105,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((1024 And vMem.VectorProMem.warnings) <> 0, "Check side angle", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_SANGLE And vMem.VectorProMem.warnings) <> 0, "Check side angle", "")
             Else
-                Return IIf((1024 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_side_angle, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_SANGLE And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_side_angle, "")
             End If
         End Get
     End Property
@@ -1117,9 +1117,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((256 And vMem.VectorProMem.warnings) <> 0, "Check ball speed", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_SPEED And vMem.VectorProMem.warnings) <> 0, "Check ball speed", "")
             Else
-                Return IIf((256 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_ball_speed, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_SPEED And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_ball_speed, "")
             End If
         End Get
     End Property
@@ -1129,9 +1129,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((16 And vMem.VectorProMem.warnings) <> 0, "Ball too close", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_TOO_CLOSE And vMem.VectorProMem.warnings) <> 0, "Ball too close", "")
             Else
-                Return IIf((16 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_too_close, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_TOO_CLOSE And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_too_close, "")
             End If
         End Get
     End Property
@@ -1142,9 +1142,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((32 And vMem.VectorProMem.warnings) <> 0, "Ball too far", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_TOO_FAR And vMem.VectorProMem.warnings) <> 0, "Ball too far", "")
             Else
-                Return IIf((32 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_too_far, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_TOO_FAR And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_too_far, "")
             End If
         End Get
     End Property
@@ -1154,9 +1154,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((512 And vMem.VectorProMem.warnings) <> 0, "Check Launch angle", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_VANGLE And vMem.VectorProMem.warnings) <> 0, "Check Launch angle", "")
             Else
-                Return IIf((512 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_Launch_angle, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_VANGLE And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_Launch_angle, "")
             End If
         End Get
     End Property
