@@ -801,14 +801,12 @@ Public Class vData
     'returns the current firmware version of the activated vector unit     as a string 
     ReadOnly Property FirmWareVersion() As String
         Get
-            Dim fvTemp As String
             ' Four fields joined with dots, for example 4.1.0.2. Only Firm_Major gates the
             ' default trigger command.
-            fvTemp = CStr(vMem.VectorProMem.Firm_Major) & "." & _
+            Return CStr(vMem.VectorProMem.Firm_Major) & "." & _
                      CStr(vMem.VectorProMem.Firm_Minor) & "." & _
                      CStr(vMem.VectorProMem.Firm_Fix) & "." & _
                      CStr(vMem.VectorProMem.Firm_Special)
-            Return fvTemp
         End Get
     End Property
 
@@ -1656,14 +1654,12 @@ Public Class vData
 
     'reads a value from an ini file
     Public Function iniGetKeyValue(ByVal iniFilePath As String, ByVal category As String, ByVal key As String) As String
-        Dim keyValue As String = INIReader.GetIniKeyValue(iniFilePath, category, key, "")
-        Return keyValue
+        Return INIReader.GetIniKeyValue(iniFilePath, category, key, "")
     End Function
 
     'writes a value to an ini file
     Public Function iniSetKeyValue(ByVal iniFilePath As String, ByVal category As String, ByVal key As String, ByVal value As String) As Boolean
-        Dim written As Boolean = INIReader.WriteIniKeyValue(iniFilePath, category, key, value)
-        Return written
+        Return INIReader.WriteIniKeyValue(iniFilePath, category, key, value)
     End Function
 
 #End Region
@@ -1674,8 +1670,6 @@ Public Class vData
     'model based on the input parameters which are discovered in an .INI file on the system path. (See Set weather).
     'The Ball speed is in mph, and the launch angle is angle that the ball departs from the impact plane, which as impact due to a standard of 10 degrees.
     Sub FlyBall(ByVal BallSpeed As Double, ByVal LaunchAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double, ByVal SideAngle As Double, ByVal UpdateParameters As Boolean)
-        Dim ret As Integer
-
         'update the parameters first if requested
         If UpdateParameters Then
             asUpdateParameters()
@@ -1700,7 +1694,7 @@ Public Class vData
 
         ' Arguments go in the order speed, launch angle, back spin, side spin, side angle. The
         ' shot handler passes SpeedFPS in the first slot.
-        ret = asFlight(BallSpeed, LaunchAngle, BackSpin, SideSpin, SideAngle)
+        asFlight(BallSpeed, LaunchAngle, BackSpin, SideSpin, SideAngle)
     End Sub
 
 #End Region
