@@ -1481,14 +1481,14 @@ Public Class vData
         Get
             ' Positive offline is labelled R, while zero and negative both get L, and the
             ' number keeps its sign: -4.2 yd gives "-12.6 ft  L".
-            Return Format(CarryOffLineYds * 3, "0.0") & " ft  " & IIf(Val(CarryOffLineYds / 3) > 0, "R", "L")
+            Return Format(CarryOffLineYds * 3, "0.0") & " ft  " & IIf(CarryOffLineYds / 3 > 0, "R", "L")
         End Get
     End Property
 
     'returns the sideways distance that the ball travelsed - yds
     ReadOnly Property FlightCarryOLydsTxt() As String
         Get
-            Return Format(CarryOffLineYds, "0.0") & " yds  " & IIf(Val(CarryOffLineYds) > 0, "R", "L")
+            Return Format(CarryOffLineYds, "0.0") & " yds  " & IIf(CarryOffLineYds > 0, "R", "L")
         End Get
     End Property
 
@@ -1531,14 +1531,14 @@ Public Class vData
     'returns the ball's total off line distance - yds
     ReadOnly Property FlightTotalOLyds() As String
         Get
-            Return Format(TotalOffLineYds, "0.0") & " yds  " & IIf(Val(TotalOffLineYds) > 0, "R", "L")
+            Return Format(TotalOffLineYds, "0.0") & " yds  " & IIf(TotalOffLineYds > 0, "R", "L")
         End Get
     End Property
 
     'returns the ball's total off line distance - m
     ReadOnly Property FlightTotalOLm() As String
         Get
-            Return Format(TotalOffLineYds * 0.9144, "0.0") & " m  " & IIf(Val(TotalOffLineYds) > 0, "R", "L")
+            Return Format(TotalOffLineYds * 0.9144, "0.0") & " m  " & IIf(TotalOffLineYds > 0, "R", "L")
         End Get
     End Property
 
@@ -1686,7 +1686,7 @@ Public Class vData
                 ' Metric INI values are converted before reaching the DLL: 300 m → 984.3 ft,
                 ' 20 °C → 68 °F, 1013 hPa → 29.92 inHg, 5 m/s → 11.2 mph. Humidity and wind
                 ' direction pass unchanged.
-                asSetWeather(AltitudeFT / 0.3048, 1.8 * Val(TemperatureF) + 32, HumidityPercent, BarometerINHG * 29.92 / 1013, WindSpeedMPH / 0.44704, WindDirectionDegree)
+                asSetWeather(AltitudeFT / 0.3048, 1.8 * TemperatureF + 32, HumidityPercent, BarometerINHG * 29.92 / 1013, WindSpeedMPH / 0.44704, WindDirectionDegree)
             ' A missing or unknown Units value is treated as English.
             Case Else
                 asSetWeather(AltitudeFT, TemperatureF, HumidityPercent, BarometerINHG, WindSpeedMPH, WindDirectionDegree)
