@@ -1568,12 +1568,6 @@ Public Class vData
     'Wind direction (in degrees). The defaults are 0, 70, 50, 29.92, 0, 0 and all values need to be added when called.
     Sub SetWeather(ByVal Altitude_FT As Double, ByVal Temperature_F As Double, ByVal Humidity_Percent As Double, ByVal Barometer_INHG As Double, ByVal Wind_SpeedMPH As Double, ByVal Wind_DirectionDegree As Double)
 
-        IIf(Altitude_FT <> 0, Altitude_FT, Altitude_FT = 0)
-        IIf(Temperature_F <> 70, Temperature_F, Temperature_F = 70)
-        IIf(Humidity_Percent <> 50, Humidity_Percent, Humidity_Percent = 50)
-        IIf(Barometer_INHG <> 29.92, Barometer_INHG, Barometer_INHG = 29.92)
-        IIf(Wind_SpeedMPH <> 0, Wind_SpeedMPH, Wind_SpeedMPH = 0)
-        IIf(Wind_DirectionDegree <> 0, Wind_DirectionDegree, Wind_DirectionDegree = 0)
         AltitudeFT = Altitude_FT
         TemperatureF = Temperature_F
         HumidityPercent = Humidity_Percent
