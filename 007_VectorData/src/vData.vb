@@ -218,19 +218,13 @@ Public Class vData
     Private MinLaunchAngle As Double = 0 ' Min launch angle
     Private INIReader As New cFileIni.cFileIni
 
-    Private CommonFilesFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonProgramFiles)
     Private vectorINI As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\Bratetec\vpProcess\vpProcess.ini"
     Private vectorProINI As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\Bratetec\VectorPro\VectorPro.ini"
-    Private Const PicVectorBMP As String = "\picVector.bmp"
-    Private Const PicVectorOVRLayBMP As String = "picVectorOverlay.bmp"
 
-    Private cFlag As Boolean = True
     Private SendCOM As Boolean = False
     Private COMPort As String = "COM111"
-    Private sp As SerialPort
     Private Security As sSecurity = Nothing
     Private CurrentSec(17) As sSecurity
-    Private ProcObj As New Process
 
     Private SecurityPassed As Boolean = False
 
@@ -240,7 +234,6 @@ Public Class vData
     Private BarometerINHG As Double = 29.92
     Private WindSpeedMPH As Double = 0
     Private WindDirectionDegree As Double = 0
-    Private Const HWND_BROADCAST As Integer = &HFFFF
     Private currLanguage As String = "English"
 
     Private LicenseMsgShow As Boolean = True
@@ -274,7 +267,6 @@ Public Class vData
     Private Ball_Type As Integer = 0 ' Ball Type
 
     Private VectorDataReady As System.Threading.Mutex
-    Private pinfo As ProcessStartInfo 'info
     Private engineProcess As Process 'process 'engine
     Private enginePath_Name As String 'path name to vpProcess.exe
     Private Hwnd_engine_Container As IntPtr 'hwnd of the container for vp engine
