@@ -191,8 +191,8 @@ Friend Class VectorProBridge
    Const PAGE_READWRITE = 4
 
    ' internal variables
-   Private hFile As IntPtr
-   Private mFile As IntPtr
+   Private hMapping As IntPtr
+   Private pView As IntPtr
 
    ''' <summary>
    ''' Reads fill this same instance in place, so holders of the reference see new values.
@@ -224,13 +224,13 @@ Friend Class VectorProBridge
       VectorProMem.Param2 = Param2
       ' Pass path & filename here. Full path & filename string must be < 127 characters long
       VectorProMem.paramStr = LoadPathFile + Space(127 - Len(LoadPathFile)) & vbNullChar
-      ' mFile is zero until mapping succeeds. Until then the command is only stored in the local
+      ' pView is zero until mapping succeeds. Until then the command is only stored in the local
       ' copy.
-      If mFile <> 0 Then
+      If pView <> 0 Then
          ' This writes the whole structure back, not just cmd and the params. Any field the other
          ' process changed since the last read is overwritten with this copy, so read before
          ' sending when that matters.
-         Marshal.StructureToPtr(VectorProMem, mFile, True)
+         Marshal.StructureToPtr(VectorProMem, pView, True)
       End If
    End Sub
 
@@ -243,14 +243,14 @@ Friend Class VectorProBridge
    Sub StartFileMapping(Optional ByVal Size As Integer = 5414900)
       ' Paging-file backed mapping named "VectorProIF". Both processes must use this name, and
       ' Size must cover the marshaled SharedMemory.
-      hFile = CreateFileMapping(INVALID_HANDLE_VALUE, New IntPtr(0), PAGE_READWRITE, 0, _
+      hMapping = CreateFileMapping(INVALID_HANDLE_VALUE, New IntPtr(0), PAGE_READWRITE, 0, _
          Size, "VectorProIF")
       ' FILE_MAP_WRITE with a length of 0 maps the whole object for reading and writing.
-      mFile = MapViewOfFile(hFile, &H2, 0, 0, 0)
-      If mFile <> 0 Then
+      pView = MapViewOfFile(hMapping, &H2, 0, 0, 0)
+      If pView <> 0 Then
          ' The existing contents are read first so the counters below start from values already
          ' present. A shot stored before startup is then not treated as new.
-         Marshal.PtrToStructure(mFile, VectorProMem)
+         Marshal.PtrToStructure(pView, VectorProMem)
       End If
       '
       ' set start counters
@@ -329,8 +329,8 @@ Friend Class VectorProBridge
 
    Friend Sub UpdateDataFromvpProcess()
 
-      If mFile <> 0 Then
-         Marshal.PtrToStructure(mFile, VectorProMem)
+      If pView <> 0 Then
+         Marshal.PtrToStructure(pView, VectorProMem)
       End If
 
    End Sub
@@ -348,8 +348,8 @@ Friend Class VectorProBridge
          Case Status.VP_OPS_ANALYSIS_COMPLETE
             ' VP_OPS_ANALYSIS_COMPLETE
             ShotNumLast = VectorProMem.ShotNum
-            If mFile <> 0 Then
-               Marshal.PtrToStructure(mFile, VectorProMem)
+            If pView <> 0 Then
+               Marshal.PtrToStructure(pView, VectorProMem)
             End If
             ' There is, the following answers to this question: What
             ' are we going to do with messages that have the same information?
