@@ -191,8 +191,8 @@ Friend Class VectorProBridge
    Const PAGE_READWRITE = 4
 
    ' internal variables
-   Private hFile As IntPtr
-   Private mFile As IntPtr
+   Private hMapping As IntPtr
+   Private pView As IntPtr
 
    ''' <summary>
    ''' Reads fill this same instance in place, so holders of the reference see new values.
@@ -207,7 +207,7 @@ Friend Class VectorProBridge
    ''' <summary>
    ''' New replaces this with the id registered for "vpMsg".
    ''' </summary>
-   Private msgPtr As Integer = -22 ' user message message identifier (VectorProIF)
+   Private msgId As Integer = -22 ' user message message identifier (VectorProIF)
 
    WithEvents tmrData As New Windows.Forms.Timer()
    ' events or other requests
@@ -215,8 +215,6 @@ Friend Class VectorProBridge
 
    Friend showVPMsgs As Boolean = False
 
-   ' Show vpMsg window to display review VP messages
-   Dim f As frmMsg ' messages from VectorPro process
    ' ini file access
    Dim ini As New cFileIni.cFileIni
 
@@ -226,13 +224,13 @@ Friend Class VectorProBridge
       VectorProMem.Param2 = Param2
       ' Pass path & filename here. Full path & filename string must be < 127 characters long
       VectorProMem.paramStr = LoadPathFile + Space(127 - Len(LoadPathFile)) & vbNullChar
-      ' mFile is zero until mapping succeeds. Until then the command is only stored in the local
+      ' pView is zero until mapping succeeds. Until then the command is only stored in the local
       ' copy.
-      If mFile <> 0 Then
+      If pView <> 0 Then
          ' This writes the whole structure back, not just cmd and the params. Any field the other
          ' process changed since the last read is overwritten with this copy, so read before
          ' sending when that matters.
-         Marshal.StructureToPtr(VectorProMem, mFile, True)
+         Marshal.StructureToPtr(VectorProMem, pView, True)
       End If
    End Sub
 
@@ -245,14 +243,14 @@ Friend Class VectorProBridge
    Sub StartFileMapping(Optional ByVal Size As Integer = 5414900)
       ' Paging-file backed mapping named "VectorProIF". Both processes must use this name, and
       ' Size must cover the marshaled SharedMemory.
-      hFile = CreateFileMapping(INVALID_HANDLE_VALUE, New IntPtr(0), PAGE_READWRITE, 0, _
+      hMapping = CreateFileMapping(INVALID_HANDLE_VALUE, New IntPtr(0), PAGE_READWRITE, 0, _
          Size, "VectorProIF")
       ' FILE_MAP_WRITE with a length of 0 maps the whole object for reading and writing.
-      mFile = MapViewOfFile(hFile, &H2, 0, 0, 0)
-      If mFile <> 0 Then
+      pView = MapViewOfFile(hMapping, &H2, 0, 0, 0)
+      If pView <> 0 Then
          ' The existing contents are read first so the counters below start from values already
          ' present. A shot stored before startup is then not treated as new.
-         Marshal.PtrToStructure(mFile, VectorProMem)
+         Marshal.PtrToStructure(pView, VectorProMem)
       End If
       '
       ' set start counters
@@ -270,9 +268,9 @@ Friend Class VectorProBridge
    ''' <summary>
    ''' True means the poll timer is running.
    ''' </summary>
-   Public Property disable() As Boolean
+   Public Property PollEnabled() As Boolean
       Get
-         disable = tmrData.Enabled
+         PollEnabled = tmrData.Enabled
       End Get
       Set(ByVal Value As Boolean)
          tmrData.Enabled = Value
@@ -284,28 +282,28 @@ Friend Class VectorProBridge
       tmrData.Enabled = False
       tmrData.Interval = 100
       ' get window message id to listen for
-      msgPtr = RegisterWindowMessage("vpMsg")
+      msgId = RegisterWindowMessage("vpMsg")
       Dim fIni As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\Bratetec\VectorPro\VectorPro.ini"
 
       ' Display VP messages only if in INI says so
       showVPMsgs = IIf(Val(Trim(ini.GetIniKeyValue(fIni, "StartUp", "ShowVPMsgs", ""))) = 0, False, True)
 
       ' set up window to display review VP messages
-      Dim f As frmMsg = New frmMsg
-      f.SetRef(Me)
+      Dim msgForm As frmMsg = New frmMsg
+      msgForm.SetRef(Me)
       If Not showVPMsgs Then
          ' Show then Hide creates the window while keeping it off screen.
-         f.Left = -2000
-         f.Top = -2000
-         f.Show()
-         f.Hide()
+         msgForm.Left = -2000
+         msgForm.Top = -2000
+         msgForm.Show()
+         msgForm.Hide()
       Else
-         f.Left = 0
-         f.Top = 0
-         f.Width = 300
-         f.Height = 385
-         f.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
-         f.Show()
+         msgForm.Left = 0
+         msgForm.Top = 0
+         msgForm.Width = 300
+         msgForm.Height = 385
+         msgForm.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
+         msgForm.Show()
       End If
 
    End Sub
@@ -322,17 +320,17 @@ Friend Class VectorProBridge
    End Sub
 
 
-   Friend ReadOnly Property vpMsgPtr() As Integer
+   Friend ReadOnly Property vpMsgId() As Integer
       Get
-         vpMsgPtr = msgPtr
+         vpMsgId = msgId
       End Get
    End Property
 
 
    Friend Sub UpdateDataFromvpProcess()
 
-      If mFile <> 0 Then
-         Marshal.PtrToStructure(mFile, VectorProMem)
+      If pView <> 0 Then
+         Marshal.PtrToStructure(pView, VectorProMem)
       End If
 
    End Sub
@@ -345,24 +343,24 @@ Friend Class VectorProBridge
       ' "301". VP_OPS_WAITING, VP_OPS_FOCUS_MODE and VP_OPS_VPRO_COMPIMAGEREADY raise nothing.
       Select Case msg
          Case Status.VP_OPS_TEE_OFF
-            RaiseEvent Mem_status_update(301, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_TEE_OFF, TwoClick)
 
          Case Status.VP_OPS_ANALYSIS_COMPLETE
             ' VP_OPS_ANALYSIS_COMPLETE
             ShotNumLast = VectorProMem.ShotNum
-            If mFile <> 0 Then
-               Marshal.PtrToStructure(mFile, VectorProMem)
+            If pView <> 0 Then
+               Marshal.PtrToStructure(pView, VectorProMem)
             End If
             ' There is, the following answers to this question: What
             ' are we going to do with messages that have the same information?
             If UpdateNumLast < VectorProMem.UpdateNum Then
                TwoClick = True
                UpdateNumLast = VectorProMem.UpdateNum
-               RaiseEvent Mem_status_update(303, TwoClick)
+               RaiseEvent Mem_status_update(Status.VP_OPS_ANALYSIS_COMPLETE, TwoClick)
                TwoClick = False
             Else
                UpdateNumLast = VectorProMem.UpdateNum
-               RaiseEvent Mem_status_update(303, TwoClick)
+               RaiseEvent Mem_status_update(Status.VP_OPS_ANALYSIS_COMPLETE, TwoClick)
             End If
 
          Case Status.VP_OPS_ANALYSIS_TERMINATED
@@ -370,30 +368,30 @@ Friend Class VectorProBridge
             ' done waiting to tee-off. no analysis done.
             ShotNumLast = VectorProMem.ShotNum
             UpdateNumLast = VectorProMem.UpdateNum
-            RaiseEvent Mem_status_update(302, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_ANALYSIS_TERMINATED, TwoClick)
 
          Case Status.VP_CALIBRATE_ERROR
             ' tell form that there was an error in calibration
-            RaiseEvent Mem_status_update(403, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_CALIBRATE_ERROR, TwoClick)
          Case Status.VP_CALIBRATE_SUCCESS
-            RaiseEvent Mem_status_update(402, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_CALIBRATE_SUCCESS, TwoClick)
          Case Status.VP_OPS_VPRO_CONNECTED
-            RaiseEvent Mem_status_update(305, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_CONNECTED, TwoClick)
 
          Case Status.VP_OPS_VPRO_DISCONNECTED
-            RaiseEvent Mem_status_update(306, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_DISCONNECTED, TwoClick)
 
          Case Status.VP_OPS_VPRO_FOCUSMODE_ENDED
-            RaiseEvent Mem_status_update(307, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_FOCUSMODE_ENDED, TwoClick)
 
          Case Status.VP_OPS_VPRO_BOTTOMIMAGEREADY
-            RaiseEvent Mem_status_update(202, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_BOTTOMIMAGEREADY, TwoClick)
 
          Case Status.VP_OPS_VPRO_TOPIMAGEREADY
-            RaiseEvent Mem_status_update(201, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_TOPIMAGEREADY, TwoClick)
 
          Case Status.VP_OPS_VPRO_ALLIMAGEREADY
-            RaiseEvent Mem_status_update(205, TwoClick)
+            RaiseEvent Mem_status_update(Status.VP_OPS_VPRO_ALLIMAGEREADY, TwoClick)
       End Select
    End Sub
 

@@ -150,7 +150,7 @@ Public Class vData
 
 #Region "Api Functions"
     'use these api's
-    Private Declare Function asFlight Lib "asFlight.dll" (ByVal v As Double, ByVal a As Double, ByVal b As Double, ByVal s As Double, ByVal sa As Double) As Integer
+    Private Declare Function asFlight Lib "asFlight.dll" (ByVal BallSpeed As Double, ByVal LaunchAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double, ByVal SideAngle As Double) As Integer
     ''' <summary>
     ''' A Declare without Ansi, Unicode or Auto marshals strings as ANSI.
     ''' </summary>
@@ -158,8 +158,8 @@ Public Class vData
     Private Declare Function asGetVersion Lib "asFlight.dll" () As String
     Private Declare Function asGetFlightFt Lib "asFlight.dll" (ByRef cdr As Double, ByRef col As Double, ByRef tdr As Double, ByRef tol As Double, ByRef roll As Double, ByRef alt As Double, ByRef t As Double) As Boolean
     Private Declare Function asGetFlightYd Lib "asFlight.dll" (ByRef cdr As Double, ByRef col As Double, ByRef tdr As Double, ByRef tol As Double, ByRef roll As Double, ByRef alt As Double, ByRef t As Double) As Boolean
-    Private Declare Function asGetWeather Lib "asFlight.dll" (ByRef a As Double, ByRef t As Double, ByRef h As Double, ByRef b As Double, ByRef s As Double, ByRef d As Double) As Boolean
-    Private Declare Function asSetWeather Lib "asFlight.dll" (ByVal a As Double, ByVal t As Double, ByVal h As Double, ByVal b As Double, ByVal s As Double, ByVal d As Double) As Boolean
+    Private Declare Function asGetWeather Lib "asFlight.dll" (ByRef Altitude As Double, ByRef Temperature As Double, ByRef Humidity As Double, ByRef Barometer As Double, ByRef WindSpeed As Double, ByRef WindDirection As Double) As Boolean
+    Private Declare Function asSetWeather Lib "asFlight.dll" (ByVal Altitude As Double, ByVal Temperature As Double, ByVal Humidity As Double, ByVal Barometer As Double, ByVal WindSpeed As Double, ByVal WindDirection As Double) As Boolean
     ''' <summary>
     ''' The Double array is handed to the DLL as a buffer to fill, and n is the length the
     ''' caller states for it.
@@ -168,10 +168,10 @@ Public Class vData
     Private Declare Function asGetTrajectoryOLFt Lib "asFlight.dll" (ByVal val() As Double, ByVal n As Integer) As Integer
     Private Declare Function asGetTrajectoryAltFt Lib "asFlight.dll" (ByVal val() As Double, ByVal n As Integer) As Integer
     Private Declare Function asUpdateParameters Lib "asFlight.dll" () As Integer
-    Private Declare Function asGetClub Lib "asFlight.dll" (ByRef cm As Double, ByRef cl As Double) As Boolean
-    Private Declare Function asSetClub Lib "asFlight.dll" (ByVal cm As Double, ByVal cl As Double) As Boolean
+    Private Declare Function asGetClub Lib "asFlight.dll" (ByRef ClubMass As Double, ByRef ClubLoft As Double) As Boolean
+    Private Declare Function asSetClub Lib "asFlight.dll" (ByVal ClubMass As Double, ByVal ClubLoft As Double) As Boolean
     Private Declare Function asGetImpactAngle Lib "asFlight.dll" () As Double
-    Private Declare Function asGetShotAnalysis Lib "asFlight.dll" (ByRef v As Double, ByRef a As Double, ByRef b As Double, ByRef s As Double, ByRef sa As Double, ByRef cv As Double, ByRef pti As Double, ByRef le As Double, ByRef _EffectiveLoft As Double, ByRef AngleOfAttack As Double, ByRef AngleOfFace As Double, ByRef AngleOfPath As Double) As Integer
+    Private Declare Function asGetShotAnalysis Lib "asFlight.dll" (ByRef BallSpeed As Double, ByRef LaunchAngle As Double, ByRef BackSpin As Double, ByRef SideSpin As Double, ByRef SideAngle As Double, ByRef ClubSpeed As Double, ByRef pti As Double, ByRef le As Double, ByRef EffectiveLoft As Double, ByRef AngleOfAttack As Double, ByRef AngleOfFace As Double, ByRef AngleOfPath As Double) As Integer
 
     'ShowWindow API
     Declare Function ShowWindow Lib "user32" _
@@ -188,7 +188,7 @@ Public Class vData
     Private Declare Function SetForegroundWindow Lib "user32" (ByVal hwnd As IntPtr) As Integer
 
     'SendMessage API
-    Public Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal s As Integer) As Integer
+    Public Declare Auto Function SendMessage Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As Integer, ByVal lParam As Integer) As Integer
     Public Const WM_SETTEXT As Int32 = &HC
     ' Use SendMessage to change the caption of a window with standard interface
     Declare Function SendMessageStr Lib "user32" Alias "SendMessageA" _
@@ -218,19 +218,13 @@ Public Class vData
     Private MinLaunchAngle As Double = 0 ' Min launch angle
     Private INIReader As New cFileIni.cFileIni
 
-    Private CommonFilesFolder As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonProgramFiles)
     Private vectorINI As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\Bratetec\vpProcess\vpProcess.ini"
     Private vectorProINI As String = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\Bratetec\VectorPro\VectorPro.ini"
-    Private Const PicVectorBMP As String = "\picVector.bmp"
-    Private Const PicVectorOVRLayBMP As String = "picVectorOverlay.bmp"
 
-    Private cFlag As Boolean = True
     Private SendCOM As Boolean = False
     Private COMPort As String = "COM111"
-    Private sp As SerialPort
     Private Security As sSecurity = Nothing
     Private CurrentSec(17) As sSecurity
-    Private ProcObj As New Process
 
     Private SecurityPassed As Boolean = False
 
@@ -240,7 +234,6 @@ Public Class vData
     Private BarometerINHG As Double = 29.92
     Private WindSpeedMPH As Double = 0
     Private WindDirectionDegree As Double = 0
-    Private Const HWND_BROADCAST As Integer = &HFFFF
     Private currLanguage As String = "English"
 
     Private LicenseMsgShow As Boolean = True
@@ -274,8 +267,7 @@ Public Class vData
     Private Ball_Type As Integer = 0 ' Ball Type
 
     Private VectorDataReady As System.Threading.Mutex
-    Private pinfo As ProcessStartInfo 'info
-    Private p As Process 'process 'engine
+    Private engineProcess As Process 'process 'engine
     Private enginePath_Name As String 'path name to vpProcess.exe
     Private Hwnd_engine_Container As IntPtr 'hwnd of the container for vp engine
 
@@ -518,7 +510,7 @@ Public Class vData
         End If
 
         'update variables
-        If msg_OPS = 303 Then '303 is for tee off only
+        If msg_OPS = vpStatus.VP_OPS_ANALYSIS_COMPLETE Then '303 is for tee off only
             ' This branch runs only for status 303 (&H12F, VP_OPS_ANALYSIS_COMPLETE). Both
             ' limits are strict, and Val gives 0 for a missing INI key, so any positive speed
             ' and launch angle then pass.
@@ -546,7 +538,7 @@ Public Class vData
                 ' A shot under the limits is reported as 302 (&H12E,
                 ' VP_OPS_ANALYSIS_TERMINATED). The flight and club figures of the last
                 ' accepted shot stay in place.
-                RaiseEvent StatusUpdate(302, TwoClick)
+                RaiseEvent StatusUpdate(vpStatus.VP_OPS_ANALYSIS_TERMINATED, TwoClick)
             End If
         Else
             vMem.UpdateDataFromvpProcess()
@@ -707,9 +699,9 @@ Public Class vData
 
 
     'sends the data to the com port
-    Private Sub SendDataComPort(ByVal ComPortLinks As String, ByVal BallSpeedFPS As Double, ByVal LaunchAngle As Double, ByVal SideAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double)
-        Dim BallSpeedFPSSTR, BackSpinS, SideSpinS, lachStr, CD, finalstr As String
-        Dim CheckSum, c, Temp1, Temp2 As Integer
+    Private Sub SendDataComPort(ByVal PortName As String, ByVal BallSpeedFPS As Double, ByVal LaunchAngle As Double, ByVal SideAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double)
+        Dim BallSpeedFPSSTR, BackSpinS, SideSpinS, LaunchAngleS, SideAngleS, finalstr As String
+        Dim CheckSum, c, CheckSumLow, CheckSumHigh As Integer
         Dim ser As SerialPort
 
         Try
@@ -727,15 +719,15 @@ Public Class vData
             'convert to 3digits
             BallSpeedFPSSTR = Format(BallSpeedFPS, "000.0")
             'convert to 2 digits
-            lachStr = Format(LaunchAngle, "00.00")
+            LaunchAngleS = Format(LaunchAngle, "00.00")
             'convert to 3 digits
             If SideAngle < 0 Then
                 ' The sign overwrites the leading zero, so -3.5 becomes "-03.50" and keeps the
                 ' six-character width of a positive value.
-                CD = Format(Math.Abs(SideAngle), "000.00")
-                Mid(CD, 1, 1) = "-"
+                SideAngleS = Format(Math.Abs(SideAngle), "000.00")
+                Mid(SideAngleS, 1, 1) = "-"
             Else
-                CD = Format(SideAngle, "000.00")
+                SideAngleS = Format(SideAngle, "000.00")
             End If
             'convert to 4 digits
             BackSpinS = Format(BackSpin / 60, "0000.0")
@@ -750,12 +742,12 @@ Public Class vData
             End If
 
             'build final str
-            finalstr = Chr(2) + BallSpeedFPSSTR + lachStr + CD + BackSpinS + SideSpinS
+            finalstr = Chr(2) + BallSpeedFPSSTR + LaunchAngleS + SideAngleS + BackSpinS + SideSpinS
 
             'calculate check sum
             CheckSum = 0
-            Temp1 = 0
-            Temp2 = 0
+            CheckSumLow = 0
+            CheckSumHigh = 0
             ' The checksum adds up the character codes of everything built so far, including
             ' the leading Chr(2).
             For c = 1 To Len(finalstr)
@@ -763,15 +755,15 @@ Public Class vData
             Next
 
             'split the check sum into low and high byte
-            Temp2 = Int(CheckSum / 256)
+            CheckSumHigh = Int(CheckSum / 256)
             ' Worked example: a sum of 700 gives high byte 2 (700 / 256 = 2.734375) and low
             ' byte 188 (0.734375 × 256). The low byte is appended before the high byte, then
             ' the carriage return.
-            Temp1 = Int(((CheckSum / 256) - Temp2) * 256)
+            CheckSumLow = Int(((CheckSum / 256) - CheckSumHigh) * 256)
             'add checksum and ending chr(13)
-            finalstr = finalstr + ChrW(Temp1) + ChrW(Temp2) + Chr(13)
+            finalstr = finalstr + ChrW(CheckSumLow) + ChrW(CheckSumHigh) + Chr(13)
 
-            ser.PortName = ComPortLinks
+            ser.PortName = PortName
             ser.BaudRate = 9600
             ser.Parity = Parity.None
             ser.DataBits = 8
@@ -801,14 +793,12 @@ Public Class vData
     'returns the current firmware version of the activated vector unit     as a string 
     ReadOnly Property FirmWareVersion() As String
         Get
-            Dim fvTemp As String
             ' Four fields joined with dots, for example 4.1.0.2. Only Firm_Major gates the
             ' default trigger command.
-            fvTemp = CStr(vMem.VectorProMem.Firm_Major) & "." & _
+            Return CStr(vMem.VectorProMem.Firm_Major) & "." & _
                      CStr(vMem.VectorProMem.Firm_Minor) & "." & _
                      CStr(vMem.VectorProMem.Firm_Fix) & "." & _
                      CStr(vMem.VectorProMem.Firm_Special)
-            Return fvTemp
         End Get
     End Property
 
@@ -915,10 +905,10 @@ Public Class vData
     'then nothing else is anyone else is sharing it.
     Property VectorDataActive() As Boolean
         Get
-            Return vMem.disable
+            Return vMem.PollEnabled
         End Get
         Set(ByVal Value As Boolean)
-            vMem.disable = Value
+            vMem.PollEnabled = Value
         End Set
     End Property
 #End Region
@@ -961,15 +951,15 @@ Public Class vData
     ReadOnly Property ErrorCode() As String
         Get
             Select Case vMem.VectorProMem.err
-                Case 12288 '0x3000
+                Case VectorProBridge.Errs.VP_ERR_NONE
                     ' &H3000 is the no-error value and yields an empty string. Unknown codes
                     ' are returned with their decimal value.
                     Return ""
-                Case 12289 '0x3001
+                Case VectorProBridge.Errs.VP_ERR_NO_VECTORPRO
                     Return "No VectorPro Detected"
-                Case 12290 '0x3002
+                Case VectorProBridge.Errs.VP_ERR_INVALID_CAL
                     Return "Invalid Lens Calibration"
-                Case 12291 '0x3003 
+                Case VectorProBridge.Errs.VP_ERR_CAL_NOT_READY
                     Return "Unable To Lens Calibrate"
                 Case Else
                     Return "Undefined Error: " & vMem.VectorProMem.err
@@ -1046,10 +1036,10 @@ Public Class vData
             ' Only the exact value "Japanese" selects the resource text. WarnCode2, 4 and 5
             ' are always English.
             If currLanguage <> "Japanese" Then
-                Return IIf((2 And vMem.VectorProMem.warnings) <> 0, "Uneven illumination", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_BALL_ILLUM And vMem.VectorProMem.warnings) <> 0, "Uneven illumination", "")
 
             Else
-                Return IIf((2 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Uneven_illumination, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_BALL_ILLUM And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Uneven_illumination, "")
             End If
         End Get
     End Property
@@ -1059,10 +1049,10 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((4 And vMem.VectorProMem.warnings) <> 0, "Ball to far", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_BALL_SIZE And vMem.VectorProMem.warnings) <> 0, "Ball to far", "")
 
             Else
-                Return IIf((4 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_to_far, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_BALL_SIZE And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_to_far, "")
             End If
         End Get
     End Property
@@ -1070,7 +1060,7 @@ Public Class vData
     'Low contrast warning code
     ReadOnly Property WarnCode2() As String
         Get
-            Return IIf((1 And vMem.VectorProMem.warnings) <> 0, "Check contrast", "")
+            Return IIf((VectorProBridge.Warning.VP_WARN_CONTRAST And vMem.VectorProMem.warnings) <> 0, "Check contrast", "")
         End Get
     End Property
 
@@ -1079,9 +1069,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((8 And vMem.VectorProMem.warnings) <> 0, "Ball edge quality low", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_EDGE_QUALITY And vMem.VectorProMem.warnings) <> 0, "Ball edge quality low", "")
             Else
-                Return IIf((8 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_edge_quality_low, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_EDGE_QUALITY And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_edge_quality_low, "")
             End If
         End Get
     End Property
@@ -1089,14 +1079,14 @@ Public Class vData
     'File does not contained valid line
     ReadOnly Property WarnCode4() As String
         Get
-            Return IIf((128 And vMem.VectorProMem.warnings) <> 0, "Low pLanes", "")
+            Return IIf((VectorProBridge.Warning.VP_WARN_LOW_PLANES And vMem.VectorProMem.warnings) <> 0, "Low pLanes", "")
         End Get
     End Property
 
     'File does not contain any planes
     ReadOnly Property WarnCode5() As String
         Get
-            Return IIf((64 And vMem.VectorProMem.warnings) <> 0, "No planes", "")
+            Return IIf((VectorProBridge.Warning.VP_WARN_NO_PLANES And vMem.VectorProMem.warnings) <> 0, "No planes", "")
         End Get
     End Property
 
@@ -1105,9 +1095,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((1024 And vMem.VectorProMem.warnings) <> 0, "Check side angle", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_SANGLE And vMem.VectorProMem.warnings) <> 0, "Check side angle", "")
             Else
-                Return IIf((1024 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_side_angle, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_SANGLE And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_side_angle, "")
             End If
         End Get
     End Property
@@ -1117,9 +1107,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((256 And vMem.VectorProMem.warnings) <> 0, "Check ball speed", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_SPEED And vMem.VectorProMem.warnings) <> 0, "Check ball speed", "")
             Else
-                Return IIf((256 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_ball_speed, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_SPEED And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_ball_speed, "")
             End If
         End Get
     End Property
@@ -1129,9 +1119,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((16 And vMem.VectorProMem.warnings) <> 0, "Ball too close", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_TOO_CLOSE And vMem.VectorProMem.warnings) <> 0, "Ball too close", "")
             Else
-                Return IIf((16 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_too_close, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_TOO_CLOSE And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_too_close, "")
             End If
         End Get
     End Property
@@ -1142,9 +1132,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((32 And vMem.VectorProMem.warnings) <> 0, "Ball too far", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_TOO_FAR And vMem.VectorProMem.warnings) <> 0, "Ball too far", "")
             Else
-                Return IIf((32 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_too_far, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_TOO_FAR And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Ball_too_far, "")
             End If
         End Get
     End Property
@@ -1154,9 +1144,9 @@ Public Class vData
         Get
 
             If currLanguage <> "Japanese" Then
-                Return IIf((512 And vMem.VectorProMem.warnings) <> 0, "Check Launch angle", "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_VANGLE And vMem.VectorProMem.warnings) <> 0, "Check Launch angle", "")
             Else
-                Return IIf((512 And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_Launch_angle, "")
+                Return IIf((VectorProBridge.Warning.VP_WARN_VANGLE And vMem.VectorProMem.warnings) <> 0, My.Resources.Resource1.Check_Launch_angle, "")
             End If
         End Get
     End Property
@@ -1202,7 +1192,7 @@ Public Class vData
 
     'returns club speed, Loft Efficiency, spin axis angle, club head speed, effective loft, attack angle, club head path, and face angle
     Public Sub GetClubInformation(Optional ByVal Club_SpeedFPS As Double = 0)
-        ' Club_SpeedFPS is passed by reference, so whatever the DLL leaves in cv is stored in
+        ' Club_SpeedFPS is passed by reference, so whatever the DLL leaves in ClubSpeed is stored in
         ' ClubSpeed_FPS. When called from the shot handler it starts at 0. PTI, LE, loft,
         ' attack, face and path are overwritten for every later read.
         asGetShotAnalysis(vMem.VectorProMem.SpeedFPS, vMem.VectorProMem.VAngle, vMem.VectorProMem.BackSpin, vMem.VectorProMem.SideSpin, vMem.VectorProMem.SAngle, Club_SpeedFPS, PTI, LE, EffectiveLoft, AttackAngle, Club_FaceAngle, SwingPath)
@@ -1330,8 +1320,8 @@ Public Class vData
         Get 'returns the current side spin measured in RPM
             ' Side spin is rounded to whole rpm before testing, and ±250 itself is still
             ' centre: -300 gives "300 rpm  Slice".
-            Dim sa As String = CStr(CInt(vMem.VectorProMem.SideSpin))
-            Dim SideSpin As Double = Val(sa)
+            Dim spinStr As String = CStr(CInt(vMem.VectorProMem.SideSpin))
+            Dim SideSpin As Double = Val(spinStr)
             Dim outStr As String
             If SideSpin < -250 Then
                 outStr = "Slice"
@@ -1340,7 +1330,7 @@ Public Class vData
             Else
                 outStr = "Center"
             End If
-            Return Math.Abs(CInt(sa)) & " rpm  " & outStr
+            Return Math.Abs(CInt(spinStr)) & " rpm  " & outStr
         End Get
     End Property
 #End Region
@@ -1483,14 +1473,14 @@ Public Class vData
         Get
             ' Positive offline is labelled R, while zero and negative both get L, and the
             ' number keeps its sign: -4.2 yd gives "-12.6 ft  L".
-            Return Format(CarryOffLineYds * 3, "0.0") & " ft  " & IIf(Val(CarryOffLineYds / 3) > 0, "R", "L")
+            Return Format(CarryOffLineYds * 3, "0.0") & " ft  " & IIf(CarryOffLineYds / 3 > 0, "R", "L")
         End Get
     End Property
 
     'returns the sideways distance that the ball travelsed - yds
     ReadOnly Property FlightCarryOLydsTxt() As String
         Get
-            Return Format(CarryOffLineYds, "0.0") & " yds  " & IIf(Val(CarryOffLineYds) > 0, "R", "L")
+            Return Format(CarryOffLineYds, "0.0") & " yds  " & IIf(CarryOffLineYds > 0, "R", "L")
         End Get
     End Property
 
@@ -1533,14 +1523,14 @@ Public Class vData
     'returns the ball's total off line distance - yds
     ReadOnly Property FlightTotalOLyds() As String
         Get
-            Return Format(TotalOffLineYds, "0.0") & " yds  " & IIf(Val(TotalOffLineYds) > 0, "R", "L")
+            Return Format(TotalOffLineYds, "0.0") & " yds  " & IIf(TotalOffLineYds > 0, "R", "L")
         End Get
     End Property
 
     'returns the ball's total off line distance - m
     ReadOnly Property FlightTotalOLm() As String
         Get
-            Return Format(TotalOffLineYds * 0.9144, "0.0") & " m  " & IIf(Val(TotalOffLineYds) > 0, "R", "L")
+            Return Format(TotalOffLineYds * 0.9144, "0.0") & " m  " & IIf(TotalOffLineYds > 0, "R", "L")
         End Get
     End Property
 
@@ -1570,12 +1560,6 @@ Public Class vData
     'Wind direction (in degrees). The defaults are 0, 70, 50, 29.92, 0, 0 and all values need to be added when called.
     Sub SetWeather(ByVal Altitude_FT As Double, ByVal Temperature_F As Double, ByVal Humidity_Percent As Double, ByVal Barometer_INHG As Double, ByVal Wind_SpeedMPH As Double, ByVal Wind_DirectionDegree As Double)
 
-        IIf(Altitude_FT <> 0, Altitude_FT, Altitude_FT = 0)
-        IIf(Temperature_F <> 70, Temperature_F, Temperature_F = 70)
-        IIf(Humidity_Percent <> 50, Humidity_Percent, Humidity_Percent = 50)
-        IIf(Barometer_INHG <> 29.92, Barometer_INHG, Barometer_INHG = 29.92)
-        IIf(Wind_SpeedMPH <> 0, Wind_SpeedMPH, Wind_SpeedMPH = 0)
-        IIf(Wind_DirectionDegree <> 0, Wind_DirectionDegree, Wind_DirectionDegree = 0)
         AltitudeFT = Altitude_FT
         TemperatureF = Temperature_F
         HumidityPercent = Humidity_Percent
@@ -1656,14 +1640,12 @@ Public Class vData
 
     'reads a value from an ini file
     Public Function iniGetKeyValue(ByVal iniFilePath As String, ByVal category As String, ByVal key As String) As String
-        Dim keyValue As String = INIReader.GetIniKeyValue(iniFilePath, category, key, "")
-        Return keyValue
+        Return INIReader.GetIniKeyValue(iniFilePath, category, key, "")
     End Function
 
     'writes a value to an ini file
     Public Function iniSetKeyValue(ByVal iniFilePath As String, ByVal category As String, ByVal key As String, ByVal value As String) As Boolean
-        Dim written As Boolean = INIReader.WriteIniKeyValue(iniFilePath, category, key, value)
-        Return written
+        Return INIReader.WriteIniKeyValue(iniFilePath, category, key, value)
     End Function
 
 #End Region
@@ -1674,8 +1656,6 @@ Public Class vData
     'model based on the input parameters which are discovered in an .INI file on the system path. (See Set weather).
     'The Ball speed is in mph, and the launch angle is angle that the ball departs from the impact plane, which as impact due to a standard of 10 degrees.
     Sub FlyBall(ByVal BallSpeed As Double, ByVal LaunchAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double, ByVal SideAngle As Double, ByVal UpdateParameters As Boolean)
-        Dim ret As Integer
-
         'update the parameters first if requested
         If UpdateParameters Then
             asUpdateParameters()
@@ -1692,7 +1672,7 @@ Public Class vData
                 ' Metric INI values are converted before reaching the DLL: 300 m → 984.3 ft,
                 ' 20 °C → 68 °F, 1013 hPa → 29.92 inHg, 5 m/s → 11.2 mph. Humidity and wind
                 ' direction pass unchanged.
-                asSetWeather(AltitudeFT / 0.3048, 1.8 * Val(TemperatureF) + 32, HumidityPercent, BarometerINHG * 29.92 / 1013, WindSpeedMPH / 0.44704, WindDirectionDegree)
+                asSetWeather(AltitudeFT / 0.3048, 1.8 * TemperatureF + 32, HumidityPercent, BarometerINHG * 29.92 / 1013, WindSpeedMPH / 0.44704, WindDirectionDegree)
             ' A missing or unknown Units value is treated as English.
             Case Else
                 asSetWeather(AltitudeFT, TemperatureF, HumidityPercent, BarometerINHG, WindSpeedMPH, WindDirectionDegree)
@@ -1700,7 +1680,7 @@ Public Class vData
 
         ' Arguments go in the order speed, launch angle, back spin, side spin, side angle. The
         ' shot handler passes SpeedFPS in the first slot.
-        ret = asFlight(BallSpeed, LaunchAngle, BackSpin, SideSpin, SideAngle)
+        asFlight(BallSpeed, LaunchAngle, BackSpin, SideSpin, SideAngle)
     End Sub
 
 #End Region
@@ -1906,14 +1886,14 @@ Public Class vData
     Sub VectorProAction(ByVal Command As vpCmd, ByVal Param1 As Integer, ByVal Param2 As Integer, ByVal LoadPathFile As String)
         ' Commands go out only while an engine started by Engine_Start is still running.
         ' Before the first start, or after the engine exits, the call does nothing.
-        If (IsNothing(p) = False) Then
-            If p.HasExited = False Then
+        If (IsNothing(engineProcess) = False) Then
+            If engineProcess.HasExited = False Then
                 vMem.VectorProMem.result = 0
                 ' The SendMessage that follows is synchronous: it returns only after the
                 ' engine window has handled the message.
                 vMem.VectorProAction(Command, Param1, Param2, LoadPathFile)
                 'send message vp_message_check to flush thing
-                SendMessage(vp_Hwnd, vMem.vpMsgPtr, 0, vpStatus.VP_COMMAND_CHECK)
+                SendMessage(vp_Hwnd, vMem.vpMsgId, 0, vpStatus.VP_COMMAND_CHECK)
             End If
         End If
     End Sub
@@ -1944,7 +1924,7 @@ Public Class vData
         Dim myImage As Image
         ' Needs an engine started by Engine_Start. It waits at most 4 s; if the engine is not
         ' idle by then, or the clipboard holds no image, Nothing is returned.
-        If p.WaitForInputIdle(4000) Then
+        If engineProcess.WaitForInputIdle(4000) Then
 
             ' Alt+Print Screen copies the active window, so the target is brought to the front
             ' first. The capture replaces whatever was on the clipboard, and clipboard access
@@ -2071,41 +2051,41 @@ Public Class vData
         'start engine
         enginePath_Name = EnginePathName 'save name
         Hwnd_engine_Container = Hwnd_Destination_Container 'save parent hwnd
-        ' p is Nothing only before the first start. Later calls relaunch only if that process
+        ' engineProcess is Nothing only before the first start. Later calls relaunch only if that process
         ' has exited, and do nothing while it runs.
-        If IsNothing(p) Then
+        If IsNothing(engineProcess) Then
             'engine has not been started yet
             TmrEngine.Interval = 6000
             TmrEngine.Enabled = True
             'start engine
             Dim startInfo As New ProcessStartInfo(EnginePathName)
-            p = Process.Start(startInfo)
+            engineProcess = Process.Start(startInfo)
             'set filemapping
-            p.WaitForInputIdle()
+            engineProcess.WaitForInputIdle()
             ' WaitForInputIdle above has no timeout, so this blocks until the engine's window
             ' waits for input. MainWindowHandle is read only after that, since it is zero
             ' until the main window exists.
             StartFileMapping(MemoryMapFileSize)
-            vp_Hwnd = p.MainWindowHandle  'make sure to always set this when starting the engine
+            vp_Hwnd = engineProcess.MainWindowHandle  'make sure to always set this when starting the engine
 
             'Japanese text
             If currLanguage = "Japanese" Then
-                Dim f As SetJ.cTextJpn
-                f = New SetJ.cTextJpn
-                f.SetTextJpn(vp_Hwnd)
+                Dim textJpn As SetJ.cTextJpn
+                textJpn = New SetJ.cTextJpn
+                textJpn.SetTextJpn(vp_Hwnd)
             End If
             ' This embeds the engine window in the caller's container. vp_Hwnd is the handle
             ' all later window calls use.
             SetParent(vp_Hwnd, Hwnd_Destination_Container)
         Else
             'restart the engine if it has exited
-            If p.HasExited Then
+            If engineProcess.HasExited Then
                 'start engine
                 Dim restartInfo As New ProcessStartInfo(EnginePathName)
-                p = Process.Start(restartInfo)
+                engineProcess = Process.Start(restartInfo)
                 'set filemapping
-                p.WaitForInputIdle()
-                vp_Hwnd = p.MainWindowHandle  'make sure to always set this when starting the engine
+                engineProcess.WaitForInputIdle()
+                vp_Hwnd = engineProcess.MainWindowHandle  'make sure to always set this when starting the engine
                 StartFileMapping(MemoryMapFileSize)
                 ' A restarted engine is sent HIDE straight through vMem. Its window text is
                 ' set after re-parenting, in the opposite order to the first start.
@@ -2115,9 +2095,9 @@ Public Class vData
 
                 'Japanese text
                 If currLanguage = "Japanese" Then
-                    Dim f As SetJ.cTextJpn
-                    f = New SetJ.cTextJpn
-                    f.SetTextJpn(vp_Hwnd)
+                    Dim textJpn As SetJ.cTextJpn
+                    textJpn = New SetJ.cTextJpn
+                    textJpn.SetTextJpn(vp_Hwnd)
                 End If
             End If
         End If
@@ -2125,11 +2105,11 @@ Public Class vData
 
     ReadOnly Property Engine_Running() As Boolean
         Get
-            ' p is Nothing until Engine_Start has run once.
-            If IsNothing(p) Then
+            ' engineProcess is Nothing until Engine_Start has run once.
+            If IsNothing(engineProcess) Then
                 Return False
             Else
-                Return Not p.HasExited
+                Return Not engineProcess.HasExited
             End If
         End Get
     End Property
@@ -2140,7 +2120,7 @@ Public Class vData
 
     'show window here
     Public Sub Engine_ShowTwoClick(ByVal Hwnd_Destination_Container As IntPtr, ByVal Window_Top As Integer, ByVal Window_Left As Integer, ByVal Window_Width As Integer, ByVal Window_Height As Integer)
-        If IsNothing(p) = False Then
+        If IsNothing(engineProcess) = False Then
 
             VectorProAction(vpCmd.VP_CMD_SHOW, 0, 0, "")
             ' Blocks the calling thread for one second between SHOW and the composite view
@@ -2165,7 +2145,7 @@ Public Class vData
 
     'this (advance) doesn't need a loaded name
     Public Sub Engine_ShowAdvance()
-        If IsNothing(p) = False Then
+        If IsNothing(engineProcess) = False Then
 
             VectorProAction(vpCmd.VP_CMD_SHOW_ADV, 0, 0, "")
             If vp_Hwnd <> CType(0, IntPtr) Then
@@ -2190,7 +2170,7 @@ Public Class vData
 
     'hide engine
     Public Sub Engine_Hide()
-        If IsNothing(p) = False Then
+        If IsNothing(engineProcess) = False Then
             VectorProAction(vpCmd.VP_CMD_HIDE, 0, 0, "")
         End If
     End Sub
