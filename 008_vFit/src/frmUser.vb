@@ -112,7 +112,6 @@ Public Class frmUser
             rdr = cmd.ExecuteReader(CommandBehavior.Default)
             Me.Tag = NameID(cmbResults.SelectedIndex)
             Dim sHand As String = ""
-            Dim hand As String
             While rdr.Read
                 txtName.Text = rdr("Name")
                 txtAddr.Text = rdr("Address")
@@ -126,8 +125,7 @@ Public Class frmUser
                 Else
                     sHand = "Right-handed"
                 End If
-                hand = sHand
-                Select Case hand
+                Select Case sHand
                     Case "Right-handed"
                         radRightHanded.Checked = True
                     Case "Left-handed"
@@ -207,14 +205,12 @@ Public Class frmUser
         ' The flag is cleared because the item search below reuses it.
         found = False
         'findItem
-        Dim fItem As String
         Dim ntmp As TreeNodeCollection
         Dim iCount, j As Integer
         ' Only categories are counted; the search looks one level down at clubs, and the first
         ' matching club in any category wins.
         Dim count As Integer = treeItem.GetNodeCount(False)
         For i = 0 To count - 1
-            fItem = treeItem.Nodes(i).Text
             ntmp = treeItem.Nodes(i).Nodes
             iCount = ntmp.Count
 
@@ -241,15 +237,13 @@ Public Class frmUser
     Friend Sub deleteSession()
         Dim rdr As OleDbDataReader
         Dim cmd, cmdDelShot As OleDbCommand
-        Dim shotFile, shotDir, videoFile, annFlagFile, annVideoFile, annLabelFile As String
+        Dim shotFile, shotDir As String
         Dim cn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         cmd = New OleDbCommand("SELECT * FROM tshotdata WHERE SessionName = ? AND fk_tCustomer = ? order by Shot_Nbr", cn)
         cmd.Parameters.AddWithValue("@SessionName", cmbSession.Text)
         cmd.Parameters.AddWithValue("@fk_tCustomer", fMain.uNameID)
 
-        Dim numLoops As Integer
         Dim strSql As String
-        Dim intRecords As Integer
         cmd.Connection.Open()
         rdr = cmd.ExecuteReader(CommandBehavior.Default)
         ' Files are removed first, while the rows that name them still exist; the rows are deleted
@@ -296,7 +290,7 @@ Public Class frmUser
         cmdDelShot.Parameters.AddWithValue("@SessionName", cmbSession.Text)
         cmdDelShot.Parameters.AddWithValue("@fk_tCustomer", fMain.uNameID)
         cmdDelShot.Connection.Open()
-        numLoops = cmdDelShot.ExecuteNonQuery()
+        cmdDelShot.ExecuteNonQuery()
         cn.Close()
 
         CustomerChanged()
@@ -310,11 +304,9 @@ Public Class frmUser
     Friend Sub deleteStudent()
         Dim rdr As OleDbDataReader
         Dim cmd, cmdDelStudent As OleDbCommand
-        Dim shotFile As String, sPath As String, shotDir As String = ""
+        Dim shotDir As String = ""
         Dim cn As OleDbConnection
-        Dim numLoops, displayCount As Integer
         Dim strSql As String
-        Dim intRecords As Integer
         Dim x As Integer = 0
         If Trim(cmbResults.Text) = "" Then Exit Sub
         cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
@@ -350,10 +342,10 @@ Public Class frmUser
         strSql = "Delete ID From tCustomer WHERE ID = " & fMain.uNameID & ";"
         cmdDelStudent = New OleDbCommand(strSql, cn)
         cmdDelStudent.Connection.Open()
-        numLoops = cmdDelStudent.ExecuteNonQuery()
+        cmdDelStudent.ExecuteNonQuery()
         strSql = "Delete ID From tShotData WHERE fk_tCustomer = " & fMain.uNameID & ";"
         cmdDelStudent.CommandText = strSql
-        numLoops = cmdDelStudent.ExecuteNonQuery()
+        cmdDelStudent.ExecuteNonQuery()
         cn.Close()
 
         ' Running the search again rebuilds cmbResults and NameID so the deleted customer drops
@@ -362,9 +354,6 @@ Public Class frmUser
     End Sub
 
     Private Sub butDelStudent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim strSql, customerFile As String, cn As OleDbConnection
-        Dim cmdDel As OleDbCommand
-        Dim numLoops As Integer
     End Sub
 
     Private Sub loadTree()
@@ -374,9 +363,7 @@ Public Class frmUser
         ' below depends on.
         treeItem.Sorted = False
         Dim cmd As OleDbCommand, cn As OleDbConnection
-        Dim cnItem As OleDbConnection
         Dim ntmp As TreeNode
-        Dim sItem As String
         'SKILL CATEGORY AREA
         Dim rdr As OleDbDataReader
         'LOAD SKILL CATEGORY LIST
@@ -428,29 +415,27 @@ Public Class frmUser
 
     Private Sub SaveTree()
         Dim cmd As OleDbCommand, cn As OleDbConnection
-        Dim records As Integer
         Dim skill, strSql As String
         cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         ' Both lookup tables are emptied and rebuilt from the trees, so whatever the trees hold
         ' when this runs becomes the whole list.
         cmd = New OleDbCommand("Delete * from lkuSkill", cn)
         cmd.Connection.Open()
-        records = cmd.ExecuteNonQuery()
+        cmd.ExecuteNonQuery()
 
         cmd = New OleDbCommand("DELETE * FROM lkuItem", cn)
-        records = cmd.ExecuteNonQuery()
+        cmd.ExecuteNonQuery()
         ' GetNodeCount(True) counts every level; it equals the top-level count only while the
         ' activity tree stays one level deep, as its menu keeps it.
         Dim count As Integer = TreeSkill.GetNodeCount(True)
-        Dim fSkill, fItem As String
+        Dim fItem As String
         Dim ntmp As TreeNodeCollection
         Dim iCount, i, j As Integer
         For i = 0 To count - 1
-            fSkill = TreeSkill.Nodes(i).Text
             strSql = "INSERT INTO lkuSkill (Skill) values (?)"
             cmd = New OleDbCommand(strSql, cn)
             cmd.Parameters.AddWithValue("@Skill", TreeSkill.Nodes(i).Text)
-            records = cmd.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
         Next
         count = treeItem.GetNodeCount(False)
         For i = 0 To count - 1
@@ -464,16 +449,15 @@ Public Class frmUser
                     cmd = New OleDbCommand(strSql, cn)
                     cmd.Parameters.AddWithValue("@Item", fItem)
                     cmd.Parameters.AddWithValue("@Club", skill)
-                    records = cmd.ExecuteNonQuery()
+                    cmd.ExecuteNonQuery()
                 Next
             Else
-                skill = ""
                 ' A category with no clubs is still written as a row with only Item set, so it
                 ' survives the reload.
                 strSql = "INSERT INTO lkuItem (Item) values (?)"
                 cmd = New OleDbCommand(strSql, cn)
                 cmd.Parameters.AddWithValue("@Item", fItem)
-                records = cmd.ExecuteNonQuery()
+                cmd.ExecuteNonQuery()
             End If
         Next
         cn.Close()
@@ -773,7 +757,6 @@ Public Class frmUser
         cmd.Parameters.AddWithValue("@SessionName", cmbSession.Text)
         cmd.Parameters.AddWithValue("@fk_tCustomer", fMain.uNameID)
 
-        Dim numLoops As Integer
         Dim strSql As String
         cmd.Connection.Open()
         rdr = cmd.ExecuteReader(CommandBehavior.Default)
@@ -814,7 +797,7 @@ Public Class frmUser
         cmdDelShot.Parameters.AddWithValue("@SessionName", cmbSession.Text)
         cmdDelShot.Parameters.AddWithValue("@fk_tCustomer", fMain.uNameID)
         cmdDelShot.Connection.Open()
-        numLoops = cmdDelShot.ExecuteNonQuery()
+        cmdDelShot.ExecuteNonQuery()
         cn.Close()
 
         CustomerChanged()
@@ -825,16 +808,11 @@ Public Class frmUser
         fMain.ResetDisplay(True, True)
         '----------------------
         Dim cn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
-        Dim strSql As String, records As Integer = 0
+        Dim strSql As String
         Dim hand As String = ""
-        Dim hand2 As String
         If radRightHanded.Checked = True Then
-            hand = Globalization.CultureInfo.CurrentUICulture.Name
-            hand2 = "Right-handed"
             hand = "Right-handed"
         Else
-            hand = Globalization.CultureInfo.CurrentUICulture.Name
-            hand2 = "Left-handed"
             hand = "Left-handed"
         End If
         setHandIni(hand)
@@ -859,7 +837,7 @@ Public Class frmUser
                 cmd.Parameters.AddWithValue("@Email", Trim(txtEmail.Text))
                 cmd.Parameters.AddWithValue("@Hand", hand)
                 cmd.Connection.Open()
-                records = cmd.ExecuteNonQuery()
+                cmd.ExecuteNonQuery()
                 Dim tableID As Integer
                 ' SELECT @@IDENTITY has to run on the same open connection straight after the
                 ' insert to return the ID Jet just assigned to the new customer.
@@ -890,7 +868,7 @@ Public Class frmUser
                 cmd.Parameters.AddWithValue("@Email", Trim(txtEmail.Text))
                 cmd.Parameters.AddWithValue("@Hand", hand)
                 cmd.Connection.Open()
-                records = cmd.ExecuteNonQuery()
+                cmd.ExecuteNonQuery()
                 cn.Close()
                 fMain.StudentPath = Application.StartupPath & "\StudentFiles\StudentFiles" & fMain.uNameID
                 '----------------------Path
@@ -903,7 +881,7 @@ Public Class frmUser
             Me.fMain.uZip = txtZip.Text
             Me.fMain.uPhone = txtPhone.Text
             Me.fMain.uEmail = txtEmail.Text
-            Me.fMain.lCustName.Text = txtName.Text & "  (" & hand2 & ")"
+            Me.fMain.lCustName.Text = txtName.Text & "  (" & hand & ")"
             fMain.llItem.Text = "Select Item ... "
 
             fMain.CurrSessionName = cmbSession.Text
