@@ -205,19 +205,19 @@ Public Class frmUser
         ' The flag is cleared because the item search below reuses it.
         found = False
         'findItem
-        Dim ntmp As TreeNodeCollection
+        Dim clubs As TreeNodeCollection
         Dim iCount, j As Integer
         ' Only categories are counted; the search looks one level down at clubs, and the first
         ' matching club in any category wins.
         Dim count As Integer = treeItem.GetNodeCount(False)
         For i = 0 To count - 1
-            ntmp = treeItem.Nodes(i).Nodes
-            iCount = ntmp.Count
+            clubs = treeItem.Nodes(i).Nodes
+            iCount = clubs.Count
 
             If iCount > 0 Then
                 For j = 0 To iCount - 1
-                    If fMain.llItem.Text = ntmp(j).Text Then
-                        treeItem.SelectedNode = ntmp(j)
+                    If fMain.llItem.Text = clubs(j).Text Then
+                        treeItem.SelectedNode = clubs(j)
                         found = True
                         Exit For
                     End If
@@ -307,7 +307,7 @@ Public Class frmUser
         Dim shotDir As String = ""
         Dim cn As OleDbConnection
         Dim strSql As String
-        Dim x As Integer = 0
+        Dim tries As Integer = 0
         If Trim(cmbResults.Text) = "" Then Exit Sub
         cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         cmd = New OleDbCommand("SELECT * FROM tshotdata WHERE SessionName = ? AND fk_tCustomer = ? order by Shot_Nbr", cn)
@@ -323,8 +323,8 @@ Public Class frmUser
                 Kill(shotDir & "\*.*")
                 ' This polls up to 11 times, one second apart on the UI thread, and removes the
                 ' folder only once Dir finds no file; otherwise the folder is left.
-                While x < 11
-                    x += 1
+                While tries < 11
+                    tries += 1
                     If Len(Dir(shotDir & "\*.*", FileAttribute.Normal)) > 0 Then
                         System.Threading.Thread.Sleep(1000)
                     Else
@@ -363,7 +363,7 @@ Public Class frmUser
         ' below depends on.
         treeItem.Sorted = False
         Dim cmd As OleDbCommand, cn As OleDbConnection
-        Dim ntmp As TreeNode
+        Dim categoryNode As TreeNode
         'SKILL CATEGORY AREA
         Dim rdr As OleDbDataReader
         'LOAD SKILL CATEGORY LIST
@@ -380,7 +380,7 @@ Public Class frmUser
         Dim cmd2 As OleDbCommand, cn2 As OleDbConnection
         Dim rdr2 As OleDbDataReader
 
-        Dim sItmTmp As String = ""
+        Dim category As String = ""
         Dim itmCount As Integer
 
         cn2 = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
@@ -395,16 +395,16 @@ Public Class frmUser
             ' A new category node starts whenever Item differs from the previous row in id order,
             ' so clubs group correctly only while rows of one Item are contiguous; ids 1 Woods, 2
             ' Irons, 3 Woods give two separate Woods categories.
-            If sItmTmp <> rdr2("Item") Then
-                sItmTmp = rdr2("Item")
-                treeItem.Nodes.Add(sItmTmp)
+            If category <> rdr2("Item") Then
+                category = rdr2("Item")
+                treeItem.Nodes.Add(category)
                 itmCount = itmCount + 1
             End If
             ' A category saved with no clubs has no Club value; adding it fails here and the error
             ' is ignored, so the category reloads with no children.
             Try
-                ntmp = treeItem.Nodes(itmCount)
-                ntmp.Nodes.Add(rdr2("Club"))
+                categoryNode = treeItem.Nodes(itmCount)
+                categoryNode.Nodes.Add(rdr2("Club"))
             Catch ex As Exception
             End Try
         End While
@@ -415,7 +415,7 @@ Public Class frmUser
 
     Private Sub SaveTree()
         Dim cmd As OleDbCommand, cn As OleDbConnection
-        Dim skill, strSql As String
+        Dim club, strSql As String
         cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & fMain.appPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
         ' Both lookup tables are emptied and rebuilt from the trees, so whatever the trees hold
         ' when this runs becomes the whole list.
@@ -428,8 +428,8 @@ Public Class frmUser
         ' GetNodeCount(True) counts every level; it equals the top-level count only while the
         ' activity tree stays one level deep, as its menu keeps it.
         Dim count As Integer = TreeSkill.GetNodeCount(True)
-        Dim fItem As String
-        Dim ntmp As TreeNodeCollection
+        Dim category As String
+        Dim clubs As TreeNodeCollection
         Dim iCount, i, j As Integer
         For i = 0 To count - 1
             strSql = "INSERT INTO lkuSkill (Skill) values (?)"
@@ -439,16 +439,16 @@ Public Class frmUser
         Next
         count = treeItem.GetNodeCount(False)
         For i = 0 To count - 1
-            fItem = treeItem.Nodes(i).Text
-            ntmp = treeItem.Nodes(i).Nodes
-            iCount = ntmp.Count
+            category = treeItem.Nodes(i).Text
+            clubs = treeItem.Nodes(i).Nodes
+            iCount = clubs.Count
             If iCount > 0 Then
                 For j = 0 To iCount - 1
-                    skill = ntmp(j).Text
+                    club = clubs(j).Text
                     strSql = "INSERT INTO lkuItem (Item, Club) values (?, ?)"
                     cmd = New OleDbCommand(strSql, cn)
-                    cmd.Parameters.AddWithValue("@Item", fItem)
-                    cmd.Parameters.AddWithValue("@Club", skill)
+                    cmd.Parameters.AddWithValue("@Item", category)
+                    cmd.Parameters.AddWithValue("@Club", club)
                     cmd.ExecuteNonQuery()
                 Next
             Else
@@ -456,7 +456,7 @@ Public Class frmUser
                 ' survives the reload.
                 strSql = "INSERT INTO lkuItem (Item) values (?)"
                 cmd = New OleDbCommand(strSql, cn)
-                cmd.Parameters.AddWithValue("@Item", fItem)
+                cmd.Parameters.AddWithValue("@Item", category)
                 cmd.ExecuteNonQuery()
             End If
         Next
@@ -908,7 +908,7 @@ Public Class frmUser
         ' The item tree is written only after an edit; SaveTree rewrites the activity list from
         ' TreeSkill as well.
         If CboItemChangedFlag = True Then SaveTree()
-        Dim s As String
+        Dim hand As String
         If IsNothing(TreeSkill.SelectedNode) Then
             'should never happen
         Else
@@ -916,11 +916,11 @@ Public Class frmUser
             If fMain.lActivity.Text <> TreeSkill.SelectedNode.Text Then
                 fMain.ResetDisplay(True, False)
                 If radRightHanded.Checked = True Then
-                    s = "Right-handed"
+                    hand = "Right-handed"
                 Else
-                    s = "Left-handed"
+                    hand = "Left-handed"
                 End If
-                setHandIni(s)
+                setHandIni(hand)
 
             End If
         End If
