@@ -1,10 +1,8 @@
 Public Class frmOption
     Dim fMain As Form1
     Dim st As New cFileIni.cFileIni
-    Dim vectorINI As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & "\Bratetec\vpProcess\vpProcess.ini"
     Dim vectorProINI As String = Application.StartupPath & "\vFit.ini"
     Dim fLoading As Boolean = True
-    Dim tmpLanguage As String = ""
     ' Sub - FormClosed
     ' 
     'Description:  fired when the form closes       
@@ -21,8 +19,6 @@ Public Class frmOption
         butDefault.Height += 1 : butDefault.Height -= 1
         butOk.Height += 1 : butOk.Height -= 1
         butCancel.Height += 1 : butCancel.Height -= 1
-        ' set the current language for this form
-        tmpLanguage = fMain.CurrLanguage
         GetIniInfo()
         ' Read after GetIniInfo. An empty or unknown type falls back to Carry.
         Select Case st.GetIniKeyValue(vectorProINI, "Analysis", "Type", "")
