@@ -1,6 +1,6 @@
 Public Class frmOption
     Dim fMain As Form1
-    Dim st As New cFileIni.cFileIni
+    Dim ini As New cFileIni.cFileIni
     Dim vectorProINI As String = Application.StartupPath & "\vFit.ini"
     Dim fLoading As Boolean = True
     ' Sub - FormClosed
@@ -14,14 +14,14 @@ Public Class frmOption
     ' Sub - Load
     ' 
     'Description:  fired when the form loads       
-    Private Sub frmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOption_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Repaint daquari buttons  (fixes rendering problem with the buttons)
         butDefault.Height += 1 : butDefault.Height -= 1
         butOk.Height += 1 : butOk.Height -= 1
         butCancel.Height += 1 : butCancel.Height -= 1
         GetIniInfo()
         ' Read after GetIniInfo. An empty or unknown type falls back to Carry.
-        Select Case st.GetIniKeyValue(vectorProINI, "Analysis", "Type", "")
+        Select Case ini.GetIniKeyValue(vectorProINI, "Analysis", "Type", "")
             Case "Carry"
                 radCarry.Checked = True
             Case "Total"
@@ -48,7 +48,7 @@ Public Class frmOption
         If fMain.Default_Hand = "Left-handed" Then radLeft.Checked = True Else radRight.Checked = True
 
         ' Perf Index
-        grpScore.Tag = st.GetIniKeyValue(vectorProINI, "Setup", "PerformanceIndex", "")
+        grpScore.Tag = ini.GetIniKeyValue(vectorProINI, "Setup", "PerformanceIndex", "")
         Select Case grpScore.Tag
             Case "None"
                 radNone.Checked = True
@@ -62,7 +62,7 @@ Public Class frmOption
         End Select
 
         ' Measurements
-        grpUnits.Tag = st.GetIniKeyValue(vectorProINI, "Setup", "DistanceDisplay", "")
+        grpUnits.Tag = ini.GetIniKeyValue(vectorProINI, "Setup", "DistanceDisplay", "")
         Select Case grpUnits.Tag
             Case "Yards"
                 radYards.Checked = True
@@ -76,7 +76,7 @@ Public Class frmOption
                 ' CheckedChanged and the Tag must be set here.
                 grpUnits.Tag = "Yards"
         End Select
-        panSpeed.Tag = st.GetIniKeyValue(vectorProINI, "Setup", "SpeedDisplay", "")
+        panSpeed.Tag = ini.GetIniKeyValue(vectorProINI, "Setup", "SpeedDisplay", "")
         Select Case panSpeed.Tag
             Case "MPH"
                 radMPH.Checked = True
@@ -91,19 +91,19 @@ Public Class frmOption
                 ' radMPH is likewise already checked, so the Tag is set directly.
                 panSpeed.Tag = "MPH"
         End Select
-        If st.GetIniKeyValue(vectorProINI, "Weather", "Units", "") = "English" Then
+        If ini.GetIniKeyValue(vectorProINI, "Weather", "Units", "") = "English" Then
             radEnglish.Checked = True
             Label4.Text = "Altitude (Feet)"
         Else
             radMetric.Checked = True
             Label4.Text = "Altitude (meters)"
         End If
-        txtAlt.Text = st.GetIniKeyValue(vectorProINI, "Weather", "Altitude", "")
-        txtTemp.Text = st.GetIniKeyValue(vectorProINI, "Weather", "Temperature", "")
-        txtBar.Text = st.GetIniKeyValue(vectorProINI, "Weather", "Barometer", "")
-        txtHum.Text = st.GetIniKeyValue(vectorProINI, "Weather", "Humidity", "")
-        txtWind.Text = st.GetIniKeyValue(vectorProINI, "Weather", "WindSpeed", "")
-        txtWindir.Text = st.GetIniKeyValue(vectorProINI, "Weather", "WindDir", "")
+        txtAlt.Text = ini.GetIniKeyValue(vectorProINI, "Weather", "Altitude", "")
+        txtTemp.Text = ini.GetIniKeyValue(vectorProINI, "Weather", "Temperature", "")
+        txtBar.Text = ini.GetIniKeyValue(vectorProINI, "Weather", "Barometer", "")
+        txtHum.Text = ini.GetIniKeyValue(vectorProINI, "Weather", "Humidity", "")
+        txtWind.Text = ini.GetIniKeyValue(vectorProINI, "Weather", "WindSpeed", "")
+        txtWindir.Text = ini.GetIniKeyValue(vectorProINI, "Weather", "WindDir", "")
 
     End Sub
 
@@ -212,34 +212,34 @@ Public Class frmOption
         ' The three distance buttons share one group, so exactly one of these blocks runs.
         If radCarry.Checked Then
             fMain.Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.Carry
-            st.WriteIniKeyValue(vectorProINI, "Analysis", "Type", "Carry")
+            ini.WriteIniKeyValue(vectorProINI, "Analysis", "Type", "Carry")
         End If
         If radTotal.Checked Then
             fMain.Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.TotalDistance
-            st.WriteIniKeyValue(vectorProINI, "Analysis", "Type", "Total")
+            ini.WriteIniKeyValue(vectorProINI, "Analysis", "Type", "Total")
         End If
         If radRoll.Checked Then
             fMain.Analysis.Distance_Analyzed = cAnalysis.cAnalysis.Flight_Distance.Roll
-            st.WriteIniKeyValue(vectorProINI, "Analysis", "Type", "Roll")
+            ini.WriteIniKeyValue(vectorProINI, "Analysis", "Type", "Roll")
         End If
         If radEnglish.Checked Then
-            st.WriteIniKeyValue(vectorProINI, "Weather", "Units", "English")
+            ini.WriteIniKeyValue(vectorProINI, "Weather", "Units", "English")
         Else
-            st.WriteIniKeyValue(vectorProINI, "Weather", "Units", "Metric")
+            ini.WriteIniKeyValue(vectorProINI, "Weather", "Units", "Metric")
         End If
         ' Fields are saved as typed after trimming, in whichever units are selected; the Units key
         ' written just above records which.
-        st.WriteIniKeyValue(vectorProINI, "Weather", "Altitude", Trim(txtAlt.Text))
-        st.WriteIniKeyValue(vectorProINI, "Weather", "Humidity", Trim(txtHum.Text))
-        st.WriteIniKeyValue(vectorProINI, "Weather", "Temperature", Trim(txtTemp.Text))
-        st.WriteIniKeyValue(vectorProINI, "Weather", "Barometer", Trim(txtBar.Text))
-        st.WriteIniKeyValue(vectorProINI, "Weather", "WindSpeed", Trim(txtWind.Text))
-        st.WriteIniKeyValue(vectorProINI, "Weather", "WindDir", Trim(txtWindir.Text))
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "Altitude", Trim(txtAlt.Text))
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "Humidity", Trim(txtHum.Text))
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "Temperature", Trim(txtTemp.Text))
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "Barometer", Trim(txtBar.Text))
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "WindSpeed", Trim(txtWind.Text))
+        ini.WriteIniKeyValue(vectorProINI, "Weather", "WindDir", Trim(txtWindir.Text))
         ' this will reset the current golf ball flight analysis based on new weather settings 
         fMain.SetWeatherMemory()
 
-        st.WriteIniKeyValue(vectorProINI, "Setup", "DistanceDisplay", grpUnits.Tag) : st.WriteIniKeyValue(vectorProINI, "Setup", "SpeedDisplay", panSpeed.Tag)
-        st.WriteIniKeyValue(vectorProINI, "Setup", "PerformanceIndex", grpScore.Tag)
+        ini.WriteIniKeyValue(vectorProINI, "Setup", "DistanceDisplay", grpUnits.Tag) : ini.WriteIniKeyValue(vectorProINI, "Setup", "SpeedDisplay", panSpeed.Tag)
+        ini.WriteIniKeyValue(vectorProINI, "Setup", "PerformanceIndex", grpScore.Tag)
         ' The grid is reset and reloaded only when the distance or speed unit differs from the
         ' main form's current one.
         If grpUnits.Tag <> fMain.distUnit Or panSpeed.Tag <> fMain.speedUnit Then
