@@ -24,7 +24,7 @@ Public Class frmCompany
         Return txt.Replace("'", "''")
     End Function
 
-    Private Sub frmUser_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCompany_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
         ' Net size change is zero; the round trip only raises the buttons' resize handling.
         butSearch2.Height += 1
