@@ -6,7 +6,6 @@ Public Class frmCompany
     ''' Must be set through SetRef before the form is shown, because Load reads fMain.CurrDatabase.
     ''' </summary>
     Dim fMain As Form1
-    Dim id As Integer = -1
     Dim NewCompany As Boolean = True
     Dim CompanyLogoPath As String = ""
 
@@ -80,7 +79,6 @@ Public Class frmCompany
         On Error GoTo pEH
 
         Dim ocon As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fMain.CurrDatabase & "; Persist Security Info=False; Password=" & fMain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fMain.DBPassword)
-        Dim iRet As Integer
         Dim sPracticePath As String = ""
         Dim sLogoPath As String = ""
 
@@ -124,7 +122,7 @@ Public Class frmCompany
             oleCMD.Parameters.AddWithValue("@LogoPath", sLogoPath)
 
             ocon.Open()
-            iRet = oleCMD.ExecuteNonQuery()
+            oleCMD.ExecuteNonQuery()
             ocon.Close()
 
         Else
@@ -158,7 +156,7 @@ Public Class frmCompany
             oleCMD.Parameters.AddWithValue("@PracticePath", sPracticePath)
 
             ocon.Open()
-            iRet = oleCMD.ExecuteNonQuery()
+            oleCMD.ExecuteNonQuery()
             ocon.Close()
         End If
 
