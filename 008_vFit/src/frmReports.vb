@@ -1,7 +1,6 @@
 Imports System.Drawing.Imaging
 Imports System.Drawing.Drawing2D
 Imports Jet.OleDb
-Imports vBFM_Dial.ZeroDial
 
 Public Class frmReports
 
