@@ -13,39 +13,39 @@ Public Class frmReports
         fmain = fm
         CReports1.SetRef(fmain)
         Try 
-            Dim cm As OleDbCommand
+            Dim cmd As OleDbCommand
             Dim cn As OleDbConnection
-            Dim r As OleDbDataReader
+            Dim rdr As OleDbDataReader
             cn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Application.StartupPath & fmain.CurrDatabase & "; Persist Security Info=False; Password=" & fmain.DBPassword & ";User ID=Admin; Jet OLEDB:System Database=" & Application.StartupPath & "\System.mdw; Jet OLEDB:Database Password=" & fmain.DBPassword)
 
-            cm = New OleDbCommand("SELECT * FROM Company", cn)
+            cmd = New OleDbCommand("SELECT * FROM Company", cn)
 
-            With cm
+            With cmd
                 .Connection.Open()
-                r = .ExecuteReader(CommandBehavior.Default)
+                rdr = .ExecuteReader(CommandBehavior.Default)
                 ' Every Company row is read, so with several rows the last one wins; with none,
                 ' the company fields keep their previous values.
-                Do While r.Read
-                    CReports1.Company__Name = r("CompanyName")
-                    CReports1.Company_Address = r("Address")
-                    CReports1.Company_City = r("City")
-                    CReports1.Company_State = r("State")
-                    CReports1.Company_Zip = r("Zip")
-                    CReports1.Company_Phone = r("Phone")
-                    CReports1.Company_Fax = r("Fax")
-                    CReports1.Company_Email = r("Email")
-                    CReports1.Company_Contact = r("Contact")
+                Do While rdr.Read
+                    CReports1.Company__Name = rdr("CompanyName")
+                    CReports1.Company_Address = rdr("Address")
+                    CReports1.Company_City = rdr("City")
+                    CReports1.Company_State = rdr("State")
+                    CReports1.Company_Zip = rdr("Zip")
+                    CReports1.Company_Phone = rdr("Phone")
+                    CReports1.Company_Fax = rdr("Fax")
+                    CReports1.Company_Email = rdr("Email")
+                    CReports1.Company_Contact = rdr("Contact")
                     ' The logo is loaded only when LogoPath is not null, not blank, and Dir finds
                     ' the file; otherwise CompanyLogo is left unchanged.
-                    If (Not r.IsDBNull(r.GetOrdinal("LogoPath"))) Then
-                        If Len(Trim(r("LogoPath"))) > 0 Then
-                            If Len(Dir(r("LogoPath"))) > 0 Then
-                                CReports1.CompanyLogo = Image.FromFile(Replace(r("LogoPath"), "\", IO.Path.DirectorySeparatorChar)) ' GDI+ takes only the platform separator
+                    If (Not rdr.IsDBNull(rdr.GetOrdinal("LogoPath"))) Then
+                        If Len(Trim(rdr("LogoPath"))) > 0 Then
+                            If Len(Dir(rdr("LogoPath"))) > 0 Then
+                                CReports1.CompanyLogo = Image.FromFile(Replace(rdr("LogoPath"), "\", IO.Path.DirectorySeparatorChar)) ' GDI+ takes only the platform separator
                             End If
                         End If
                     End If
                 Loop
-                r.Close()
+                rdr.Close()
                 cn.Close()
             End With
 
