@@ -53,7 +53,7 @@ Public Class frmReports
             CReports1.Session_Activity = fmain.lActivity.Text
             CReports1.Session_Item = fmain.llItem.Text
 
-            CReports1.showJapanese = IIf(fmain.CurrLanguage = "Japanese", True, False)
+            CReports1.showJapanese = fmain.CurrLanguage = "Japanese"
 
             CReports1.gridShot = fmain.grdShot
             CReports1.grdAnal = fmain.Analysis.grdAnal
