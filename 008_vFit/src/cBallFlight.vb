@@ -71,14 +71,8 @@ Public Class cBallFlight
     Dim aShotPlot(200, 1) As ShotPlotData
     Dim aShotInfo(1) As ShotInfo
     Friend ShotCount As Integer = 0
-    Dim ScrWidth As Integer = 1024
-    Dim ScrHeight As Integer = 620
     Dim speedUnit As String = ""
     Dim distUnit As String = ""
-    Dim _StartupPath As String = ""
-    Dim BallColor As Color
-    Dim ImageWidth As Integer = 0
-    Dim ImageHeight As Integer = 0
     Dim fm As Form1
 
     Dim Wether As Weather = New Weather
@@ -89,7 +83,6 @@ Public Class cBallFlight
     Dim AttackAngle As Double = 0.0
     Dim Club_FaceAngle As Double = 0.0
     Dim SwingPath As Double = 0.0
-    Dim Desc_Angle As Double = 0.0
 
     Dim Carry As Double
     Dim CarryOffline As Double
@@ -158,19 +151,17 @@ Public Class cBallFlight
         Club_SpeedFPS = 0.0
         PTI = 0.0
         LE = 0.0
-        Desc_Angle = 0.0
         ShotCount = ShotCount + 1
         ' ReDim Preserve can only resize the last dimension, so the step dimension must stay 200
         ' here and in Reset_Shotdata. Shots are indexed from 1.
         ReDim Preserve aShotPlot(200, ShotCount)
         ReDim Preserve aShotInfo(ShotCount)
 
-        Dim i As Integer
         Dim dRange As Integer
         Dim ShotDataDr(200) As Double, ShotDataOL(200) As Double, ShotDataHeight(200) As Double
         ' The trajectory and result calls below read the flight computed here, so they must follow
         ' it.
-        i = asFlight(BallSpeed, LaunchAngle, BackSpin, SideSpin, SideAngle)
+        asFlight(BallSpeed, LaunchAngle, BackSpin, SideSpin, SideAngle)
         ' The returned count is the number of trajectory steps actually filled; 200 must not
         ' exceed the array bounds declared above.
         dRange = asGetTrajectoryDRFt(ShotDataDr, 200)
