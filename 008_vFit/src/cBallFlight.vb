@@ -135,7 +135,7 @@ Public Class cBallFlight
                 '1 mph = 0.44704 m / s 
                 '1 inchHg = 25.4 mm Hg
                 '1013 mbar = 1013 hPa = 101300 Pa = 760 torr = 760 mmHg = 14.69457 PSI = 29.92436 inches mercury = 1.01325 bar.
-                Call asSetWeather(Wether.AltitudeFeet / 0.3048, (Val(Wether.TemperatureF) * 1.8) + 32, Wether.HumidityPercent, Wether.BarometerINHg * 29.92 / 1013, Wether.WindSpeedMPH / 0.44704, Wether.WindDirectionDeg)
+                Call asSetWeather(Wether.AltitudeFeet / 0.3048, (Wether.TemperatureF * 1.8) + 32, Wether.HumidityPercent, Wether.BarometerINHg * 29.92 / 1013, Wether.WindSpeedMPH / 0.44704, Wether.WindDirectionDeg)
             ' An unrecognized units value sends nothing to the library, so it keeps whatever
             ' weather it already had.
             Case Else
