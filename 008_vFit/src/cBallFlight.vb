@@ -8,7 +8,7 @@ Imports System.IO
 Public Class cBallFlight
 #Region "BallFlight Dll"
 
-    Declare Function asFlight Lib "asFlight.dll" (ByVal v As Double, ByVal a As Double, ByVal b As Double, ByVal s As Double, ByVal sa As Double) As Integer
+    Declare Function asFlight Lib "asFlight.dll" (ByVal BallSpeed As Double, ByVal LaunchAngle As Double, ByVal BackSpin As Double, ByVal SideSpin As Double, ByVal SideAngle As Double) As Integer
     ''' <summary>
     ''' Strings are marshalled as ANSI, the default for Declare without a charset modifier.
     ''' </summary>
@@ -18,8 +18,8 @@ Public Class cBallFlight
     Declare Function asGetFlightFt Lib "asFlight.dll" (ByRef cdr As Double, ByRef col As Double, ByRef tdr As Double, ByRef tol As Double, ByRef roll As Double, ByRef alt As Double, ByRef t As Double) As Boolean
     Declare Function asGetFlightYd Lib "asFlight.dll" (ByRef cdr As Double, ByRef col As Double, ByRef tdr As Double, ByRef tol As Double, ByRef roll As Double, ByRef alt As Double, ByRef t As Double) As Boolean
 
-    Declare Function asGetWeather Lib "asFlight.dll" (ByRef a As Double, ByRef t As Double, ByRef h As Double, ByRef b As Double, ByRef s As Double, ByRef d As Double) As Boolean
-    Declare Function asSetWeather Lib "asFlight.dll" (ByVal a As Double, ByVal t As Double, ByVal h As Double, ByVal b As Double, ByVal s As Double, ByVal d As Double) As Boolean
+    Declare Function asGetWeather Lib "asFlight.dll" (ByRef AltitudeFeet As Double, ByRef TemperatureF As Double, ByRef HumidityPercent As Double, ByRef BarometerINHg As Double, ByRef WindSpeedMPH As Double, ByRef WindDirectionDeg As Double) As Boolean
+    Declare Function asSetWeather Lib "asFlight.dll" (ByVal AltitudeFeet As Double, ByVal TemperatureF As Double, ByVal HumidityPercent As Double, ByVal BarometerINHg As Double, ByVal WindSpeedMPH As Double, ByVal WindDirectionDeg As Double) As Boolean
 
 
     ''' <summary>
