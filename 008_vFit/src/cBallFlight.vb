@@ -75,7 +75,7 @@ Public Class cBallFlight
     Dim distUnit As String = ""
     Dim fm As Form1
 
-    Dim Wether As Weather = New Weather
+    Dim CurrWeather As Weather = New Weather
     Dim Club_SpeedFPS As Double = 0.0
     Dim PTI As Double = 0.0
     Dim LE As Double = 0.0
@@ -113,33 +113,33 @@ Public Class cBallFlight
     End Sub
 
     Private Sub SetWeatherMemory()
-        Wether.AltitudeFeet = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Altitude", "")
-        Wether.TemperatureF = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Temperature", "")
-        Wether.BarometerINHg = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Barometer", "")
-        Wether.HumidityPercent = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Humidity", "")
-        Wether.WindSpeedMPH = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "WindSpeed", "")
-        Wether.WindDirectionDeg = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "WindDir", "")
+        CurrWeather.AltitudeFeet = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Altitude", "")
+        CurrWeather.TemperatureF = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Temperature", "")
+        CurrWeather.BarometerINHg = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Barometer", "")
+        CurrWeather.HumidityPercent = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Humidity", "")
+        CurrWeather.WindSpeedMPH = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "WindSpeed", "")
+        CurrWeather.WindDirectionDeg = fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "WindDir", "")
 
         ' LCase makes the units match case-insensitive.
         Select Case LCase(fm.INI.GetIniKeyValue(fm.VectorProINI, "Weather", "Units", ""))
             Case "english"
-                Wether.Units = "English"
-                asSetWeather(Wether.AltitudeFeet, Wether.TemperatureF, Wether.HumidityPercent, Wether.BarometerINHg, Wether.WindSpeedMPH, Wether.WindDirectionDeg)
+                CurrWeather.Units = "English"
+                asSetWeather(CurrWeather.AltitudeFeet, CurrWeather.TemperatureF, CurrWeather.HumidityPercent, CurrWeather.BarometerINHg, CurrWeather.WindSpeedMPH, CurrWeather.WindDirectionDeg)
             Case "metric"
                 ' Metric INI values stay in the structure as read and are converted only for the
                 ' library: 1000 m gives 3280.8 ft, 20 C gives 68 F, 1013 mbar gives 29.92 inHg, 5
                 ' m/s gives 11.18 mph.
-                Wether.Units = "Metric"
+                CurrWeather.Units = "Metric"
                 '1 Meter = 3.2808399 Feet
                 '1 F = 9/5 * C + 32
                 '1 mph = 0.44704 m / s 
                 '1 inchHg = 25.4 mm Hg
                 '1013 mbar = 1013 hPa = 101300 Pa = 760 torr = 760 mmHg = 14.69457 PSI = 29.92436 inches mercury = 1.01325 bar.
-                Call asSetWeather(Wether.AltitudeFeet / 0.3048, (Wether.TemperatureF * 1.8) + 32, Wether.HumidityPercent, Wether.BarometerINHg * 29.92 / 1013, Wether.WindSpeedMPH / 0.44704, Wether.WindDirectionDeg)
+                Call asSetWeather(CurrWeather.AltitudeFeet / 0.3048, (CurrWeather.TemperatureF * 1.8) + 32, CurrWeather.HumidityPercent, CurrWeather.BarometerINHg * 29.92 / 1013, CurrWeather.WindSpeedMPH / 0.44704, CurrWeather.WindDirectionDeg)
             ' An unrecognized units value sends nothing to the library, so it keeps whatever
             ' weather it already had.
             Case Else
-                Wether.Units = "English"
+                CurrWeather.Units = "English"
         End Select
 
     End Sub
@@ -157,14 +157,14 @@ Public Class cBallFlight
         ReDim Preserve aShotPlot(200, ShotCount)
         ReDim Preserve aShotInfo(ShotCount)
 
-        Dim dRange As Integer
+        Dim Steps As Integer
         Dim ShotDataDr(200) As Double, ShotDataOL(200) As Double, ShotDataHeight(200) As Double
         ' The trajectory and result calls below read the flight computed here, so they must follow
         ' it.
         asFlight(BallSpeed, LaunchAngle, BackSpin, SideSpin, SideAngle)
         ' The returned count is the number of trajectory steps actually filled; 200 must not
         ' exceed the array bounds declared above.
-        dRange = asGetTrajectoryDRFt(ShotDataDr, 200)
+        Steps = asGetTrajectoryDRFt(ShotDataDr, 200)
         asGetTrajectoryOLFt(ShotDataOL, 200)
         asGetTrajectoryAltFt(ShotDataHeight, 200)
 
@@ -172,7 +172,7 @@ Public Class cBallFlight
         fm.SideView.Set_ShotDataDr_Array = ShotDataDr
         fm.SideView.Set_ShotDataHeight_Array = ShotDataHeight
         fm.SideView.Set_ShotDataOL_Array = ShotDataOL
-        fm.SideView.Flight_Total_Steps = dRange
+        fm.SideView.Flight_Total_Steps = Steps
         ' 0 plots the side profile; any other value plots the top view.
         If SideView = 0 Then
             fm.SideView.PlotProfile(cColor, False)
@@ -231,7 +231,7 @@ Public Class cBallFlight
         End Get
     End Property
 
-    Public ReadOnly Property FllightAltitude() As Double
+    Public ReadOnly Property FlightAltitude() As Double
         Get
             Return Altitude
         End Get
@@ -265,22 +265,22 @@ Public Class cBallFlight
     Public Function GetPicImage(ByVal picPath As String) As Bitmap
         ' Returns Nothing when Dir finds no file at the path.
         If Len(Dir(picPath)) > 0 Then
-            Dim isplash_r As FileStream
-            Dim isplash As Bitmap
+            Dim picStream As FileStream
+            Dim pic As Bitmap
             ' If the first open fails, it is tried once more, and a second failure propagates to
             ' the caller.
             Try
-                isplash_r = New FileStream(picPath, FileMode.Open)
+                picStream = New FileStream(picPath, FileMode.Open)
             Catch
-                isplash_r = New FileStream(picPath, FileMode.Open)
+                picStream = New FileStream(picPath, FileMode.Open)
             End Try
 
             ' The copy is returned and the stream closed, also when the file is no image: a Bitmap made from a
             ' stream needs the stream for its whole life.
-            Using isplash_r
-                isplash = New Bitmap(isplash_r)
-                GetPicImage = New Bitmap(isplash)
-                isplash.Dispose()
+            Using picStream
+                pic = New Bitmap(picStream)
+                GetPicImage = New Bitmap(pic)
+                pic.Dispose()
             End Using
         Else
             GetPicImage = Nothing
@@ -291,7 +291,7 @@ Public Class cBallFlight
 
 #Region "Unit Conversions"
 
-    Friend Function Convert(ByVal dVal As Double, ByVal type As UnitType, Optional ByVal ReverseToFeet As Boolean = False) As Double
+    Friend Function Convert(ByVal value As Double, ByVal type As UnitType, Optional ByVal ReverseToFeet As Boolean = False) As Double
         ' ReverseToFeet = False selects Case True, converting feet or FPS into the display unit;
         ' True converts a display value back to feet or FPS. An unrecognized unit name matches
         ' nothing and the function returns 0. Names are case-sensitive.
@@ -304,23 +304,23 @@ Public Class cBallFlight
                     Case UnitType.Distance
                         Select Case distUnit
                             Case "Feet"
-                                Return dVal
+                                Return value
                             Case "Meters"
-                                Return dVal * 0.3048
+                                Return value * 0.3048
                             Case "Yards"
-                                Return dVal / 3.0
+                                Return value / 3.0
                         End Select
 
                     Case Else
                         Select Case speedUnit
                             Case "MPH"
-                                Return dVal * 3600 / 5280
+                                Return value * 3600 / 5280
                             Case "FPS"
-                                Return dVal
+                                Return value
                             Case "KPH"
-                                Return dVal * 1.09728
+                                Return value * 1.09728
                             Case "MPS"
-                                Return dVal * 0.3048
+                                Return value * 0.3048
                         End Select
 
                 End Select
@@ -330,24 +330,24 @@ Public Class cBallFlight
                     Case UnitType.Distance
                         Select Case distUnit
                             Case "Feet"
-                                Return dVal
+                                Return value
                             Case "Meters"
-                                Return dVal / 0.3048 ' Get Feet
+                                Return value / 0.3048 ' Get Feet
                             Case "Yards"
-                                Return dVal * 3.0
+                                Return value * 3.0
 
                         End Select
 
                     Case Else
                         Select Case speedUnit
                             Case "MPH"
-                                Return dVal * 5280 / 3600
+                                Return value * 5280 / 3600
                             Case "FPS"
-                                Return dVal
+                                Return value
                             Case "KPH"
-                                Return dVal / 1.09728
+                                Return value / 1.09728
                             Case "MPS"
-                                Return dVal / 0.3048
+                                Return value / 0.3048
                         End Select
 
                 End Select
