@@ -486,8 +486,7 @@ Public Class frmUser
             msg = "Delete Item: " & nd.Text
             ret = MsgBox(msg, MsgBoxStyle.YesNo, "Delete Item")
         End If
-        ' 6 is the Yes result of MsgBox.
-        If ret = 6 Then    'YES
+        If ret = MsgBoxResult.Yes Then    'YES
             nd.Remove()
         Else
             Exit Sub
@@ -509,14 +508,14 @@ Public Class frmUser
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         Dim nd As TreeNode
-        Dim ret As Integer = 7
+        Dim ret As Integer = MsgBoxResult.No
         Dim msg As String
 
         CboItemChangedFlag = True
         nd = TreeSkill.SelectedNode
         msg = "Delete Category: " & nd.Text
         ret = MsgBox(msg, MsgBoxStyle.YesNo, "Delete Category")
-        If ret = 6 Then    'YES
+        If ret = MsgBoxResult.Yes Then    'YES
             TreeSkill.Nodes.Remove(nd)
         Else
             Exit Sub
