@@ -572,14 +572,14 @@ Partial Public Class Form1
         dbConnect.Close()
 
         bf.Shot_Delete(ShotNbr)
-        For i As Integer = ShotNbr To CurrentShortNbr - 1
+        For i As Integer = ShotNbr To CurrentShotNbr - 1
             sShotData(i) = sShotData(i + 1)
         Next
-        CurrentShortNbr = CurrentShortNbr - 1
-        ReDim Preserve sShotData(CurrentShortNbr)
-        MaxShots = CurrentShortNbr
-        lShotMaxCnt.Text = CurrentShortNbr
-        lShotCnt.Text = CurrentShortNbr
+        CurrentShotNbr = CurrentShotNbr - 1
+        ReDim Preserve sShotData(CurrentShotNbr)
+        MaxShots = CurrentShotNbr
+        lShotMaxCnt.Text = CurrentShotNbr
+        lShotCnt.Text = CurrentShotNbr
 
         ' The group rows are worked out again as AddRow works them out.
         grdShot.RemoveItem(sel)
@@ -588,7 +588,7 @@ Partial Public Class Form1
         Next
         grdShot.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Std, 0, 1, 1, grdShot.Cols("CarryStd").Index, "{0}")
         grdShot.Subtotal(C1.Win.C1FlexGrid.AggregateEnum.Std, 0, 1, 1, grdShot.Cols("OffLineStd").Index, "{0}")
-        If CurrentShortNbr > 0 Then
+        If CurrentShotNbr > 0 Then
             CalcAvg()
         End If
         SideView.Clear_Tracers()

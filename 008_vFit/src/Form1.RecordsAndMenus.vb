@@ -207,7 +207,7 @@ Partial Public Class Form1
             End If
             ' Shots are stored from index 1, so a one-element array means no shots recorded.
             ReDim sShotData(0)
-            CurrentShortNbr = 0
+            CurrentShotNbr = 0
             If Not IsNothing(picBall.Image) Then
                 ' The image is disposed before the reference is dropped, so its bitmap handle is
                 ' released now rather than at collection.
@@ -217,7 +217,7 @@ Partial Public Class Form1
             ReDim sShotData(0)
             lShotCnt.Text = "--"
             lShotMaxCnt.Text = "--"
-            CurrentShortNbr = 0
+            CurrentShotNbr = 0
         End If
 
         resetDisplayFlag = False
@@ -233,13 +233,13 @@ Partial Public Class Form1
         Dim ShotNbr As Integer = 0
         Dim CurrItem As String = ""
 
-        For i = 1 To CurrentShortNbr
+        For i = 1 To CurrentShotNbr
             If CurrItem <> sShotData(i).Item Then
                 ShotNbr = 1
             End If
-            ' The flag is cleared when i reaches CurrentShortNbr - 1, or on the first shot when
+            ' The flag is cleared when i reaches CurrentShotNbr - 1, or on the first shot when
             ' there is only one. Rows added from then on recompute subtotals.
-            If (i = CurrentShortNbr - 1) Or (CurrentShortNbr = 1) Then
+            If (i = CurrentShotNbr - 1) Or (CurrentShotNbr = 1) Then
                 loadingDataFlag = False
             End If
 
@@ -258,7 +258,7 @@ Partial Public Class Form1
         Next
         loadingDataFlag = False
         ' Averages are calculated only when at least one shot was loaded.
-        If (CurrentShortNbr > 0) Then
+        If (CurrentShotNbr > 0) Then
             CalcAvg()
         End If
 

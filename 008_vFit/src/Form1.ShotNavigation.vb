@@ -177,9 +177,9 @@ L0:
             Dim carryOfflineSum As Double = 0
             Dim scoreSum As Double = 0
 
-            ' Shots are stored at indexes 1 to CurrentShortNbr. Index 0 receives the session
+            ' Shots are stored at indexes 1 to CurrentShotNbr. Index 0 receives the session
             ' averages.
-            For i = 1 To CurrentShortNbr
+            For i = 1 To CurrentShotNbr
                 ballspeedSum = ballspeedSum + Val(sShotData(i).ballspeed)
                 clubspeedSum = clubspeedSum + Val(sShotData(i).clubspeed)
                 LaunchAngleSum = LaunchAngleSum + Val(sShotData(i).launchAngle)
@@ -194,16 +194,16 @@ L0:
             ' Speeds and distances are converted to display units before they are divided. Angles
             ' and spins are averaged as stored. Three carries of 150, 160 and 170 give 480 / 3 =
             ' 160.0.
-            sShotData(0).ballspeed = Format(Convert(ballspeedSum, UnitType.Speed, False) / CurrentShortNbr, "#.0")
-            sShotData(0).clubspeed = Format(Convert(clubspeedSum, UnitType.Speed, False) / CurrentShortNbr, "#.0")
-            sShotData(0).launchAngle = Format(LaunchAngleSum / CurrentShortNbr, "#.0")
-            sShotData(0).backSpin = Format(BackSpinSum / CurrentShortNbr, "#.0")
-            sShotData(0).sideSpin = Format(SideSpinSum / CurrentShortNbr, "#.0")
-            sShotData(0).sideAngle = Format(SideAngleSum / CurrentShortNbr, "#.0")
-            sShotData(0).TotalDist = Format(Convert(TotalDistSum, UnitType.Distance, False) / CurrentShortNbr, "#.0")
-            sShotData(0).carryDist = Format(Convert(carryDistSum, UnitType.Distance, False) / CurrentShortNbr, "#.0")
-            sShotData(0).carryOffline = Format(Convert(carryOfflineSum, UnitType.Distance, False) / CurrentShortNbr, "#.0")
-            sShotData(0).score = Format(scoreSum / CurrentShortNbr, "#.0")
+            sShotData(0).ballspeed = Format(Convert(ballspeedSum, UnitType.Speed, False) / CurrentShotNbr, "#.0")
+            sShotData(0).clubspeed = Format(Convert(clubspeedSum, UnitType.Speed, False) / CurrentShotNbr, "#.0")
+            sShotData(0).launchAngle = Format(LaunchAngleSum / CurrentShotNbr, "#.0")
+            sShotData(0).backSpin = Format(BackSpinSum / CurrentShotNbr, "#.0")
+            sShotData(0).sideSpin = Format(SideSpinSum / CurrentShotNbr, "#.0")
+            sShotData(0).sideAngle = Format(SideAngleSum / CurrentShotNbr, "#.0")
+            sShotData(0).TotalDist = Format(Convert(TotalDistSum, UnitType.Distance, False) / CurrentShotNbr, "#.0")
+            sShotData(0).carryDist = Format(Convert(carryDistSum, UnitType.Distance, False) / CurrentShotNbr, "#.0")
+            sShotData(0).carryOffline = Format(Convert(carryOfflineSum, UnitType.Distance, False) / CurrentShotNbr, "#.0")
+            sShotData(0).score = Format(scoreSum / CurrentShotNbr, "#.0")
 
             ' CInt rounds the formatted average. Halves go to the even integer.
             lCarryAvg.Text = CInt(sShotData(0).carryDist)

@@ -20,7 +20,7 @@ Partial Public Class Form1
     '----- WILL CRIPPLE THE FUNCTIONALITY OF VPWIZARD*************************************************************************
     '----- At vpWizard. All BallFlight and Database operations and access
     Public bf As New cBallFlight
-    Public CurrentShortNbr As Integer = 0
+    Public CurrentShotNbr As Integer = 0
     Public CurrRecId As Integer = -1
     Public CurrSessionName As String = ""
     Public vpINIFile As String = "vpProcess.ini"

@@ -38,13 +38,13 @@ Partial Public Class Form1
                     lStatus.ForeColor = Color.Gainsboro
 
                     lStatus.Text = "TEE OFF"
-                    CurrentShortNbr = CurrentShortNbr + 1
+                    CurrentShotNbr = CurrentShotNbr + 1
 
                 Case vData.vpStatus.VP_OPS_ANALYSIS_TERMINATED
                     lStatus.ForeColor = Color.Red
                     lStatus.Text = "ANALYSIS TERMINATED"
                     ' Undoes the 301 increment, so an aborted shot does not use up a shot number.
-                    CurrentShortNbr = CurrentShortNbr - 1
+                    CurrentShotNbr = CurrentShotNbr - 1
                     If IsNothing(picBall.Image) = False Then
                         picBall.Image = Nothing
                     End If
@@ -88,9 +88,9 @@ Partial Public Class Form1
                     lStatus.Text = "ANALYSIS COMPLETE"
                     .GetClubInformation(0)
                     ' Grows the array so the upper bound equals the current shot number, keeping
-                    ' earlier shots. This must run before the writes to sShotData(CurrentShortNbr)
+                    ' earlier shots. This must run before the writes to sShotData(CurrentShotNbr)
                     ' below.
-                    ReDim Preserve sShotData(CurrentShortNbr) '# of shots
+                    ReDim Preserve sShotData(CurrentShotNbr) '# of shots
 
                     DialBackSpin.DialValue = .BallBackSpin
                     DialLaunchAngle.DialValue = Format(Val(.BallVerticalAngle), "0.0") & My.Resources.PracticeRange.Degree
@@ -150,11 +150,11 @@ Partial Public Class Form1
 
                     ' A TwoClick shot does not advance the shot counters or MaxShots.
                     If TwoClick = False Then
-                        MaxShots = CurrentShortNbr
-                        lShotMaxCnt.Text = CurrentShortNbr
-                        lShotCnt.Text = CurrentShortNbr
+                        MaxShots = CurrentShotNbr
+                        lShotMaxCnt.Text = CurrentShotNbr
+                        lShotCnt.Text = CurrentShotNbr
                     End If
-                    Me.insertShotData(uNameID, CurrSessionName, llItem.Text, CurrentShortNbr,
+                    Me.insertShotData(uNameID, CurrSessionName, llItem.Text, CurrentShotNbr,
                      "None", .ClubSpeedFPS, Val(.BallSpeedFPS), Val(.BallVerticalAngle),
                      .BallBackSpin, .BallTotalSpin, .BallSideSpin, Val(.FlightCarryDRft), .BallSideAngle,
                      Val(.FlightCarryOLft), .FlightFlightTime, .FlightMaxHeight, "feet", CInt(Val(.Score)),
@@ -162,47 +162,47 @@ Partial Public Class Form1
                       Val(.FlightTotalOLft), "", "", Val(.ClubEffectiveLoft), Val(.FlightRollft), Val(.BallDescendingAngle), _
                       TwoClick)
 
-                    sShotData(CurrentShortNbr).backSpin = .BallBackSpin
-                    sShotData(CurrentShortNbr).ballspeed = Val(.BallSpeedFPS)
-                    sShotData(CurrentShortNbr).carryDist = .FlightCarryDRft
-                    sShotData(CurrentShortNbr).carryOffline = .FlightCarryOLft
-                    sShotData(CurrentShortNbr).clubspeed = Val(.ClubSpeedFPS)
-                    sShotData(CurrentShortNbr).clubspeed_Calculated = True
-                    sShotData(CurrentShortNbr).effectiveLaunchAngle = .ClubEffectiveLoft
-                    sShotData(CurrentShortNbr).launchAngle = .BallVerticalAngle
-                    sShotData(CurrentShortNbr).descendingAngle = Val(.BallDescendingAngle)
-                    sShotData(CurrentShortNbr).recID = CurrRecId
-                    sShotData(CurrentShortNbr).score = .Score
+                    sShotData(CurrentShotNbr).backSpin = .BallBackSpin
+                    sShotData(CurrentShotNbr).ballspeed = Val(.BallSpeedFPS)
+                    sShotData(CurrentShotNbr).carryDist = .FlightCarryDRft
+                    sShotData(CurrentShotNbr).carryOffline = .FlightCarryOLft
+                    sShotData(CurrentShotNbr).clubspeed = Val(.ClubSpeedFPS)
+                    sShotData(CurrentShotNbr).clubspeed_Calculated = True
+                    sShotData(CurrentShotNbr).effectiveLaunchAngle = .ClubEffectiveLoft
+                    sShotData(CurrentShotNbr).launchAngle = .BallVerticalAngle
+                    sShotData(CurrentShotNbr).descendingAngle = Val(.BallDescendingAngle)
+                    sShotData(CurrentShotNbr).recID = CurrRecId
+                    sShotData(CurrentShotNbr).score = .Score
                     ' Side angle and side spin are taken from the dials' signed values set above,
                     ' so those dial assignments must come first.
-                    sShotData(CurrentShortNbr).sideAngle = DialSideAngle.Dial_SideAngleValue
-                    sShotData(CurrentShortNbr).sideSpin = DialSideSpin.Dial_SpinValue
-                    sShotData(CurrentShortNbr).roll = Val(.FlightRollft)
+                    sShotData(CurrentShotNbr).sideAngle = DialSideAngle.Dial_SideAngleValue
+                    sShotData(CurrentShotNbr).sideSpin = DialSideSpin.Dial_SpinValue
+                    sShotData(CurrentShotNbr).roll = Val(.FlightRollft)
 
-                    sShotData(CurrentShortNbr).TotalDist = .FlightTotalDRft
-                    sShotData(CurrentShortNbr).TotalOffLine = .FlightTotalOLft
+                    sShotData(CurrentShotNbr).TotalDist = .FlightTotalDRft
+                    sShotData(CurrentShotNbr).TotalOffLine = .FlightTotalOLft
 
                     ' uNameID -1 stores files under TestShots. Any other ID uses a per-player
                     ' folder; for example, ID 7 gives \StudentFiles\StudentFiles7\.
-                    sShotData(CurrentShortNbr).videoFile = IIf(uNameID <> -1, Application.StartupPath &
+                    sShotData(CurrentShotNbr).videoFile = IIf(uNameID <> -1, Application.StartupPath &
                     "\StudentFiles\StudentFiles" & uNameID & "\" & FileName, Application.StartupPath _
                     & "\StudentFiles\TestShots\" & FileName)
                     ' Keeps the file name up to and including its first dot and appends "bmp", so
                     ' "shot12.avi" becomes "shot12.bmp".
-                    sShotData(CurrentShortNbr).BallFile = IIf(uNameID <> -1, Application.StartupPath &
+                    sShotData(CurrentShotNbr).BallFile = IIf(uNameID <> -1, Application.StartupPath &
                     "\StudentFiles\StudentFiles" & uNameID & "\" & Mid(FileName, 1, InStr(FileName, ".")) &
                     "bmp", Application.StartupPath & "\StudentFiles\TestShots\" & Mid(FileName, 1, InStr(FileName, ".")) &
                         "bmp")
 
-                    sShotData(CurrentShortNbr).clubPath = .ClubPathAngle
-                    sShotData(CurrentShortNbr).clubAttack = .ClubAngleOfAttack
-                    sShotData(CurrentShortNbr).clubFaceAngle = .ClubFaceAngle
-                    sShotData(CurrentShortNbr).TotalSpin = .BallTotalSpin
-                    sShotData(CurrentShortNbr).offline = .FlightTotalOLft
-                    sShotData(CurrentShortNbr).maxHeight = .FlightMaxHeight
-                    sShotData(CurrentShortNbr).Item = "Club1"
+                    sShotData(CurrentShotNbr).clubPath = .ClubPathAngle
+                    sShotData(CurrentShotNbr).clubAttack = .ClubAngleOfAttack
+                    sShotData(CurrentShotNbr).clubFaceAngle = .ClubFaceAngle
+                    sShotData(CurrentShotNbr).TotalSpin = .BallTotalSpin
+                    sShotData(CurrentShotNbr).offline = .FlightTotalOLft
+                    sShotData(CurrentShotNbr).maxHeight = .FlightMaxHeight
+                    sShotData(CurrentShotNbr).Item = "Club1"
 
-                    sShotData(CurrentShortNbr).DateCreated = Now
+                    sShotData(CurrentShotNbr).DateCreated = Now
 
                     ' Runs only after the current shot has been stored in sShotData.
                     CalcAvg()
@@ -223,7 +223,7 @@ Partial Public Class Form1
                         If ShotNbr = 0 Then ShotNbr = 1
                         If maxROW = 0 Then ShotNbr = 1
                         If itemFound = 0 Then itemFound = maxROW
-                        sShotData(CurrentShortNbr).shotNbr = ShotNbr
+                        sShotData(CurrentShotNbr).shotNbr = ShotNbr
                     End If
 
                     ' For a TwoClick shot, ShotNbr is never computed and stays 0.

@@ -666,10 +666,10 @@ Public Class frmUser
                 cmd.CommandText = strSql
 
                 rdr = cmd.ExecuteReader(CommandBehavior.Default)
-                fMain.CurrentShortNbr = 1
+                fMain.CurrentShotNbr = 1
                 fMain.loadingDataFlag = True
                 While rdr.Read
-                    If fMain.CurrentShortNbr = 1 Then
+                    If fMain.CurrentShotNbr = 1 Then
                         ' The activity is the text after the first space of SessionName, which
                         ' butSaveItem1 builds as the formatted date, a space, then the activity,
                         ' so a date followed by " Putting" gives "Putting"; with no space InStr
@@ -682,48 +682,48 @@ Public Class frmUser
 
                     ' Shots are 1-based with slot 0 unused, and the array is kept one slot ahead;
                     ' after the third row its upper bound is 4.
-                    ReDim Preserve fMain.sShotData(fMain.CurrentShortNbr + 1)
-                    fMain.sShotData(fMain.CurrentShortNbr).backSpin = rdr("Back_Spin") : fMain.sShotData(fMain.CurrentShortNbr).ballspeed = rdr("Ball_Speed")
-                    fMain.sShotData(fMain.CurrentShortNbr).carryDist = rdr("Down_Range") : fMain.sShotData(fMain.CurrentShortNbr).carryOffline = rdr("Off_Line")
-                    fMain.sShotData(fMain.CurrentShortNbr).clubspeed = rdr("Club_Speed") : fMain.sShotData(fMain.CurrentShortNbr).launchAngle = rdr("Launch")
-                    fMain.sShotData(fMain.CurrentShortNbr).effectiveLaunchAngle = rdr("EffectiveLaunch") : fMain.sShotData(fMain.CurrentShortNbr).recID = rdr("ID")
-                    fMain.sShotData(fMain.CurrentShortNbr).score = rdr("launchEfficiency") : fMain.sShotData(fMain.CurrentShortNbr).sideAngle = rdr("Side_Angle")
-                    fMain.sShotData(fMain.CurrentShortNbr).sideSpin = rdr("Side_Spin") : fMain.sShotData(fMain.CurrentShortNbr).TotalDist = rdr("Total_Distance")
-                    fMain.sShotData(fMain.CurrentShortNbr).TotalOffLine = rdr("Total_OffLine")
-                    fMain.sShotData(fMain.CurrentShortNbr).DateCreated = rdr("Date_Created")
+                    ReDim Preserve fMain.sShotData(fMain.CurrentShotNbr + 1)
+                    fMain.sShotData(fMain.CurrentShotNbr).backSpin = rdr("Back_Spin") : fMain.sShotData(fMain.CurrentShotNbr).ballspeed = rdr("Ball_Speed")
+                    fMain.sShotData(fMain.CurrentShotNbr).carryDist = rdr("Down_Range") : fMain.sShotData(fMain.CurrentShotNbr).carryOffline = rdr("Off_Line")
+                    fMain.sShotData(fMain.CurrentShotNbr).clubspeed = rdr("Club_Speed") : fMain.sShotData(fMain.CurrentShotNbr).launchAngle = rdr("Launch")
+                    fMain.sShotData(fMain.CurrentShotNbr).effectiveLaunchAngle = rdr("EffectiveLaunch") : fMain.sShotData(fMain.CurrentShotNbr).recID = rdr("ID")
+                    fMain.sShotData(fMain.CurrentShotNbr).score = rdr("launchEfficiency") : fMain.sShotData(fMain.CurrentShotNbr).sideAngle = rdr("Side_Angle")
+                    fMain.sShotData(fMain.CurrentShotNbr).sideSpin = rdr("Side_Spin") : fMain.sShotData(fMain.CurrentShotNbr).TotalDist = rdr("Total_Distance")
+                    fMain.sShotData(fMain.CurrentShotNbr).TotalOffLine = rdr("Total_OffLine")
+                    fMain.sShotData(fMain.CurrentShotNbr).DateCreated = rdr("Date_Created")
 
-                    fMain.sShotData(fMain.CurrentShortNbr).descendingAngle = rdr("DescendingAngle") : fMain.sShotData(fMain.CurrentShortNbr).roll = rdr("Roll")
+                    fMain.sShotData(fMain.CurrentShotNbr).descendingAngle = rdr("DescendingAngle") : fMain.sShotData(fMain.CurrentShotNbr).roll = rdr("Roll")
                     ' The path matches the folder made on save: for customer 42 it is the startup
                     ' folder, then StudentFiles\StudentFiles42, then the stored file name.
-                    fMain.sShotData(fMain.CurrentShortNbr).videoFile = CStr(Application.StartupPath & "\StudentFiles\StudentFiles" & fMain.uNameID & "\" & rdr("videofile"))
-                    fMain.sShotData(fMain.CurrentShortNbr).BallFile = CStr(Application.StartupPath & "\StudentFiles\StudentFiles" & fMain.uNameID & "\" & rdr("BallFile"))
-                    fMain.sShotData(fMain.CurrentShortNbr).flightTime = rdr("FlightTime")
-                    fMain.sShotData(fMain.CurrentShortNbr).AnnotationFlagFile = rdr("AnnotationFlagFile")
-                    fMain.sShotData(fMain.CurrentShortNbr).AnnotationVideoFile = rdr("AnnotationVideoFile")
-                    fMain.sShotData(fMain.CurrentShortNbr).clubPath = rdr("ClubPath")
-                    fMain.sShotData(fMain.CurrentShortNbr).clubAttack = rdr("ClubAttack")
-                    fMain.sShotData(fMain.CurrentShortNbr).clubFaceAngle = rdr("ClubFace")
-                    fMain.sShotData(fMain.CurrentShortNbr).TotalSpin = rdr("Total_Spin")
-                    fMain.sShotData(fMain.CurrentShortNbr).offline = rdr("Off_Line")
-                    fMain.sShotData(fMain.CurrentShortNbr).maxHeight = rdr("MaxHeight")
-                    fMain.sShotData(fMain.CurrentShortNbr).Item = rdr("item")
+                    fMain.sShotData(fMain.CurrentShotNbr).videoFile = CStr(Application.StartupPath & "\StudentFiles\StudentFiles" & fMain.uNameID & "\" & rdr("videofile"))
+                    fMain.sShotData(fMain.CurrentShotNbr).BallFile = CStr(Application.StartupPath & "\StudentFiles\StudentFiles" & fMain.uNameID & "\" & rdr("BallFile"))
+                    fMain.sShotData(fMain.CurrentShotNbr).flightTime = rdr("FlightTime")
+                    fMain.sShotData(fMain.CurrentShotNbr).AnnotationFlagFile = rdr("AnnotationFlagFile")
+                    fMain.sShotData(fMain.CurrentShotNbr).AnnotationVideoFile = rdr("AnnotationVideoFile")
+                    fMain.sShotData(fMain.CurrentShotNbr).clubPath = rdr("ClubPath")
+                    fMain.sShotData(fMain.CurrentShotNbr).clubAttack = rdr("ClubAttack")
+                    fMain.sShotData(fMain.CurrentShotNbr).clubFaceAngle = rdr("ClubFace")
+                    fMain.sShotData(fMain.CurrentShotNbr).TotalSpin = rdr("Total_Spin")
+                    fMain.sShotData(fMain.CurrentShotNbr).offline = rdr("Off_Line")
+                    fMain.sShotData(fMain.CurrentShotNbr).maxHeight = rdr("MaxHeight")
+                    fMain.sShotData(fMain.CurrentShotNbr).Item = rdr("item")
                     ' Averages are recalculated after every row.
                     fMain.CalcAvg() ' Calc averages *** Keep within Cursor Loop to keep UI fresh
-                    If fMain.CurrentShortNbr + 1 = RCnt Or fMain.CurrentShortNbr = 1 Then
+                    If fMain.CurrentShotNbr + 1 = RCnt Or fMain.CurrentShotNbr = 1 Then
                         fMain.loadingDataFlag = False
                     End If
                     'stock efficency (already an unconvered number in stock units - no conversion needed As_is)
                     fMain.AddRow(rdr("item"), CInt(rdr("shot_nbr")), Val(rdr("launchEfficiency")), fMain.Convert(Val(rdr("Ball_Speed")), Form1.UnitType.Speed, False), Val(rdr("Launch")), Val(rdr("Total_Spin")), Val(rdr("Back_Spin")), Val(rdr("Side_Spin")), Val(rdr("Side_Angle")), fMain.Convert(Val(rdr("Club_Speed")), Form1.UnitType.Speed, False), fMain.Convert(Val(rdr("Down_Range")), Form1.UnitType.Distance, False), fMain.Convert(Val(rdr("Off_Line")), Form1.UnitType.Distance, False), Val(rdr("FlightTime")), fMain.Convert(Val(rdr("Total_Distance")), Form1.UnitType.Distance, False), Format(fMain.Convert(Val(rdr("MaxHeight")), Form1.UnitType.Distance, False), "0.0"), rdr("Date_Created"), Val(rdr("ClubAttack")), Val(rdr("ClubFace")), Val(rdr("ClubPath")), Val(rdr("Total_OffLine")), fMain.Convert(Val(rdr("Roll")), Form1.UnitType.Distance, False), Val(rdr("DescendingAngle")), False, 0)
-                    fMain.CurrentShortNbr = fMain.CurrentShortNbr + 1
+                    fMain.CurrentShotNbr = fMain.CurrentShotNbr + 1
                 End While
                 rdr.Close()
                 cn.Close()
                 '---
-                fMain.CurrentShortNbr = fMain.CurrentShortNbr - 1
+                fMain.CurrentShotNbr = fMain.CurrentShotNbr - 1
 
                 'If ShotGrid has values, then suppress first row displayed
                 fMain.lShotCnt.Text = 1
-                fMain.lShotMaxCnt.Text = fMain.CurrentShortNbr
+                fMain.lShotMaxCnt.Text = fMain.CurrentShotNbr
 
                 fMain.grdShotClick(2)
                 fMain.grdShot.Row = 2

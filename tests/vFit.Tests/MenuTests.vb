@@ -150,7 +150,7 @@ Public Class MenuTests
             ' one shot kept in feet and ft/s, as the program keeps them, its launch angle still shown
             Dim shot As New Form1.shotData With {.Item = "Club1", .ballspeed = "220", .launchAngle = "12", .backSpin = "2800", .TotalSpin = "2800", .sideSpin = "0", .sideAngle = "0", .clubspeed = "150", .carryDist = "600", .carryOffline = "0", .TotalDist = "660", .maxHeight = "90", .roll = "60"}
             GetType(Form1).GetField("sShotData", Hidden).SetValue(main, New Form1.shotData() {Nothing, shot})
-            main.CurrentShortNbr = 1
+            main.CurrentShotNbr = 1
             Find(main, "txtLaunchAngle").Text = "12"
             WithDialog(Of frmOption)(Sub() Click(Find(main, "lSetPreferences")),
                                      Sub(o)

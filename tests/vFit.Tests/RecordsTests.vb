@@ -207,7 +207,7 @@ Public Class RecordsTests
         Press(f, "butViewSession")
         Assert.True(f.IsDisposed)
         Dim grid = CType(Find(main, "grdShot"), C1.Win.C1FlexGrid.C1FlexGrid)
-        Assert.Equal(2, main.CurrentShortNbr)
+        Assert.Equal(2, main.CurrentShotNbr)
         Assert.Equal("Driving", Find(main, "lActivity").Text)
         Assert.Equal("Driver 9.5", Find(main, "llItem").Text)
         Assert.Equal("01/02/2025 Driving", main.CurrSessionName)

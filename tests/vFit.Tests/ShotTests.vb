@@ -58,7 +58,7 @@ Public Class ShotTests
             PumpUntil(Function() grid.Rows.Count = 3)
             engine.StandardInput.WriteLine("200 14 3200 400 -2")
             PumpUntil(Function() grid.Rows.Count = 4)
-            Assert.Equal(2, main.CurrentShortNbr)
+            Assert.Equal(2, main.CurrentShotNbr)
             Assert.Equal("ANALYSIS COMPLETE", Find(Of Label)("lStatus").Text)
 
             ' one group row (the item's averages) above the two shots, in mph and yards
@@ -94,7 +94,7 @@ Public Class ShotTests
             Assert.Equal(3, grid.Rows.Count)
             Assert.Equal(200 * 3600 / 5280, CDbl(grid.GetData(1, "BallSpeed")), 6)
             Assert.Equal(0.0, grid.GetData(1, "CarryStd"))
-            Assert.Equal(1, main.CurrentShortNbr)
+            Assert.Equal(1, main.CurrentShotNbr)
             shots = Member("sShotData")
             Assert.Equal(2, shots.Length)
             Assert.Equal(Second.recID, shots.GetValue(1).recID)
