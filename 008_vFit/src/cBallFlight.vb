@@ -291,7 +291,7 @@ Public Class cBallFlight
 
 #Region "Unit Conversions"
 
-    Friend Function Convert(ByVal value As Double, ByVal type As UnitType, Optional ByVal ReverseToFeet As Boolean = False) As Double
+    Friend Function Convert(ByVal dVal As Double, ByVal type As UnitType, Optional ByVal ReverseToFeet As Boolean = False) As Double
         ' ReverseToFeet = False selects Case True, converting feet or FPS into the display unit;
         ' True converts a display value back to feet or FPS. An unrecognized unit name matches
         ' nothing and the function returns 0. Names are case-sensitive.
@@ -304,23 +304,23 @@ Public Class cBallFlight
                     Case UnitType.Distance
                         Select Case distUnit
                             Case "Feet"
-                                Return value
+                                Return dVal
                             Case "Meters"
-                                Return value * 0.3048
+                                Return dVal * 0.3048
                             Case "Yards"
-                                Return value / 3.0
+                                Return dVal / 3.0
                         End Select
 
                     Case Else
                         Select Case speedUnit
                             Case "MPH"
-                                Return value * 3600 / 5280
+                                Return dVal * 3600 / 5280
                             Case "FPS"
-                                Return value
+                                Return dVal
                             Case "KPH"
-                                Return value * 1.09728
+                                Return dVal * 1.09728
                             Case "MPS"
-                                Return value * 0.3048
+                                Return dVal * 0.3048
                         End Select
 
                 End Select
@@ -330,24 +330,24 @@ Public Class cBallFlight
                     Case UnitType.Distance
                         Select Case distUnit
                             Case "Feet"
-                                Return value
+                                Return dVal
                             Case "Meters"
-                                Return value / 0.3048 ' Get Feet
+                                Return dVal / 0.3048 ' Get Feet
                             Case "Yards"
-                                Return value * 3.0
+                                Return dVal * 3.0
 
                         End Select
 
                     Case Else
                         Select Case speedUnit
                             Case "MPH"
-                                Return value * 5280 / 3600
+                                Return dVal * 5280 / 3600
                             Case "FPS"
-                                Return value
+                                Return dVal
                             Case "KPH"
-                                Return value / 1.09728
+                                Return dVal / 1.09728
                             Case "MPS"
-                                Return value / 0.3048
+                                Return dVal / 0.3048
                         End Select
 
                 End Select
